@@ -1,0 +1,50 @@
+namespace VELVEVO
+{
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    using ADODB;
+
+    /// <summary>
+    /// COM coclass with no body. The GUID and each DispId must match the registered type library,
+    /// or calls reach the wrong member.
+    /// </summary>
+    [Guid("B31483AB-02F9-4C27-942F-D280063D664D"), ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
+    public class clsSELTAVOCompanyClass : _clsSELTAVOCompany, clsSELTAVOCompany
+    {
+        /// <summary>
+        /// Numbering begins at 0x60030012 because the interface declares earlier members. Keep
+        /// these values as they are.
+        /// </summary>
+        [DispId(0x60030012)]
+        public virtual extern bool LoadObject(ref int plngObjId);
+        [DispId(0x60030013)]
+        public virtual extern bool GetObject([MarshalAs(UnmanagedType.BStr)] ref string pstrName);
+        [DispId(0x60030014)]
+        public virtual extern bool SaveObject();
+        [DispId(0x60030015)]
+        public virtual extern bool RemoveObject();
+        [DispId(0x60030016)]
+        public virtual extern bool RestoreObject();
+        [DispId(0x60030017)]
+        public virtual extern bool Deleted(ref bool pblnDelete);
+        [DispId(0x60030018)]
+        public virtual extern bool LockObject();
+        [DispId(0x60030019)]
+        public virtual extern bool UnlockObject();
+        [DispId(0x6003001a)]
+        public virtual extern bool ObjectIsValid();
+        [DispId(0x6003001b)]
+        public virtual extern string DebugPrint();
+        [DispId(0x6003001c)]
+        public virtual extern bool isChanged();
+        [DispId(0x6003001d)]
+        public virtual extern bool isDeleted();
+        [DispId(0x6003001e)]
+        public virtual extern bool isReadOnly();
+        [DispId(0x6003001f)]
+        public virtual extern void ReferenceObject();
+        [DispId(0x60030020)]
+        public virtual extern bool FillACompany([MarshalAs(UnmanagedType.Interface)] ref Recordset rstResult);
+    }
+}
