@@ -46,5 +46,9 @@ namespace VELVEVO
         public virtual extern void ReferenceObject();
         [DispId(0x60030020)]
         public virtual extern bool FillACompany([MarshalAs(UnmanagedType.Interface)] ref Recordset rstResult);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        public virtual extern VELVEVO.clsSELTAVOMessages mcdrMessages { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] set; }
+        [System.Runtime.InteropServices.DispId(1745027302)]
+        public virtual extern int lngObjectID { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027302)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027302)] [param: System.Runtime.InteropServices.In] set; }
     }
 }

@@ -321,6 +321,8 @@ namespace VELVEVO {
 		[System.Runtime.InteropServices.DispId(1610809496)]
 		[return : System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)]
 		public virtual extern string GetConsumableUnit() ;
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        public virtual extern int lngNum { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In] set; }
 	}
 
 	/// <summary>

@@ -191,6 +191,8 @@ namespace VELVEVO
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(1610809381)]
         bool SaveToBackup(ref bool pblnNewObject);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        string strCode { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] set; }
     }
 
     [Guid("B5539613-D621-4C13-AC15-C6CD34E6E63F")]

@@ -244,6 +244,8 @@ namespace VELVEVO
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x6003003A)]
         bool CalculatePOTaxInBuckets([In, Out] ref int plngTaxTypeOID, [In, Out, MarshalAs(UnmanagedType.Interface)] ref clsSELTAVOItem pobjItem, [In, Out, MarshalAs(UnmanagedType.Currency)] ref decimal pcurUnitPrice, [In, Out] ref int plngQuantity, [In, Out] ref short pintUnit, [In, Out, MarshalAs(UnmanagedType.Currency)] ref decimal pcurTotalTax, [In, Out, MarshalAs(UnmanagedType.Interface)] ref clsCDRPOSalesTaxes pobjPOSalesTaxes);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        string strDescription { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] set; }
     }
 
     /// <summary>

@@ -235,6 +235,8 @@ namespace VELVEVO
         public virtual extern bool UnitUseful();
         [DispId(0x60030016)]
         public virtual extern bool UMAlphaNumeric([In][Out] [MarshalAs(UnmanagedType.BStr)] ref string pstrUM);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        public virtual extern decimal curMSRP { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Currency)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Currency)] set; }
     }
 
     /// <summary>

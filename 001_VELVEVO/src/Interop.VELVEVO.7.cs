@@ -244,6 +244,8 @@ namespace VELVEVO
         [global::System.Runtime.InteropServices.DispIdAttribute(1610809496)]
         [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)]
         string GetConsumableUnit();
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        int lngNum { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In] set; }
     }
     
     /// <summary>

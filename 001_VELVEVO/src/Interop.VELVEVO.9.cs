@@ -9,7 +9,6 @@ using System.Collections;
 
 namespace VELVEVO
 {
-    using VBA;
 
     /// <summary>
     /// TypeLibType 4304 marks a hidden, dual, dispatchable interface, so calls go through the
@@ -210,6 +209,8 @@ namespace VELVEVO
         bool CancelLineChangeOrderStatus();
         [DispId(1610809529)]
         bool SetLignumOrderNum([In, Out] ref int plngOrderNum);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        VELVEVO.clsSELTAVOMessages mcdrMessages { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] set; }
     }
 
     /// <summary>

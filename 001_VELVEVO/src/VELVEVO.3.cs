@@ -114,17 +114,6 @@ namespace VELVEVO {
     }
     
     /// <summary>
-    /// This is the hidden dispatch interface behind the coclass, and it declares no members.
-    /// DefaultMember("Item") lets late-bound and VB-style callers index the object without naming
-    /// Item. The GUID must match the type library's interface id.
-    /// </summary>
-    [System.Runtime.InteropServices.GuidAttribute("576C8DAE-765E-4A4A-B6CE-9E8786C7C379")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
-    [System.Runtime.InteropServices.DefaultMemberAttribute("Item")]
-    public interface _clsSELTAVOSalesOrderTaxes {
-    }
-    
-    /// <summary>
     /// The CoClass attribute maps "new clsSELTAVOSalesRep()" to creating clsSELTAVOSalesRepClass through
     /// COM.
     /// </summary>
@@ -241,16 +230,8 @@ namespace VELVEVO {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610809381)]
         public virtual extern bool SaveToBackup([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref bool pblnNewObject);
-    }
-    
-    /// <summary>
-    /// This is the hidden dispatch interface for the sales rep, with Item as its default member.
-    /// The GUID must match the type library.
-    /// </summary>
-    [System.Runtime.InteropServices.GuidAttribute("B50C1F68-EB84-4E13-B87E-54E2497B413B")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
-    [System.Runtime.InteropServices.DefaultMemberAttribute("Item")]
-    public interface _clsSELTAVOSalesRep {
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        public virtual extern string strCode { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] set; }
     }
     
     /// <summary>
@@ -330,12 +311,6 @@ namespace VELVEVO {
         public virtual extern System.Collections.IEnumerator GetEnumerator();
     }
     
-    [System.Runtime.InteropServices.GuidAttribute("6D16D838-416F-4748-9107-2981E2C925CB")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
-    [System.Runtime.InteropServices.DefaultMemberAttribute("Item")]
-    public interface _clsSELTAVOSalesReps {
-    }
-    
     /// <summary>
     /// The CoClass attribute maps "new clsSELTAVOSelection()" to clsSELTAVOSelectionClass.
     /// </summary>
@@ -366,12 +341,6 @@ namespace VELVEVO {
         [System.Runtime.InteropServices.DispIdAttribute(1610809355)]
         [return: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)]
         public virtual extern string strSelection();
-    }
-    
-    [System.Runtime.InteropServices.GuidAttribute("3C9C9407-2B41-490E-8427-F816BF3AA01A")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
-    [System.Runtime.InteropServices.DefaultMemberAttribute("Item")]
-    public interface _clsSELTAVOSelection {
     }
     
     /// <summary>
@@ -439,12 +408,6 @@ namespace VELVEVO {
         [System.Runtime.InteropServices.DispIdAttribute(1610809351)]
         [return: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)]
         public virtual extern string strSelection();
-    }
-    
-    [System.Runtime.InteropServices.GuidAttribute("C1C59A7E-8B38-42B2-B1BB-82A13674CFD1")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
-    [System.Runtime.InteropServices.DefaultMemberAttribute("Item")]
-    public interface _clsSELTAVOSelections {
     }
     
     /// <summary>
@@ -568,15 +531,5 @@ namespace VELVEVO {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610809406)]
         public virtual extern bool SaveToBackup([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref bool pblnNewObject);
-    }
-    
-    /// <summary>
-    /// This is the hidden dispatch interface for the selling allowance, with Item as its default
-    /// member. The GUID must match the type library.
-    /// </summary>
-    [System.Runtime.InteropServices.GuidAttribute("3544ABC6-850F-4045-B4E4-392FBC257F5F")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
-    [System.Runtime.InteropServices.DefaultMemberAttribute("Item")]
-    public interface _clsSELTAVOSellingAllowance {
     }
 }

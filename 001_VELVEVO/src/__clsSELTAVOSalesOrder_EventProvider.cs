@@ -328,7 +328,7 @@ namespace VELVEVO {
         /// Runs finalization immediately, then suppresses the GC's later run of it.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }

@@ -171,7 +171,7 @@ namespace VELVEVO
 		{
 			// Dispose runs Finalize directly. SuppressFinalize then keeps the collector from
 			// running the finalizer a second time.
-			Finalize();
+			typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
 			GC.SuppressFinalize(this);
 		}
 	}

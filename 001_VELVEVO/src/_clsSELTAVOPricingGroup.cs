@@ -99,5 +99,7 @@ namespace VELVEVO
         /// </summary>
         [System.Runtime.InteropServices.DispId(1610809375)]
         bool SaveToBackup([System.Runtime.InteropServices.In, System.Runtime.InteropServices.Out] ref bool pblnNewObject);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        string strCode { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] set; }
     }
 }

@@ -21,8 +21,8 @@ namespace VELVEVO
 
 		[DispId(1610809347)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
-		public virtual extern bool GetObjects([In][Out][MarshalAs(UnmanagedType.Interface)] ref clsSELTAVOSelections pcolSelections, [In]
-		[Out]
+		public virtual extern bool GetObjects([In][Out][Optional][DefaultParameterValue(null)][MarshalAs(UnmanagedType.Interface)] ref clsSELTAVOSelections pcolSelections, [In]
+		[Out][Optional][DefaultParameterValue(null)]
 		[MarshalAs(UnmanagedType.Interface)]
 		ref clsSELTAVOSequences pcolSequences, [In][Out][Optional][DefaultParameterValue(false)] ref bool pblnLoadReferenceKeys);
 

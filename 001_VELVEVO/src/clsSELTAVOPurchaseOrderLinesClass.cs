@@ -20,10 +20,14 @@ namespace VELVEVO
         /// the COM interface or the call reaches the wrong member.
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1745027084)]
-        public virtual extern bool blnUpdateUI { [System.Runtime.InteropServices.DispIdAttribute(1745027084)] get; [System.Runtime.InteropServices.DispIdAttribute(1745027084)] [param: System.Runtime.InteropServices.In()] [param: System.Runtime.InteropServices.Out()] set; }
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] public virtual extern bool get_blnUpdateUI();
+        [System.Runtime.InteropServices.DispIdAttribute(1745027084)]
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] public virtual extern void set_blnUpdateUI([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref bool p0);
 
         [System.Runtime.InteropServices.DispIdAttribute(1745027083)]
-        public virtual extern bool blnUpdateSummary { [System.Runtime.InteropServices.DispIdAttribute(1745027083)] get; [System.Runtime.InteropServices.DispIdAttribute(1745027083)] [param: System.Runtime.InteropServices.In()] [param: System.Runtime.InteropServices.Out()] set; }
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] public virtual extern bool get_blnUpdateSummary();
+        [System.Runtime.InteropServices.DispIdAttribute(1745027083)]
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] public virtual extern void set_blnUpdateSummary([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref bool p0);
 
         /// <summary>
         /// Both arguments are passed by reference, so the COM side may replace the caller's line

@@ -21,7 +21,8 @@ namespace VELVEVO
         /// values outside that range or precision cannot cross the boundary unchanged.
         /// </summary>
         [DispId(1745027089)]
-        public virtual extern decimal curChangeAmount { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Currency)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: MarshalAs(UnmanagedType.Currency)] set; }
+        [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Currency)] public virtual extern decimal get_curChangeAmount();
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern void set_curChangeAmount([In, Out, MarshalAs(UnmanagedType.Currency)] ref decimal p0);
         [DispId(1610809430)]
         public virtual extern bool LoadObject([In, Out] ref int plngObjId);
         [DispId(1610809431)]
@@ -112,10 +113,13 @@ namespace VELVEVO
         /// per interface, so this is not a clash.
         /// </summary>
         [DispId(1745027072)]
-        public virtual extern bool blnPrinted { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern bool get_blnPrinted();
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern void set_blnPrinted([In, Out] ref bool p0);
         [DispId(1610809528)]
         public virtual extern bool CancelLineChangeOrderStatus();
         [DispId(1610809529)]
         public virtual extern bool SetLignumOrderNum([In, Out] ref int plngOrderNum);
+        [System.Runtime.InteropServices.DispId(1745027301)]
+        public virtual extern VELVEVO.clsSELTAVOMessages mcdrMessages { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] set; }
     }
 }

@@ -19,9 +19,11 @@ namespace VELVEVO
         /// Marshaled as a default COM boolean (VARIANT_BOOL).
         /// </summary>
         [DispId(1745027190)]
-        public virtual extern bool blnPriceLineNow { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern bool get_blnPriceLineNow();
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern void set_blnPriceLineNow([In, Out] ref bool p0);
         [DispId(1745027173)]
-        public virtual extern int lngExpenseOID { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern int get_lngExpenseOID();
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern void set_lngExpenseOID([In, Out] ref int p0);
         [DispId(1610809467)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string DebugPrint();

@@ -17,7 +17,8 @@ namespace VELVEVO
     public class clsSELTAVOSalesOrderLinesClass : _clsSELTAVOSalesOrderLines, clsSELTAVOSalesOrderLines, __clsSELTAVOSalesOrderLines_Event, IEnumerable
     {
         [DispId(1745027072)]
-        public virtual extern bool blnUpdateSummary { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern bool get_blnUpdateSummary();
+        [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern void set_blnUpdateSummary([In, Out] ref bool p0);
         [DispId(1610809366)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string DebugPrint();

@@ -5,6 +5,7 @@ Public Class clsFTPUploadV4
     'Class to Return Data
     '======================
     Private mstrFTPMethod As String = "Contoso's FTP Control"          'Stores the FTP method name
+    Private ftps As New EnterpriseDT.Net.Ftp.FTPConnection
     Private mstrError As String = ""         'Stores error description
     Public Property strError() As String
         Get

@@ -412,7 +412,7 @@ Public Class clsSLPrice
                     curU4Price = dtrPrices.Item("U4Price")
                     ' Retail comes from the item's first unit MSRP, not from the query's U1Retail.
                     ' A negative value becomes 0, which is written as an empty field.
-                    curU1Retail = objItem.objUnit(0).curMSRP
+                    curU1Retail = objItem.get_objUnit(0).curMSRP
                     If curU1Retail < 0 Then curU1Retail = 0
 
                     blnPriceChange = False

@@ -15,7 +15,7 @@ Public Class clsSLSettings
     Dim mobjLicense As VELVEVO.clsSELTAVOLicense
     Dim mobjAuthServer As clsSLROAuthServer
     Dim mobjHostServer As clsSLROHostServer
-    Dim gstrHKEY = "HKEY_CURRENT_USER\SOFTWARE\SELTAVO\WELVAZO\"
+    Friend Shared gstrHKEY As String = "HKEY_CURRENT_USER\SOFTWARE\SELTAVO\WELVAZO\"
     Dim mstrLockManagerName As String = "[ServerName]"
     Dim mstrDBServerName As String = "[ServerName]\SQLExpress"
     Dim mstrLicenseKey As String = "99999-99999-99999"
@@ -363,6 +363,30 @@ Public Class clsSLSettings
             ' global flag, not the field.
             gblnCnnTrusted = mblnTrustedCNN
 
+            Return True
+        Catch ex As Exception
+            mstrError = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Checks the licence key with the VELVEVO licence server for this database. When the key is
+    ''' accepted, the program's expiration becomes the licence's.
+    ''' </summary>
+    Public Function LoadLicenseInfo() As Boolean
+        Try
+            Dim strLevel As String = mstrAppName
+            Dim strKey As String = mstrLicenseKey
+            Dim dteExpired As Date = gdateExpiration
+            objLicense.set_strLMServer(mstrLockManagerName)
+            objLicense.set_strDBServer(mstrDBServerName)
+            objLicense.set_strDBName(mstrDatabaseName)
+            If Not objLicense.CheckLicenseKey(strLevel, strKey, dteExpired) Then
+                mstrError = "The licence key " & mstrLicenseKey & " was not accepted."
+                Return False
+            End If
+            gdateExpiration = dteExpired
             Return True
         Catch ex As Exception
             mstrError = ex.Message

@@ -796,7 +796,7 @@ Public Class diaSLRemoteOrder
             ' list is rebuilt from whatever item comes back.
             If mobjItem.blnNewItem Then
                 'Check to see if the barcode is in the barcode table.
-                mobjItem = mobjItems.FindViaCALRODORLogic(txtItemNo.Text.Trim, "None")
+                mobjItem = mobjItems.FindViaDACLogic(txtItemNo.Text.Trim, "None")
                 If mobjItem.blnNewItem Then
                     'This is a new item not yet in the item table
                     lblItemDescription.Text = "New Item Not in Item File"

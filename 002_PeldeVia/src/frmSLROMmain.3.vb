@@ -702,6 +702,16 @@ Partial Public Class frmSLROMmain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Registers the licence key of the settings; False, with the reason in the log, when the
+    ''' licence server refuses it.
+    ''' </summary>
+    Private Function RegisterLicense() As Boolean
+        If objSettings.LoadLicenseInfo() Then Return True
+        rtbLog.Text &= "***License: " & objSettings.strError & vbNewLine
+        Return False
+    End Function
+
     Private Sub btnRegister_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRegister.Click
         Try
             If Not RegisterLicense() Then

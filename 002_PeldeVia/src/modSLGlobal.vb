@@ -845,4 +845,68 @@ Module modSLGlobal
     End Function
 
 
+#Region " Log levels "
+
+    ''' <summary>
+    ''' Levels that WriteToLogFile takes: critical and major problems, and the logs by subject.
+    ''' </summary>
+    Public Const cintCRITICAL As Integer = 1
+    Public Const cintMAJOR As Integer = 2
+
+    Public Enum LogFile
+        Debug = 10
+        invCountImport = 11
+    End Enum
+
+#End Region
+
+#Region " Registry "
+
+    ''' <summary>
+    ''' Reads a setting under the program's key (clsSLSettings.gstrHKEY). A value that is not there
+    ''' yet gives the default. Values written protected are unprotected on the way back.
+    ''' </summary>
+    Public Function LoadRegistryValue(ByVal pstrName As String, ByRef pstrValue As String, ByVal pobjDefault As Object, ByRef pstrError As String) As Boolean
+        Try
+            Dim objValue As Object = Microsoft.Win32.Registry.GetValue(clsSLSettings.gstrHKEY, pstrName, Nothing)
+            If objValue Is Nothing Then
+                pstrValue = CStr(pobjDefault)
+            Else
+                pstrValue = UnprotectValue(CStr(objValue))
+            End If
+            Return True
+        Catch ex As Exception
+            pstrError = "Registry " & pstrName & ": " & ex.Message
+            Return False
+        End Try
+    End Function
+
+    Public Function LoadRegistryValueWithEncryption(ByVal pstrName As String, ByRef pstrValue As String, ByVal pobjDefault As Object, ByRef pstrError As String) As Boolean
+        Return LoadRegistryValue(pstrName, pstrValue, pobjDefault, pstrError)
+    End Function
+
+    ''' <summary>
+    ''' Writes a setting under the program's key, protected for the current user.
+    ''' </summary>
+    Public Function SetRegistryValueWithEncryption(ByVal pstrName As String, ByVal pobjValue As Object, ByRef pstrError As String) As Boolean
+        Try
+            Dim bytProtected() As Byte = System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(CStr(pobjValue)), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)
+            Microsoft.Win32.Registry.SetValue(clsSLSettings.gstrHKEY, pstrName, cstrProtectedMark & Convert.ToBase64String(bytProtected))
+            Return True
+        Catch ex As Exception
+            pstrError = "Registry " & pstrName & ": " & ex.Message
+            Return False
+        End Try
+    End Function
+
+    Private Const cstrProtectedMark As String = "protected:"
+
+    Private Function UnprotectValue(ByVal pstrStored As String) As String
+        If Not pstrStored.StartsWith(cstrProtectedMark) Then Return pstrStored
+        Dim bytProtected() As Byte = Convert.FromBase64String(pstrStored.Substring(cstrProtectedMark.Length))
+        Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(bytProtected, Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+#End Region
+
 End Module

@@ -1,6 +1,6 @@
 Option Strict Off
 
-Public Class clsFTPUpload5
+Public Class clsSLROAuthServer
     '======================
     'Class to Return Data
     '======================
@@ -114,6 +114,162 @@ Public Class clsFTPUpload5
     Private mstrDACHost As String = "0.0.0.0"
     Private mstrDACUser As String = "dacexp"
     Private mstrDACPass As String = "YOUR_DAC_PASSWORD"
+
+    Private mstrHostType As String = "SL"
+    Public Property strAuthAccount() As String
+        Get
+            Return mstrAuthUser
+        End Get
+        Set(ByVal Value As String)
+            mstrAuthUser = Value
+        End Set
+    End Property
+    Public Property strAuthPass() As String
+        Get
+            Return mstrAuthPass
+        End Get
+        Set(ByVal Value As String)
+            mstrAuthPass = Value
+        End Set
+    End Property
+    ''' <summary>
+    ''' The account on the host (DAC) server; the same login as strDACUser.
+    ''' </summary>
+    Public Property strHostAccount() As String
+        Get
+            Return mstrDACUser
+        End Get
+        Set(ByVal Value As String)
+            mstrDACUser = Value
+        End Set
+    End Property
+    Public Property strHostPass() As String
+        Get
+            Return mstrDACPass
+        End Get
+        Set(ByVal Value As String)
+            mstrDACPass = Value
+        End Set
+    End Property
+    Public ReadOnly Property strDACHost() As String
+        Get
+            Return mstrDACHost
+        End Get
+    End Property
+    Public ReadOnly Property strDACHostFriendly() As String
+        Get
+            If mstrDACHost = "0.0.0.0" Then Return "not assigned"
+            Return mstrDACHost
+        End Get
+    End Property
+    Public ReadOnly Property strDACUser() As String
+        Get
+            Return mstrDACUser
+        End Get
+    End Property
+    Public ReadOnly Property strDACPass() As String
+        Get
+            Return mstrDACPass
+        End Get
+    End Property
+    ''' <summary>
+    ''' "SL" when the account's folders sit under the host's WelvaZo folder.
+    ''' </summary>
+    Public ReadOnly Property strHostType() As String
+        Get
+            Return mstrHostType
+        End Get
+    End Property
+
+    '======================
+    'Methods
+    '======================
+    Public Function LoadAuthenticationSettings() As Boolean
+        Try
+            Dim lstrValue As String = ""
+            If Not LoadRegistryValueWithEncryption("AuthSite", lstrValue, mstrAuthSite, mstrError) Then Return False
+            mstrAuthSite = lstrValue.Trim
+            If Not LoadRegistryValueWithEncryption("AuthAccount", lstrValue, mstrAuthUser, mstrError) Then Return False
+            mstrAuthUser = lstrValue.Trim
+            If Not LoadRegistryValueWithEncryption("AuthPass", lstrValue, mstrAuthPass, mstrError) Then Return False
+            mstrAuthPass = lstrValue.Trim
+            If Not LoadRegistryValueWithEncryption("DACHost", lstrValue, mstrDACHost, mstrError) Then Return False
+            mstrDACHost = lstrValue.Trim
+            If Not LoadRegistryValueWithEncryption("HostAccount", lstrValue, mstrDACUser, mstrError) Then Return False
+            mstrDACUser = lstrValue.Trim
+            If Not LoadRegistryValueWithEncryption("HostPass", lstrValue, mstrDACPass, mstrError) Then Return False
+            mstrDACPass = lstrValue.Trim
+            If Not LoadRegistryValueWithEncryption("HostType", lstrValue, mstrHostType, mstrError) Then Return False
+            mstrHostType = lstrValue.Trim
+            Return True
+        Catch exServer As Exception
+            mstrError = exServer.Message
+            Return False
+        End Try
+    End Function
+
+    Public Function SaveAuthenticationSettings() As Boolean
+        Try
+            If Not SetRegistryValueWithEncryption("AuthAccount", mstrAuthUser, mstrError) Then Return False
+            If Not SetRegistryValueWithEncryption("AuthPass", mstrAuthPass, mstrError) Then Return False
+            If Not SetRegistryValueWithEncryption("DACHost", mstrDACHost, mstrError) Then Return False
+            If Not SetRegistryValueWithEncryption("HostAccount", mstrDACUser, mstrError) Then Return False
+            If Not SetRegistryValueWithEncryption("HostPass", mstrDACPass, mstrError) Then Return False
+            Return True
+        Catch exServer As Exception
+            mstrError = exServer.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Reads the account's activation file (DEVICES.DAT) that the last authorization left in the
+    ''' program's folder.
+    ''' </summary>
+    Public Function LoadActivationSettings() As Boolean
+        Dim strLocalFile As String = objSettings.strPath & "\" & "DEVICES.DAT"
+        If Not System.IO.File.Exists(strLocalFile) Then
+            mstrError = "No activation file."
+            Return False
+        End If
+        Return LoadSettingsFromFile(strLocalFile)
+    End Function
+
+    ''' <summary>
+    ''' Signs in to the authorization site with the account and fetches its activation file.
+    ''' </summary>
+    Public Function IsAuthHost(Optional ByVal pstrAuthUser As String = Nothing, Optional ByVal pstrAuthPass As String = Nothing) As Boolean
+        Try
+            If pstrAuthUser IsNot Nothing Then mstrAuthUser = pstrAuthUser.Trim
+            If pstrAuthPass IsNot Nothing Then mstrAuthPass = pstrAuthPass.Trim
+            mstrMessage = ""
+            If Not ConnectToAuthSite() Then
+                mstrMessage &= "Could not sign in to the authorization site. " & mftp.LastErrorText & mstrError & vbNewLine
+                Return False
+            End If
+            Dim blnReturn As Boolean = CheckSettingsFile()
+            mftp.Disconnect()
+            Return blnReturn
+        Catch exServer As Exception
+            mstrError = exServer.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The account is active when its activation named a company and has not expired.
+    ''' </summary>
+    Public Function IsActiveAccount() As Boolean
+        If mintCompany = 0 Then
+            mstrError = "No company is assigned to the account."
+            Return False
+        End If
+        If mdteExpired < Today Then
+            mstrError = "The account expired on " & mstrExpirationDate & "."
+            Return False
+        End If
+        Return True
+    End Function
 
     Private Function ConnectToAuthSite() As Boolean
         Try
