@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Stand-in for the DAC host: a real FTP server (Debian's python3-pyftpdlib) on 127.0.0.1 serving
+# FTP_ROOT, laid out as /WelvaZo/<account>/{IN,OUT,DEVICES,DACOFF}, for one account.
+# Usage: ftphost.sh ROOT ACCOUNT PASSWORD [PORT]   (starts in the background; waits until it answers)
+set -euo pipefail
+root=$1 account=$2 password=$3 port=${4:-21}
+mkdir -p "$root/WelvaZo/$account"/{IN,OUT,DEVICES,DACOFF}
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
+  nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p "$port" -d "$root" -u "$account" -P "$password" -w \
+    >"$root/../ftphost.log" 2>&1 &
+  for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.1; done
+fi
