@@ -10,7 +10,6 @@ Namespace Chilkat
     Public Class Ftp2
         Private mclient As FtpClient
         Private mlistItems As New List(Of FtpListItem)
-        Private mstrListedDir As String = Nothing
 
         Public Property Hostname As String = ""
         Public Property Username As String = ""
@@ -25,16 +24,7 @@ Namespace Chilkat
         Public Property Ssl As Boolean
         Public Property LastErrorText As String = ""
 
-        Private mstrListPattern As String = "*"
-        Public Property ListPattern As String
-            Get
-                Return mstrListPattern
-            End Get
-            Set(ByVal value As String)
-                mstrListPattern = value
-                mstrListedDir = Nothing
-            End Set
-        End Property
+        Public Property ListPattern As String = "*"
 
         Public Function UnlockComponent(ByVal unlockCode As String) As Boolean
             Return True
@@ -58,7 +48,6 @@ Namespace Chilkat
         End Function
 
         Public Function Disconnect() As Boolean
-            mstrListedDir = Nothing
             If mclient Is Nothing Then Return True
             Try
                 mclient.Disconnect()
@@ -72,7 +61,6 @@ Namespace Chilkat
         Public Function ChangeRemoteDir(ByVal dir As String) As Boolean
             Return Run(Function()
                            Client.SetWorkingDirectory(dir)
-                           mstrListedDir = Nothing
                            Return True
                        End Function)
         End Function
@@ -114,7 +102,6 @@ Namespace Chilkat
         Public Function DeleteRemoteFile(ByVal remoteFile As String) As Boolean
             Return Run(Function()
                            Client.DeleteFile(remoteFile)
-                           mstrListedDir = Nothing
                            Return True
                        End Function)
         End Function
@@ -128,7 +115,6 @@ Namespace Chilkat
                         Client.DeleteFile(item.FullName)
                         count += 1
                     Next
-                    mstrListedDir = Nothing
                     Return True
                 End Function)
             Return count
@@ -140,7 +126,6 @@ Namespace Chilkat
 
         Public Function PutFile(ByVal localFile As String, ByVal remoteFile As String) As Boolean
             Return Run(Function()
-                           mstrListedDir = Nothing
                            Return Client.UploadFile(localFile, remoteFile, FtpRemoteExists.Overwrite) = FtpStatus.Success
                        End Function)
         End Function
@@ -167,17 +152,19 @@ Namespace Chilkat
                     For Each localFile As String In Directory.GetFiles(If(dir = "", ".", dir), Path.GetFileName(localPattern))
                         If Client.UploadFile(localFile, Path.GetFileName(localFile), FtpRemoteExists.Overwrite) = FtpStatus.Success Then count += 1
                     Next
-                    mstrListedDir = Nothing
                     Return True
                 End Function)
             Return count
         End Function
 
-        ''' <summary>Files and folders of the current remote folder that match ListPattern; -1 on failure.</summary>
+        ''' <summary>
+        ''' Lists the files and folders of the current remote folder that match ListPattern; -1 on
+        ''' failure. GetFilename and the other Get functions read that listing by index.
+        ''' </summary>
         Public ReadOnly Property NumFilesAndDirs As Integer
             Get
                 If Not Run(Function()
-                               Listing()
+                               mlistItems = Matching(ListPattern)
                                Return True
                            End Function) Then Return -1
                 Return mlistItems.Count
@@ -185,19 +172,19 @@ Namespace Chilkat
         End Property
 
         Public Function GetFilename(ByVal index As Integer) As String
-            Return Listing()(index).Name
+            Return mlistItems(index).Name
         End Function
 
         Public Function GetIsDirectory(ByVal index As Integer) As Boolean
-            Return Listing()(index).Type = FtpObjectType.Directory
+            Return mlistItems(index).Type = FtpObjectType.Directory
         End Function
 
         Public Function GetLastModifiedTime(ByVal index As Integer) As Date
-            Return Listing()(index).Modified
+            Return mlistItems(index).Modified
         End Function
 
         Public Function GetCreateTime(ByVal index As Integer) As Date
-            Dim item As FtpListItem = Listing()(index)
+            Dim item As FtpListItem = mlistItems(index)
             Return If(item.Created = Date.MinValue, item.Modified, item.Created)
         End Function
 
@@ -207,15 +194,6 @@ Namespace Chilkat
                 Return mclient
             End Get
         End Property
-
-        Private Function Listing() As List(Of FtpListItem)
-            Dim dir As String = Client.GetWorkingDirectory()
-            If mstrListedDir <> dir Then
-                mlistItems = Matching(mstrListPattern)
-                mstrListedDir = dir
-            End If
-            Return mlistItems
-        End Function
 
         Private Function Matching(ByVal pattern As String) As List(Of FtpListItem)
             Dim mask As New Regex("^" & Regex.Escape(pattern).Replace("\*", ".*").Replace("\?", ".") & "$", RegexOptions.IgnoreCase)
