@@ -53,15 +53,17 @@ Public Class diaSLDatabase
     Private Sub lbxTables_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lbxTables.SelectedIndexChanged
         If lbxTables.SelectedIndex < 0 Then Exit Sub
         mobjDatabase.intSelectedTable = lbxTables.SelectedIndex
-        dgvInfo.DataSource = mobjDatabase.objTable
-        ShowResult(mobjDatabase.objTable.Rows.Count > 0, lbxTables.Text & ": " & mobjDatabase.objTable.Rows.Count & " rows")
+        Dim dtTable As DataTable = mobjDatabase.objTable
+        dgvInfo.DataSource = dtTable
+        ShowResult(dtTable.Rows.Count > 0, lbxTables.Text & ": " & dtTable.Rows.Count & " rows")
     End Sub
 
     Private Sub lbxSPs_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lbxSPs.SelectedIndexChanged
         If lbxSPs.SelectedIndex < 0 Then Exit Sub
         mobjDatabase.intSelectedSP = lbxSPs.SelectedIndex
-        dgvInfo.DataSource = mobjDatabase.objSP
-        ShowResult(mobjDatabase.objSP.Rows.Count > 0, lbxSPs.Text & ": exists")
+        Dim dtSP As DataTable = mobjDatabase.objSP
+        dgvInfo.DataSource = dtSP
+        ShowResult(dtSP.Rows.Count > 0, lbxSPs.Text & ": exists")
     End Sub
 
     Private Sub btnCreateTable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCreateTable.Click
