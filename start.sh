@@ -2,8 +2,8 @@
 # Builds the program and starts it under Mono, in a virtual display when there is none.
 set -euo pipefail
 cd "$(dirname "$0")"
-# The DAC host stand-in (Debian's python3-pyftpdlib) on 127.0.0.1:21 for the account ACCOUNT1.
-bash stubs/FtpHost/ftphost.sh "${PELDEVIA_FTP_ROOT:-/var/tmp/peldevia/ftp}" "${PELDEVIA_FTP_ACCOUNT:-ACCOUNT1}" "${PELDEVIA_FTP_PASS:-hostpass}"
+# The stand-ins (FTP host, SQL Server) and the program's settings that point at them.
+source stubs/standins.sh
 dotnet build 002_PeldeVia/src/PeldeVia.vbproj -c Release -nologo -v quiet
 export MONO_IOMAP=all
 exe=002_PeldeVia/src/bin/Release/net48/PeldeVia.exe

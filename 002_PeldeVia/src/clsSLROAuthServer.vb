@@ -7,7 +7,7 @@ Public Class clsSLROAuthServer
     Private mstrFTPMethod As String = "Contoso's FTP2 Control"          'Stores the FTP method name
     Private mstrFTPLicense As String = "YOUR_FTP_UNLOCK_CODE"
     Private mftp As New Chilkat.Ftp2  'The component instance we'll be using.
-    Private mstrPath As String = "C:\SL"
+    Private mstrPath As String = objSettings.strPath
     Private mstrOutput As String = ""
     Private mstrError As String = ""         'Stores error description
     Public ReadOnly Property strPath() As String

@@ -15,7 +15,7 @@ Public Class clsSLROHostServer
 
     Dim mftp As New Chilkat.Ftp2
 
-    Private mstrPath As String = "C:\SL"
+    Private mstrPath As String = objSettings.strPath
     Private mstrOutput As String = ""
     Private mstrError As String = ""
     Private mstrMessage As String = ""
@@ -29,7 +29,7 @@ Public Class clsSLROHostServer
     Private mstrPort As String = "0"
     Private mblnEnableSSL As Boolean = False
     Private mstrCnnTimeout As String = "10000"
-    Private mstrLocalPath As String = "C:\SL"
+    Private mstrLocalPath As String = objSettings.strLocalPath
     Private mstrMode As String = "S"
     Private mstrNumber As String = "999"
     Private mstrDevice As String = "A"

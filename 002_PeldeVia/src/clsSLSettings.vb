@@ -412,6 +412,20 @@ Public Class clsSLSettings
         End Try
     End Function
 
+    ''' <summary>
+    ''' The local folders stand beside the import folder (LocalImportPath, by default
+    ''' mstrDACPath\FilesToImport), so a LocalImportPath setting moves them all.
+    ''' </summary>
+    Public Sub New()
+        Dim lstrValue As String = ""
+        If LoadRegistryValue("LocalImportPath", lstrValue, "", mstrError) AndAlso lstrValue <> "" Then
+            mstrDACPath = IO.Path.GetDirectoryName(lstrValue) : mstrLocalPath = mstrDACPath : mstrLocalImportPath = lstrValue
+            mstrDECreatePath = mstrDACPath & "\Create" : mstrDEPublishPath = mstrDACPath & "\Publish"
+            mstrLocalExportPath = mstrDACPath & "\OrdersToExport" : mstrLocalSavePath = mstrDACPath & "\SavedOrders"
+            mstrPathFileLoadText = mstrDACPath & "\DEItems.txt" : mstrPathFileLoadCSV = mstrDACPath & "\DEItems.csv"
+        End If
+    End Sub
+
     Public Function LoadSettings() As Boolean
         Dim lstrValue As String = ""
         Try

@@ -1,0 +1,96 @@
+Imports System.Data
+Imports System.Data.SqlClient
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The program's database classes against the SQL Server stand-in that .ci/run starts, reached
+''' through the program's own settings (DBServerName, DatabaseName, TrustedCnn), loaded as the
+''' main window loads them. The test company (data/company.sql) is loaded once per database.
+''' </summary>
+Public Class DatabaseTests
+
+    Shared Sub New()
+        PeldeVia.objSettings.LoadGlobalRegistrySettings()
+        If CInt(Scalar("select count(*) from seltavo.Customer where Num = 1001")) = 0 Then
+            Scalar(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "company.sql")))
+        End If
+    End Sub
+
+    ''' <summary>Every test class that reads the company calls this first (it runs the loader above).</summary>
+    Friend Shared Sub UseCompany()
+    End Sub
+
+    Friend Shared Function Scalar(ByVal pstrSQL As String) As Object
+        Using objCnn As New SqlConnection(PeldeVia.gstrCnn)
+            objCnn.Open()
+            Return New SqlCommand(pstrSQL, objCnn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Makes the RemoteOrder tables and procedures anew through clsSLRODatabase.</summary>
+    Friend Shared Sub CreateRemoteOrderSchema()
+        Dim objDB As New PeldeVia.clsSLRODatabase
+        Try
+            Scalar("EXEC seltavo.sp_slViewCategories")
+            For intSP As Integer = 0 To 5
+                objDB.intSelectedSP = intSP
+                Assert.True(objDB.DeleteSP(), objDB.strError)
+            Next
+            For intTable As Integer = 0 To 1
+                objDB.intSelectedTable = intTable
+                Assert.True(objDB.DeleteTable(), objDB.strError)
+            Next
+        Catch ex As SqlException When ex.Number = 2812
+        End Try
+        For intTable As Integer = 0 To 1
+            objDB.intSelectedTable = intTable
+            Assert.True(objDB.CreateTable(), objDB.strError)
+        Next
+        For intSP As Integer = 0 To 5
+            objDB.intSelectedSP = intSP
+            Assert.True(objDB.CreateSP(), objDB.strError)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RemoteOrderIsCreatedThroughTheProgramsProcedures()
+        CreateRemoteOrderSchema()
+        Dim objRO As New PeldeVia.clsSLRemoteOrder
+        objRO.strRCVSRNum = "000007" : objRO.strRCVZeros = "00" : objRO.strRCVCustNum = "1234567"
+        objRO.strRCVShipTo = "01" : objRO.strRCVMessage = "Leave at back" : objRO.strRCVCreated = "261215"
+        objRO.strRCVRoute = "R1" : objRO.strRCVPO = "PO-1" : objRO.strRCVSource = "D"
+        Dim intID As Integer = objRO.CreateRemoteOrder()
+        Assert.True(intID > 0, objRO.strError)
+        Dim objLoaded As New PeldeVia.clsSLRemoteOrder
+        Assert.True(objLoaded.LoadByOrderID(CStr(intID)), objLoaded.strError)
+        ' The procedure's varchar(6) parameter cuts the customer number.
+        Assert.Equal("123456", objLoaded.strRCVCustNum)
+        Assert.Equal("Leave at back", objLoaded.strRCVMessage)
+        ' The next order gets the next identity.
+        Assert.Equal(intID + 1, objRO.CreateRemoteOrder())
+    End Sub
+
+    <Fact>
+    Public Sub ItemsQueryWithIsNullAndTopReadsTheUnitScanCodes()
+        UseCompany()
+        Dim objItems As New PeldeVia.clsSLItems
+        Assert.True(objItems.LoadDBItemsV2(), objItems.strError)
+        Dim drCola As DataRow = objItems.dtDBItems.Select("num = 100")(0)
+        Assert.Equal("012345678905", CStr(drCola("UPC1")))
+        Assert.Equal("112345678902", CStr(drCola("UPC2")))
+        Assert.True(IsDBNull(drCola("UPC3")))
+        Assert.Equal(" ", CStr(drCola("RtlPak")))
+        ' Items whose number is longer than six characters are not for the devices.
+        Assert.Empty(objItems.dtDBItems.Select("num = 1234567"))
+    End Sub
+
+    <Fact>
+    Public Sub MissingTableOrProcedureIsReportedWithSqlServersNumber()
+        Dim ex As SqlException = Assert.Throws(Of SqlException)(Function() Scalar("select count(*) from seltavo.NoSuchTable"))
+        Assert.Equal(208, ex.Number)
+        ex = Assert.Throws(Of SqlException)(Function() Scalar("exec seltavo.sp_NoSuchProcedure"))
+        Assert.Equal(2812, ex.Number)
+    End Sub
+
+End Class
