@@ -1,5 +1,6 @@
 #!/usr/bin/env bash
-# Starts the stand-ins of the hosts the program needs (FTP host, SQL Server) and, where the program's
+# Starts the stand-ins of the hosts the program needs (FTP host, SQL Server, the VELVEVO COM server)
+# and, where the program's
 # settings (Mono's registry, HKCU\SOFTWARE\SELTAVO\WELVAZO) do not name them yet, points the settings
 # at them and at local folders under PELDEVIA_HOME, as a user would in the Settings dialogs.
 set -euo pipefail
@@ -10,7 +11,15 @@ export PELDEVIA_FTP_PASS=${PELDEVIA_FTP_PASS:-hostpass} PELDEVIA_SQL_PORT=${PELD
 export PELDEVIA_SL=${PELDEVIA_SL:-$home/sl}
 bash "$here/FtpHost/ftphost.sh" "$PELDEVIA_FTP_ROOT" "$PELDEVIA_FTP_ACCOUNT" "$PELDEVIA_FTP_PASS"
 bash "$here/SqlServer/sqlserver.sh" "$home/sql" "$PELDEVIA_SQL_PORT" Seltavo "$here/../002_PeldeVia/sql/seltavo.sql"
-mkdir -p "$PELDEVIA_SL"
+mkdir -p "$PELDEVIA_SL"/{FilesToImport,OrdersToExport,SavedOrders} "$home/lib"
+# The VELVEVO COM server: libole32.so hands Mono's CoCreateInstance to the managed stand-in server;
+# the CustomMarshalers stand-in goes ahead of Mono's own.
+gcc -shared -fPIC -o "$home/lib/libole32.so" "$here/VELVEVO/ole32.c"
+dotnet build "$here/VELVEVO/VELVEVO.Server.csproj" -c Release -nologo -v quiet >/dev/null
+dotnet build "$here/CustomMarshalers/CustomMarshalers.csproj" -c Release -nologo -v quiet >/dev/null
+export LD_LIBRARY_PATH="$home/lib${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
+export MONO_PATH="$here/CustomMarshalers/bin/Release/net48${MONO_PATH:+:$MONO_PATH}"
+export VELVEVO_SERVER="$here/VELVEVO/bin/Release/net48/VELVEVO.Server.dll"
 python3 - "$HOME/.mono/registry/CurrentUser/software/seltavo/welvazo/values.xml" <<PY
 import os, sys, xml.etree.ElementTree as ET
 path = sys.argv[1]

@@ -16,35 +16,35 @@ namespace VELVEVO
         /// Numbering begins at 0x60030012 because the interface declares earlier members. Keep
         /// these values as they are.
         /// </summary>
-        [DispId(0x60030012)]
+        [DispId(0x60030012), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool LoadObject(ref int plngObjId);
-        [DispId(0x60030013)]
+        [DispId(0x60030013), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool GetObject([MarshalAs(UnmanagedType.BStr)] ref string pstrName);
-        [DispId(0x60030014)]
+        [DispId(0x60030014), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool SaveObject();
-        [DispId(0x60030015)]
+        [DispId(0x60030015), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool RemoveObject();
-        [DispId(0x60030016)]
+        [DispId(0x60030016), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool RestoreObject();
-        [DispId(0x60030017)]
+        [DispId(0x60030017), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool Deleted(ref bool pblnDelete);
-        [DispId(0x60030018)]
+        [DispId(0x60030018), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool LockObject();
-        [DispId(0x60030019)]
+        [DispId(0x60030019), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool UnlockObject();
-        [DispId(0x6003001a)]
+        [DispId(0x6003001a), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool ObjectIsValid();
-        [DispId(0x6003001b)]
+        [DispId(0x6003001b), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern string DebugPrint();
-        [DispId(0x6003001c)]
+        [DispId(0x6003001c), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool isChanged();
-        [DispId(0x6003001d)]
+        [DispId(0x6003001d), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool isDeleted();
-        [DispId(0x6003001e)]
+        [DispId(0x6003001e), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool isReadOnly();
-        [DispId(0x6003001f)]
+        [DispId(0x6003001f), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void ReferenceObject();
-        [DispId(0x60030020)]
+        [DispId(0x60030020), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool FillACompany([MarshalAs(UnmanagedType.Interface)] ref Recordset rstResult);
         [System.Runtime.InteropServices.DispId(1745027301)]
         public virtual extern VELVEVO.clsSELTAVOMessages mcdrMessages { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.DispId(1745027301)] [param: System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] set; }

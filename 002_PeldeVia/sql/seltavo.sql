@@ -372,3 +372,11 @@ CREATE TABLE [seltavo].[TaxRate] (
     [TaxStampOID] [int] NULL
 ) ON [PRIMARY]
 GO
+CREATE TABLE [seltavo].[Company] (
+    [ObjID] [int] NOT NULL,
+    [Name] [varchar](50) NULL
+) ON [PRIMARY]
+GO
+-- The company the program is built for (enumSELTAVOCompany.WelvaZo).
+INSERT INTO [seltavo].[Company] ([ObjID], [Name]) VALUES (1, 'WelvaZo')
+GO

@@ -115,6 +115,11 @@ def next_word(tokens, i):
     return len(tokens)
 
 
+def at(tokens, i):
+    """The text of token i, or '' past the end."""
+    return tokens[i][1] if i < len(tokens) else ''
+
+
 def balanced(tokens, i):
     """Index of the parenthesis that closes the one at i."""
     depth = 0
@@ -180,15 +185,15 @@ def rewrite(tokens, variables):
                 continue
             out.append((kind, text))
         elif kind in ('word', 'name') and previous.upper() in (',', 'SELECT', 'DISTINCT') and \
-                tokens[next_word(tokens, i + 1)][1] == '=' and \
-                tokens[next_word(tokens, next_word(tokens, i + 1) + 1)][1] == '(':
+                at(tokens, next_word(tokens, i + 1)) == '=' and \
+                at(tokens, next_word(tokens, next_word(tokens, i + 1) + 1)) == '(':
             j = next_word(tokens, next_word(tokens, i + 1) + 1)
             end = balanced(tokens, j)
             out.extend(rewrite(tokens[j:end + 1], variables))
             out.append(('word', ' AS ' + text))
             i = end + 1
             continue
-        elif text == '+' and (previous.startswith("'") or tokens[next_word(tokens, i + 1)][0] == 'str'):
+        elif text == '+' and (previous.startswith("'") or at(tokens, next_word(tokens, i + 1)).startswith("'")):
             out.append(('op', '||'))
         else:
             out.append((kind, text))
@@ -738,8 +743,10 @@ def serve(sock):
 def respond(session, work, token):
     try:
         return finish(work(), done_token(0, 0, 0, token))
-    except SqlError as e:
-        return finish(session.out if hasattr(session, 'out') else [], message_token(e.number, str(e)) + done_token(0x02, 0, 0, token))
+    except Exception as e:
+        number = e.number if isinstance(e, SqlError) else 50000
+        print('error %d: %s' % (number, e), file=sys.stderr, flush=True)
+        return finish(session.out if hasattr(session, 'out') else [], message_token(number, str(e)) + done_token(0x02, 0, 0, token))
 
 
 def main():

@@ -35,3 +35,5 @@ INSERT INTO seltavo.ScanCode (ObjID, ItemOID, Unit, ScanCode) VALUES (1001, 201,
 INSERT INTO seltavo.ScanCode (ObjID, ItemOID, Unit, ScanCode) VALUES (1002, 201, 2, '112345678902')
 INSERT INTO seltavo.ScanCode (ObjID, ItemOID, Unit, ScanCode) VALUES (1003, 202, 2, '222222222222')
 INSERT INTO seltavo.ItemInventoryOnHand (ObjID, ItemOID, TaxStampOID, QuantityRemaining) VALUES (1, 201, 1, 48)
+INSERT INTO seltavo.Object (ClsID, ObjID, ObjDeleted) VALUES (17, 1701, 0)
+INSERT INTO seltavo.SellingContract (ObjID, PricingGroupOID, WhatCID, WhatOID, ContractType, Amount, AmountType) VALUES (1701, 1901, 2, 201, 1, 0.25, 0)
