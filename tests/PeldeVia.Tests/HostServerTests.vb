@@ -26,6 +26,32 @@ Public Class HostServerTests
         Assert.Contains(strName, objHost.dtOrders.Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r("Order"))))
     End Sub
 
+    Private Shared Function HostFolder(ByVal pstrFolder As String) As String
+        Return Path.Combine(mstrRoot, "WelvaZo", mstrAccount, pstrFolder)
+    End Function
+
+    <Fact>
+    Public Sub HostOrdersAreDownloadedToTheLocalInFolderAndDeleted()
+        Dim strName As String = "D" & Guid.NewGuid.ToString("N").Substring(0, 7) & ".002"
+        File.WriteAllText(Path.Combine(HostFolder("IN"), strName), "H000001")
+        Dim objHost As PeldeVia.clsSLROHostServer = NewHost(mstrPass)
+        Assert.True(objHost.DownloadAllOrders(), objHost.strError & objHost.strMessageDetail)
+        Assert.True(File.Exists(PeldeVia.objSettings.strLocalPath & "/IN/" & strName))
+        Assert.True(objHost.DeleteAllOrders(), objHost.strError & objHost.strMessageDetail)
+        Assert.False(File.Exists(Path.Combine(HostFolder("IN"), strName)))
+    End Sub
+
+    <Fact>
+    Public Sub FilesArePublishedIntoOutAndUploadedIntoDevices()
+        Dim strLocal As String = Path.GetTempFileName()
+        File.WriteAllText(strLocal, "CU001001")
+        Dim objHost As PeldeVia.clsSLROHostServer = NewHost(mstrPass)
+        Assert.True(objHost.PublishFileInOUT(strLocal, "TESTCUST.DAT"), objHost.strError & objHost.strMessageDetail)
+        Assert.Equal("CU001001", File.ReadAllText(Path.Combine(HostFolder("OUT"), "TESTCUST.DAT")))
+        Assert.True(objHost.UploadFile("DEVICES", strLocal, "TESTUSER.DAT"), objHost.strError & objHost.strMessageDetail)
+        Assert.Equal("CU001001", File.ReadAllText(Path.Combine(HostFolder("DEVICES"), "TESTUSER.DAT")))
+    End Sub
+
     <Fact>
     Public Sub RefusedLoginIsReported()
         Dim objHost As PeldeVia.clsSLROHostServer = NewHost("wrong")
