@@ -11,7 +11,11 @@ export PELDEVIA_FTP_PASS=${PELDEVIA_FTP_PASS:-hostpass} PELDEVIA_SQL_PORT=${PELD
 export PELDEVIA_SL=${PELDEVIA_SL:-$home/sl}
 bash "$here/FtpHost/ftphost.sh" "$PELDEVIA_FTP_ROOT" "$PELDEVIA_FTP_ACCOUNT" "$PELDEVIA_FTP_PASS"
 bash "$here/SqlServer/sqlserver.sh" "$home/sql" "$PELDEVIA_SQL_PORT" Seltavo "$here/../002_PeldeVia/sql/seltavo.sql"
-mkdir -p "$PELDEVIA_SL"/{FilesToImport,OrdersToExport,SavedOrders} "$home/lib"
+mkdir -p "$PELDEVIA_SL"/{FilesToImport,OrdersToExport,SavedOrders,IN,OUT,Copy,Devices} "$home/lib"
+# The program names some folders in two spellings (Copy and COPY, Devices and DEVICES), one folder on
+# Windows; here the second spelling is a link to the first.
+[ -e "$PELDEVIA_SL/COPY" ] || ln -s Copy "$PELDEVIA_SL/COPY"
+[ -e "$PELDEVIA_SL/DEVICES" ] || ln -s Devices "$PELDEVIA_SL/DEVICES"
 # The VELVEVO COM server: libole32.so hands Mono's CoCreateInstance to the managed stand-in server;
 # the CustomMarshalers stand-in goes ahead of Mono's own.
 gcc -shared -fPIC -o "$home/lib/libole32.so" "$here/VELVEVO/ole32.c"

@@ -23,7 +23,7 @@ namespace VELVEVO
         [DispId(1745027089)]
         [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Currency)] public virtual extern decimal get_curChangeAmount();
         [MethodImpl(MethodImplOptions.InternalCall)] public virtual extern void set_curChangeAmount([In, Out, MarshalAs(UnmanagedType.Currency)] ref decimal p0);
-        [DispId(1610809430)]
+        [DispId(1610809430), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool LoadObject([In, Out] ref int plngObjId);
         [DispId(1610809431), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool GetObject([In, Out] ref int plngOrderNumber);

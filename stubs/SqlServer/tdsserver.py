@@ -27,6 +27,12 @@ def parse_datetime(text):
     return datetime.datetime.fromisoformat(text.strip().replace('T', ' '))
 
 
+def compare_text(left, right):
+    """SQL Server's text comparison: case-blind, trailing spaces not counted."""
+    left, right = left.rstrip(' ').lower(), right.rstrip(' ').lower()
+    return (left > right) - (left < right)
+
+
 def database(name):
     """One shared SQLite connection per database name; `seltavo` is the attached file."""
     key = (name or 'master').lower()
@@ -34,10 +40,11 @@ def database(name):
         if key not in DATABASES:
             conn = sqlite3.connect(':memory:', isolation_level=None, check_same_thread=False,
                                    detect_types=sqlite3.PARSE_DECLTYPES)
+            conn.create_collation('tsql', compare_text)
             if key != 'master':
                 conn.execute('ATTACH DATABASE ? AS seltavo', (os.path.join(DATADIR, key + '.db'),))
                 conn.execute('CREATE TABLE IF NOT EXISTS seltavo._procedures '
-                             '(name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)')
+                             '(name TEXT PRIMARY KEY COLLATE TSQL, params TEXT, body TEXT)')
             conn.create_function('getdate', 0, lambda: datetime.datetime.now().isoformat(' ', 'milliseconds'))
             conn.create_function('len', 1, lambda v: None if v is None else len(str(v).rstrip(' ')))
             for part in ('year', 'month', 'day'):
@@ -204,12 +211,12 @@ def rewrite(tokens, variables):
 
 
 def create_table(tokens):
-    """CREATE TABLE in SQLite's spelling: IDENTITY keys, no filegroup, case-blind text columns."""
+    """CREATE TABLE in SQLite's spelling: IDENTITY keys, no filegroup, text columns compared as SQL Server does."""
     sql = ''.join(t for k, t in tokens)
     sql = re.sub(r'\[(\w+)\]', lambda m: m.group(1) if m.group(1).lower() in TYPES else m.group(0), sql)
     sql = re.sub(r'\bint\s+IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)', 'INTEGER PRIMARY KEY AUTOINCREMENT', sql, flags=re.I)
     sql = re.sub(r'\b(decimal|numeric|money)\b', 'decimal_float', sql, flags=re.I)
-    sql = re.sub(r'\b(n?varchar|n?char|n?text)\b(\s*\(\s*(\d+|max)\s*\))?', r'\g<0> COLLATE NOCASE', sql, flags=re.I)
+    sql = re.sub(r'\b(n?varchar|n?char|n?text)\b(\s*\(\s*(\d+|max)\s*\))?', r'\g<0> COLLATE TSQL', sql, flags=re.I)
     sql = re.sub(r'\)\s*ON\s*\[PRIMARY\]', ')', sql, flags=re.I)
     return re.sub(r',\s*\)\s*$', ')', sql.strip())
 
@@ -316,6 +323,13 @@ class Session:
         self.nocount = False
         self.identity = None
         self.transaction = 0
+        self.owns_transaction = False
+
+    def end_transaction(self, how):
+        """Commits or rolls back the transaction this session began (all sessions share one SQLite connection)."""
+        if self.owns_transaction and self.conn.in_transaction:
+            self.conn.execute(how)
+        self.owns_transaction = False
 
     @property
     def conn(self):
@@ -696,8 +710,7 @@ def serve(sock):
             kind, status, payload = read_message(sock)
             with LOCK:
                 if status & 0x08:
-                    if session.conn.in_transaction:
-                        session.conn.execute('ROLLBACK')
+                    session.end_transaction('ROLLBACK')
                     session.nocount = False
                 if kind == 0x12:
                     options = [(0, bytes([10, 50, 6, 64, 0, 0])), (1, b'\x02'), (2, b'\x00'), (3, b''), (4, b'\x00')]
@@ -725,10 +738,10 @@ def serve(sock):
                         session.transaction += 1
                         if not session.conn.in_transaction:
                             session.conn.execute('BEGIN')
+                            session.owns_transaction = True
                         reply = envchange(8, bytes([8]) + struct.pack('<Q', 0x1000 + session.transaction), b'\x00')
                     else:
-                        if session.conn.in_transaction:
-                            session.conn.execute('COMMIT' if request == 7 else 'ROLLBACK')
+                        session.end_transaction('COMMIT' if request == 7 else 'ROLLBACK')
                         reply = envchange(9 if request == 7 else 10, b'\x00', descriptor)
                     reply += done_token()
                 else:
@@ -737,6 +750,8 @@ def serve(sock):
     except (EOFError, ConnectionError):
         pass
     finally:
+        with LOCK:
+            session.end_transaction('ROLLBACK')
         sock.close()
 
 

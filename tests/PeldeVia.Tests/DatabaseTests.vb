@@ -21,12 +21,33 @@ Public Class DatabaseTests
     Friend Shared Sub UseCompany()
     End Sub
 
-    Friend Shared Function Scalar(ByVal pstrSQL As String) As Object
+    ''' <summary>The first value the query returns; its values go in as @p0, @p1...</summary>
+    Friend Shared Function Scalar(ByVal pstrSQL As String, ParamArray pobjValues() As Object) As Object
+        Return Query(pstrSQL, pobjValues).Rows.Cast(Of DataRow).Select(Function(r) r(0)).FirstOrDefault
+    End Function
+
+    Friend Shared Function Query(ByVal pstrSQL As String, ParamArray pobjValues() As Object) As DataTable
         Using objCnn As New SqlConnection(PeldeVia.gstrCnn)
             objCnn.Open()
-            Return New SqlCommand(pstrSQL, objCnn).ExecuteScalar()
+            Dim objCmd As New SqlCommand(pstrSQL, objCnn)
+            For intValue As Integer = 0 To pobjValues.Length - 1
+                objCmd.Parameters.AddWithValue("@p" & intValue, pobjValues(intValue))
+            Next
+            Dim dt As New DataTable
+            dt.Load(objCmd.ExecuteReader())
+            Return dt
         End Using
     End Function
+
+    ''' <summary>The RemoteOrder tables and procedures, made through clsSLRODatabase where missing.</summary>
+    Friend Shared Sub UseRemoteOrderTables()
+        UseCompany()
+        Try
+            Scalar("select count(*) from seltavo.RemoteOrder")
+        Catch ex As SqlException When ex.Number = 208
+            CreateRemoteOrderSchema()
+        End Try
+    End Sub
 
     ''' <summary>Makes the RemoteOrder tables and procedures anew through clsSLRODatabase.</summary>
     Friend Shared Sub CreateRemoteOrderSchema()

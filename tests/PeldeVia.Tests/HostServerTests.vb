@@ -53,6 +53,15 @@ Public Class HostServerTests
     End Sub
 
     <Fact>
+    Public Sub MisplacedOrdersInTheAccountFolderAreDownloaded()
+        Dim strName As String = "M" & Guid.NewGuid.ToString("N").Substring(0, 7) & ".103"
+        File.WriteAllText(Path.Combine(mstrRoot, "WelvaZo", mstrAccount, strName), "H000001")
+        Dim objHost As PeldeVia.clsSLROHostServer = NewHost(mstrPass)
+        Assert.True(objHost.DownloadMisplacedOrders(), objHost.strError & objHost.strMessageDetail)
+        Assert.True(File.Exists(PeldeVia.objSettings.strLocalPath & "/IN/" & strName))
+    End Sub
+
+    <Fact>
     Public Sub RefusedLoginIsReported()
         Dim objHost As PeldeVia.clsSLROHostServer = NewHost("wrong")
         Assert.False(objHost.LoadOrders())
