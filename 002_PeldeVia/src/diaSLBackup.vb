@@ -3,7 +3,7 @@ Imports System.IO
 Public Class diaSLBackup
     ' Called Backup but does Create Backup and Zip of the Database, then Publishes the Zip to the HostServer.
     Private mstrError As String = ""
-    Private mstrSLPath64 As String = "c:\Program Files (x86)\WelvaZo\Backup"
+    Private mstrSLPath64 As String = objSettings.strPath & "\Backup"
     Private mstrSLPath32 As String = "c:\Program Files\WelvaZo\Backup"
     Private mstrSLPath As String = ""
     Private mstrBackupFile As String = ""

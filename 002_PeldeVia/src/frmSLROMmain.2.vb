@@ -14,7 +14,7 @@ Partial Public Class frmSLROMmain
     Private mintROSelectedRow As Integer = -1
     Private mintROHSelectedRow As Integer = -1
 
-    Private mstrSLPath64 As String = "c:\Program Files (x86)\WelvaZo\Backup"
+    Private mstrSLPath64 As String = objSettings.strPath & "\Backup"
     Private mstrSLPath32 As String = "c:\Program Files\WelvaZo\Backup"
     Private mstrSLPath As String = ""
     Private mstrBackupFile As String = ""

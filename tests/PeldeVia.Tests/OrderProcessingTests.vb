@@ -7,6 +7,12 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class OrderProcessingTests
 
+    Public Sub New()
+        ' The VELVEVO objects the form makes would otherwise finalize through its message loop,
+        ' which is gone when the test run ends.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+    End Sub
+
     <Fact>
     Public Sub DraftOrderIsRepricedPlacedPickedInvoicedAndPosted()
         DatabaseTests.UseRemoteOrderTables()

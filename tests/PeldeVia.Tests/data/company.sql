@@ -37,3 +37,5 @@ INSERT INTO seltavo.ScanCode (ObjID, ItemOID, Unit, ScanCode) VALUES (1003, 202,
 INSERT INTO seltavo.ItemInventoryOnHand (ObjID, ItemOID, TaxStampOID, QuantityRemaining) VALUES (1, 201, 1, 48)
 INSERT INTO seltavo.Object (ObjInstance, ObjCreated, ObjCreatedByOID, ObjModified, ObjModifiedByOID, ObjReadOnly, ObjValid, ObjInvalidMsg, ClsID, ObjID, ObjDeleted) VALUES (1, '2026-01-02', 1, '2026-01-02', 1, 0, 1, '', 17, 1701, 0)
 INSERT INTO seltavo.SellingContract (ObjID, PricingGroupOID, WhatCID, WhatOID, ContractType, Amount, AmountType) VALUES (1701, 1901, 2, 201, 1, 0.25, 0)
+INSERT INTO seltavo.Object (ObjInstance, ObjCreated, ObjCreatedByOID, ObjModified, ObjModifiedByOID, ObjReadOnly, ObjValid, ObjInvalidMsg, ClsID, ObjID, ObjDeleted) VALUES (1, '2026-01-02', 1, '2026-01-02', 1, 0, 1, '', 15, 1504, 0)
+INSERT INTO seltavo.Customer (ObjID, Num, Name, CustomerStatus, ShipToAddressLine1, ShipToCity, ShipToStateOID, SalesRepOID, TaxJurisdictionOID) VALUES (1504, 1004, 'History Shop', 1, '4 Elm St', 'Apex', 801, 1601, 1101)

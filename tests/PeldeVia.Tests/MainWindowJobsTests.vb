@@ -1,0 +1,88 @@
+Imports System.Data
+Imports System.IO.Compression
+
+''' <summary>
+''' The jobs the main window runs from its buttons and timer stages, through its own functions:
+''' order-history files per sales rep, the usage report and the automatic backup.
+''' </summary>
+Public Class MainWindowJobsTests
+
+    Private Shared ReadOnly mstrAccount As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
+        Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"))
+
+    Public Sub New()
+        DatabaseTests.UseRemoteOrderTables()
+        ' The VELVEVO objects the forms make would otherwise finalize through the forms' message
+        ' loop, which is gone when the test run ends.
+        System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+    End Sub
+
+    Private Shared Function Run(ByVal pfrmMain As PeldeVia.frmSLROMmain, ByVal pstrFunction As String, ParamArray pobjArgs() As Object) As Object
+        Return GetType(PeldeVia.frmSLROMmain).GetMethod(pstrFunction, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pfrmMain, pobjArgs)
+    End Function
+
+    ''' <summary>A posted sales order of customer 1004 for item 100, posted that many days ago.</summary>
+    Private Shared Sub PostedOrder(ByVal intDaysAgo As Integer, ByVal intQty As Integer)
+        Dim dtePosted As Date = Today.AddDays(-intDaysAgo)
+        Dim intSO As Integer = CInt(DatabaseTests.Scalar("SET NOCOUNT ON INSERT INTO seltavo.SalesOrder (OrderType, CustomerOID, Status, InvoicedDate, PostedDate) " &
+            "VALUES (0, 1504, 5, @p0, @p0) SELECT @@IDENTITY", dtePosted))
+        DatabaseTests.Scalar("INSERT INTO seltavo.SalesOrderLine (SalesOrderOID, LineNum, Status, Type, ItemOID, OrderedQty, PickedQty, Unit) " &
+            "VALUES (@p0, 1, 5, 0, 201, @p1, @p1, 1)", intSO, intQty)
+    End Sub
+
+    <Fact>
+    Public Sub HistoryFilesOfTheLastThirteenWeeksArePublishedPerSalesRep()
+        If CInt(DatabaseTests.Scalar("select count(*) from seltavo.SalesOrder where CustomerOID = 1504")) = 0 Then
+            PostedOrder(7, 3)
+            PostedOrder(20, 5)
+            PostedOrder(200, 40)
+        End If
+        File.WriteAllText(Path.Combine(mstrAccount, "DACOFF", "S7", "C009999.OSH").Replace("\", "/"), "old")
+        Using frmMain As New PeldeVia.frmSLROMmain
+            Assert.True(CBool(Run(frmMain, "CreateLocalHistoryFile", "S7")))
+        End Using
+        Dim strHost As String = Path.Combine(mstrAccount, "DACOFF", "S7")
+        Dim strLines() As String = File.ReadAllLines(Path.Combine(strHost, "C001004.OSH"))
+        Assert.StartsWith("whse,CatNo,SCNo,PCNo,Brand,PHNo,ItemNo,Item,SSU,Unit,Sellable,YTDQty,TotInv", strLines(0))
+        ' The order posted 200 days ago is outside the window: 3 + 5 in two invoices.
+        Dim strCola() As String = strLines.Single(Function(l) l.Contains(",Cola 12oz,")).Split(","c)
+        Assert.Equal({"8", "2", "3", "5"}, strCola.Skip(11).Take(4).ToArray)
+        Assert.True(File.Exists(Path.Combine(strHost, "S7.DOR")))
+        Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(Path.Combine(strHost, "S7.ZIP"))
+            Assert.Contains("C001004.OSH", objZip.Entries.Select(Function(e) e.Name))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UsageReportIsUploadedToTheDevicesFolder()
+        Dim intRO As Integer = RemoteOrderTests.CreateFromFile(RemoteOrderTests.Header("1001", "R1", "USAGE" & Guid.NewGuid.ToString("N").Substring(0, 8)), RemoteOrderTests.Line("100", 1, "1"))
+        Assert.True(New PeldeVia.clsSLRemoteOrders().CreateSalesOrder(intRO))
+        Using frmMain As New PeldeVia.frmSLROMmain
+            frmMain.Show()
+            Run(frmMain, "SendUsageReport", False)
+            Assert.Contains("Usage report sent", frmMain.rtbLog.Text)
+            frmMain.Close()
+        End Using
+        Dim strFile As String = Path.Combine(mstrAccount, "DEVICES", "Usage-" & Today.Year & Today.Month & ".dat")
+        ' One line per month and sales rep: month-rep-orders.
+        Assert.Matches("(?m)^" & Today.Month & "-000007-\d+\r?$", File.ReadAllText(strFile))
+    End Sub
+
+    <Fact>
+    Public Sub AutomaticBackupIsZippedAndPublished()
+        Using frmMain As New PeldeVia.frmSLROMmain
+            frmMain.Show()
+            Assert.True(CBool(Run(frmMain, "PerformAutoBackup")))
+            frmMain.Close()
+        End Using
+        Dim strZip As String = Directory.GetFiles(mstrAccount, "Seltavo*.zip").OrderBy(Function(f) f).Last
+        Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(strZip)
+            Dim objBackup As ZipArchiveEntry = objZip.Entries.Single
+            Assert.EndsWith(".bak", objBackup.Name)
+            Using objReader As New BinaryReader(objBackup.Open())
+                Assert.Equal("SQLite format 3", Text.Encoding.ASCII.GetString(objReader.ReadBytes(15)))
+            End Using
+        End Using
+    End Sub
+
+End Class
