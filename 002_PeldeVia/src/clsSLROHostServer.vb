@@ -2390,6 +2390,8 @@ Public Class clsSLROHostServer
 
             lblnSuccess = True
 
+            lblnSuccess = mftp.ChangeRemoteDir("WelvaZo")
+            lblnSuccess = mftp.ChangeRemoteDir(mstrDACUser)
             lblnSuccess = mftp.ChangeRemoteDir("DEVICES")
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage _
@@ -2511,6 +2513,8 @@ Public Class clsSLROHostServer
                 Return False
             End Try
 
+            lblnSuccess = mftp.ChangeRemoteDir("WelvaZo")
+            lblnSuccess = mftp.ChangeRemoteDir(mstrDACUser)
             lblnSuccess = mftp.ChangeRemoteDir("DEVICES")
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage _
@@ -2709,6 +2713,8 @@ Public Class clsSLROHostServer
 
             lblnSuccess = True
 
+            lblnSuccess = mftp.ChangeRemoteDir("WelvaZo")
+            lblnSuccess = mftp.ChangeRemoteDir(mstrDACUser)
             lblnSuccess = mftp.ChangeRemoteDir("DEVICES")
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage _

@@ -5,7 +5,9 @@
 set -euo pipefail
 root=$1 account=$2 password=$3 port=${4:-21}
 mkdir -p "$root/WelvaZo/$account"/{IN,OUT,DEVICES,DACOFF}
-# The program names the devices folder DEVICES and Devices, one folder on the real host.
+# The program spells some folders two ways (WelvaZo and WELVAZO, DEVICES and Devices), one folder
+# each on the real host, whose names are case-blind.
+[ -e "$root/WELVAZO" ] || ln -s WelvaZo "$root/WELVAZO"
 [ -e "$root/WelvaZo/$account/Devices" ] || ln -s DEVICES "$root/WelvaZo/$account/Devices"
 if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
   nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p "$port" -d "$root" -u "$account" -P "$password" -w \

@@ -1,0 +1,176 @@
+Imports System.Data
+Imports System.Windows.Forms
+
+''' <summary>
+''' Settings > Host Settings (frmDEMaintenance). Authorize asks the authentication host, whose
+''' stand-in refuses, so the sections stay locked; their jobs are run behind that check through the
+''' form's own handlers, as its buttons run them. The program's message boxes are answered by
+''' MessageBoxes.
+''' </summary>
+Public Class HostSettingsTests
+    Implements IDisposable
+
+    Private Shared ReadOnly mstrAccount As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
+        Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"))
+    Private ReadOnly mobjBoxes As MessageBoxes
+    Private ReadOnly mfrm As PeldeVia.frmDEMaintenance
+
+    Public Sub New()
+        DatabaseTests.UseCompany()
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        mobjBoxes = New MessageBoxes
+        mfrm = New PeldeVia.frmDEMaintenance
+        mfrm.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mfrm.Close()
+        mobjBoxes.Dispose()
+    End Sub
+
+    ''' <summary>Runs a handler or function of the form as its button or section runs it.</summary>
+    Private Function Run(ByVal pstrMember As String, ParamArray pobjArgs() As Object) As Object
+        Dim objMethod As Reflection.MethodInfo = GetType(PeldeVia.frmDEMaintenance).GetMethod(pstrMember, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        If objMethod.GetParameters.Length = 2 AndAlso pobjArgs.Length = 0 Then pobjArgs = {mfrm, EventArgs.Empty}
+        Return objMethod.Invoke(mfrm, pobjArgs)
+    End Function
+
+    Private Shared Function Host(ByVal pstrFolder As String, ByVal pstrFile As String) As String
+        Return Path.Combine(mstrAccount, pstrFolder, pstrFile)
+    End Function
+
+    Private Shared Function Rows(ByVal pdg As DataGridView) As Integer
+        Return pdg.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+    End Function
+
+    <Fact>
+    Public Sub AuthorizeIsRefusedAndTheSectionsStayLocked()
+        mfrm.txtAuthUser.Text = "ACME01"
+        mfrm.txtAuthPass.Text = "secret"
+        Run("btnAuthorize_Click")
+        Assert.Contains(mobjBoxes.Texts, Function(t) t.Contains("Could not sign in to the authorization site"))
+        Assert.False(mfrm.grpUsers.Enabled)
+        Assert.False(mfrm.grpScans1.Enabled)
+        Assert.False(mfrm.grpPrice1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SummaryListsTheHostsUsersAndTheirSettings()
+        File.WriteAllText(Host("DEVICES", "S000008.DAT"), "user")
+        File.WriteAllText(Host("DEVICES", "S000008.INI"), "[Host Settings]" & vbCrLf)
+        Run("clearUsers") : Run("clearOrders") : Run("clearSettings")
+        Assert.True(CBool(Run("getUsers")))
+        Assert.True(CBool(Run("getOrders")))
+        Assert.True(CBool(Run("getSettings")))
+        Assert.True(CBool(Run("PerformSummaryRefresh")))
+        Dim dtSummary As DataTable = CType(mfrm.dgSummary.DataSource, DataTable)
+        ' A user with its own settings file shows it; a sales rep without one gets SALESREP.INI.
+        Assert.Equal("S000008.INI", CStr(dtSummary.Select("User = 'S000008'")(0)("Settings")))
+        mfrm.cboDevice.Text = "S000008.DAT"
+        Assert.True(CBool(Run("PerformOrderRefresh")))
+    End Sub
+
+    <Fact>
+    Public Sub UserIsAddedWithSettingsPriceAndHistoryThenDeleted()
+        Using dlgAdd As New PeldeVia.diaSLAddUserLicense
+            dlgAdd.Show()
+            dlgAdd.cboMode.SelectedIndex = dlgAdd.cboMode.Items.Cast(Of Object).ToList.FindIndex(Function(m) CStr(m).StartsWith("S"))
+            dlgAdd.txtNumber.Text = "7"
+            dlgAdd.cboDevice.SelectedIndex = 0
+            dlgAdd.chkINI.Checked = True
+            GetType(PeldeVia.diaSLAddUserLicense).GetMethod("btnPublish_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dlgAdd, {dlgAdd, EventArgs.Empty})
+        End Using
+        Assert.True(File.Exists(Host("DEVICES", "S7A.DAT")), String.Join("|", mobjBoxes.Texts))
+        Assert.Contains("Mode^Salesrep Mode", File.ReadAllText(Host("DEVICES", "S7A.INI")))
+        ' The user's history folder gets the rep's order-history files.
+        Assert.Contains(mobjBoxes.Texts, Function(t) t.Contains("Files published successfully."))
+        Run("clearUsers") : Run("clearOrders")
+        Assert.True(CBool(Run("getUsers")))
+        mfrm.cboDevice.Text = "S7A.DAT"
+        Assert.True(CBool(Run("PerformUserDelete")), String.Join("|", mobjBoxes.Texts))
+        Assert.False(File.Exists(Host("DEVICES", "S7A.DAT")))
+    End Sub
+
+    <Fact>
+    Public Sub DeviceSettingsAreSavedPublishedAndDeleted()
+        mfrm.txtManualLoad.Text = "C0010019"
+        Run("btnINISave_Click")
+        Dim strINI As String = File.ReadAllText(Host("DEVICES", "C0010019.INI"))
+        ' Sections of lines Setting^Value.
+        Assert.Matches("(?m)^\[H", strINI)
+        Assert.Matches("(?m)^\w+\^", strINI)
+        Run("btnDealSave_Click")
+        Assert.True(File.Exists(Host("OUT", "C0010019.TCK")), String.Join("|", mobjBoxes.Texts))
+        mfrm.cboINI.Text = "C0010019.INI"
+        Run("PerformINIDelete")
+        Assert.False(File.Exists(Host("DEVICES", "C0010019.INI")), String.Join("|", mobjBoxes.Texts))
+    End Sub
+
+    <Fact>
+    Public Sub ScansTabImportsExportsAndPublishes()
+        Run("btnClearScans_Click")
+        Run("btnImportScans_Click")
+        Assert.Equal(3, Rows(mfrm.dgScans))
+        Run("btnExportScans_Click")
+        Run("btnPublishScans_Click")
+        Assert.Equal({"File cleared", "file created", "Scans file published successfully"}, mobjBoxes.Texts.ToArray)
+        Assert.StartsWith("012345678905   000100", File.ReadAllText(Host("OUT", "SCANS.DAT")))
+    End Sub
+
+    <Fact>
+    Public Sub ItemsCustomersAndClassesTabsExportAndPublish()
+        For Each strStep In {"btnItemsClear_Click", "btnItemsImport_Click", "btnItemsExport_Click", "btnPublishItems_Click",
+                             "btnCustsClear_Click", "btnCustsImport_Click", "btnCustsExport_Click", "btnPublishCusts_Click",
+                             "btnClassesClear_Click", "btnClassesImport_Click", "btnClassesExport_Click", "btnClassesPublish_Click"}
+            Run(strStep)
+        Next
+        Assert.StartsWith("IB1     000100", File.ReadAllText(Host("OUT", "ITEMS.DAT")))
+        Assert.Contains(File.ReadAllLines(Host("OUT", "CUSTS.DAT")), Function(l) l.StartsWith("CU001001Corner Store"))
+        Assert.Contains(File.ReadAllLines(Host("OUT", "CLASSES.DAT")), Function(l) l.Contains("301-Beverages"))
+    End Sub
+
+    <Fact>
+    Public Sub DuplicateFinderNeedsASortedColumnAndReportsRepeats()
+        Run("btnImportScans_Click")
+        Run("btnDupScans_Click")
+        Assert.Contains(mobjBoxes.Texts, Function(t) t.StartsWith("Click on the column heading"))
+        mfrm.dgScans.Sort(mfrm.dgScans.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
+        Run("btnDupScans_Click")
+        ' Item 100 has two scan codes.
+        Assert.Contains(mobjBoxes.Texts, Function(t) t.StartsWith("Duplicates found: (1)"))
+    End Sub
+
+    <Fact>
+    Public Sub PricingTabPricesACustomerThroughVelvevoAndPublishes()
+        mfrm.cboPriceType.SelectedIndex = 2
+        mfrm.txtPriceSRNum.Text = "1001"
+        Run("txtPriceSRNum_Validated")
+        Assert.Equal("C1001.PRC", mfrm.txtPriceFile.Text)
+        Run("btnPriceClear_Click")
+        Run("btnPriceImport_Click")
+        Run("btnUpdatePrices_Click")
+        Run("btnPriceExport_Click")
+        Run("btnPricePublish_Click")
+        Assert.Empty(mobjBoxes.Texts)
+        Assert.Contains(File.ReadAllLines(Host("OUT", "C1001.PRC")), Function(l) l.StartsWith("001001,000100,1,1,29.75,"))
+        Assert.True(File.Exists(Host("OUT", "C1001.ZIP")))
+    End Sub
+
+    <Fact>
+    Public Sub OrderHistoryTabExportsAndPublishesTheRepsFiles()
+        mfrm.cboSR.Text = "7"
+        Run("cboSR_SelectedIndexChanged")
+        mfrm.cboOSNum.Text = "1001"
+        Run("btnImportos_Click")
+        Run("btnExportos_Click")
+        Assert.True(File.Exists(PeldeVia.objSettings.strDECreatePath & "/" & mfrm.txtOSFile.Text))
+        mfrm.chkCreateAll.Checked = True
+        Run("btnExportos_Click")
+        mfrm.chkPublishAll.Checked = True
+        Run("btnPublishOS_Click")
+        Assert.Equal("Files published successfully.", mfrm.lblActiveMessage.Text)
+        Assert.True(File.Exists(Host("DACOFF", "S7/C001001.OSH")))
+    End Sub
+
+End Class
