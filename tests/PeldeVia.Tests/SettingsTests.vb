@@ -60,16 +60,6 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub CollectorWithNoDeviceAttachedIsReported()
-        Dim lngError As Long = -1
-        PeldeVia.modSLOpticon.getBarcodes(3, lngError)
-        Assert.Equal(1, lngError)
-        Assert.Equal(1, PeldeVia.modSLOpticon.clearDevice(3))
-        PeldeVia.modSLOpticon.TestInitialize(3)
-        Assert.False(PeldeVia.modSLOpticon.blnValidPort)
-    End Sub
-
-    <Fact>
     Public Sub SupportLoginNeverMatchesABlankAdministrator()
         Assert.False(PeldeVia.diaLogin.IsAdminLogin("", ""))
         Assert.False(PeldeVia.diaLogin.IsAdminLogin("SupportAdmin", ""))

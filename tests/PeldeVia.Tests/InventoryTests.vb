@@ -1,0 +1,61 @@
+Imports System.Data
+Imports System.Windows.Forms
+
+''' <summary>
+''' Settings > Inventory (diaSLInventory): a customer's sales orders into a sample SALES file, and
+''' the clear-inventory batch (the items grid into an INV file, loaded and made a batch).
+''' </summary>
+Public Class InventoryTests
+    Implements IDisposable
+
+    Private ReadOnly mobjBoxes As MessageBoxes
+    Private ReadOnly mfrm As PeldeVia.diaSLInventory
+
+    Public Sub New()
+        DatabaseTests.UseRemoteOrderTables()
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        mobjBoxes = New MessageBoxes
+        mfrm = New PeldeVia.diaSLInventory
+        mfrm.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mfrm.Close()
+        mobjBoxes.Dispose()
+    End Sub
+
+    Private Sub Run(ByVal pstrHandler As String)
+        GetType(PeldeVia.diaSLInventory).GetMethod(pstrHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mfrm, {mfrm, EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub CustomersPostedOrdersBecomeSampleSalesFile()
+        Dim intSO As Integer = CInt(DatabaseTests.Scalar("SET NOCOUNT ON INSERT INTO seltavo.SalesOrder (OrderType, CustomerOID, Status) VALUES (0, 1502, 5) SELECT @@IDENTITY"))
+        DatabaseTests.Scalar("INSERT INTO seltavo.SalesOrderLine (SalesOrderOID, LineNum, Status, Type, ItemOID, OrderedQty, PickedQty, Unit) VALUES (@p0, 1, 5, 0, 202, 4, 4, 2)", intSO)
+        Dim strFile As String = PeldeVia.objSettings.strSalesPathFile.Replace("\", "/")
+        If File.Exists(strFile) Then File.Delete(strFile)
+        mfrm.cboSalesCusts.Text = "1002"
+        Run("cboSalesCusts_SelectedIndexChanged")
+        Assert.Contains(CStr(intSO), mfrm.clbSalesOrders.Items.Cast(Of Object).Select(Function(i) mfrm.clbSalesOrders.GetItemText(i)))
+        Run("btnSalesCreate_Click")
+        ' CustNum,ItemNum,UPC,Unit,Qty from the order's posted lines.
+        Assert.Contains("1002,200,,2,4", File.ReadAllLines(strFile))
+    End Sub
+
+    <Fact>
+    Public Sub ClearInventoryBatchFromTheItemsGrid()
+        Run("btnRefresh_Click")
+        Dim dtItems As DataTable = CType(mfrm.dg.DataSource, DataTable)
+        dtItems.Select("ItemNum = 100")(0)("Unit2Qty") = 2
+        Run("btnExport_Click")
+        Assert.Equal("100,2,2", File.ReadAllText(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/")).Trim)
+        mfrm.cboFiles.Text = Path.GetFileName(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/"))
+        Run("btnLoad_Click")
+        ' The file comes back with each item's ObjID and standard sell unit. (Its first column is
+        ' Item, not the ItemNum that CreateInvBatch reads: clsSLInvBatch.LoadInvFile.)
+        Dim drLoaded As DataRow = CType(mfrm.dg2.DataSource, DataTable).Rows(0)
+        Assert.Equal({"100", "2", "2", "201", "1"}, {drLoaded("Item"), drLoaded("Unit"), drLoaded("Qty"), drLoaded("ItemOID"), drLoaded("SSU")}.Select(Function(v) CStr(v)).ToArray)
+    End Sub
+
+End Class
