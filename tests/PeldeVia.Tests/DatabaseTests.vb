@@ -13,7 +13,7 @@ Public Class DatabaseTests
     Shared Sub New()
         PeldeVia.objSettings.LoadGlobalRegistrySettings()
         If CInt(Scalar("select count(*) from seltavo.Customer where Num = 1001")) = 0 Then
-            Scalar(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "company.sql")))
+            Scalar(File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(DatabaseTests).Assembly.Location), "data", "company.sql")))
         End If
     End Sub
 
