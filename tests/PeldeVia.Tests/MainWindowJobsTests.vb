@@ -37,7 +37,8 @@ Public Class MainWindowJobsTests
             PostedOrder(20, 5)
             PostedOrder(200, 40)
         End If
-        File.WriteAllText(Path.Combine(mstrAccount, "DACOFF", "S7", "C009999.OSH").Replace("\", "/"), "old")
+        Directory.CreateDirectory(Path.Combine(mstrAccount, "DACOFF", "S7"))
+        File.WriteAllText(Path.Combine(mstrAccount, "DACOFF", "S7", "C009999.OSH"), "old")
         Using frmMain As New PeldeVia.frmSLROMmain
             Assert.True(CBool(Run(frmMain, "CreateLocalHistoryFile", "S7")))
         End Using
@@ -48,6 +49,8 @@ Public Class MainWindowJobsTests
         Dim strCola() As String = strLines.Single(Function(l) l.Contains(",Cola 12oz,")).Split(","c)
         Assert.Equal({"8", "2", "3", "5"}, strCola.Skip(11).Take(4).ToArray)
         Assert.True(File.Exists(Path.Combine(strHost, "S7.DOR")))
+        ' The rep's earlier history files on the host are removed first.
+        Assert.False(File.Exists(Path.Combine(strHost, "C009999.OSH")))
         Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(Path.Combine(strHost, "S7.ZIP"))
             Assert.Contains("C001004.OSH", objZip.Entries.Select(Function(e) e.Name))
         End Using
