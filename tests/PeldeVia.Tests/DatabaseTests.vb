@@ -39,6 +39,24 @@ Public Class DatabaseTests
         End Using
     End Function
 
+    ''' <summary>Customer 1004's posted orders, 7, 20 and 200 days old (3, 5 and 40 of item 100), made once.</summary>
+    Friend Shared Sub UsePostedHistory()
+        If CInt(Scalar("select count(*) from seltavo.SalesOrder where CustomerOID = 1504")) = 0 Then
+            PostedOrder(7, 3)
+            PostedOrder(20, 5)
+            PostedOrder(200, 40)
+        End If
+    End Sub
+
+    ''' <summary>A posted sales order of customer 1004 for item 100, posted that many days ago.</summary>
+    Private Shared Sub PostedOrder(ByVal intDaysAgo As Integer, ByVal intQty As Integer)
+        Dim dtePosted As Date = Today.AddDays(-intDaysAgo)
+        Dim intSO As Integer = CInt(Scalar("SET NOCOUNT ON INSERT INTO seltavo.SalesOrder (OrderType, CustomerOID, Status, InvoicedDate, PostedDate) " &
+            "VALUES (0, 1504, 5, @p0, @p0) SELECT @@IDENTITY", dtePosted))
+        Scalar("INSERT INTO seltavo.SalesOrderLine (SalesOrderOID, LineNum, Status, Type, ItemOID, OrderedQty, PickedQty, Unit) " &
+            "VALUES (@p0, 1, 5, 0, 201, @p1, @p1, 1)", intSO, intQty)
+    End Sub
+
     ''' <summary>The RemoteOrder tables and procedures, made through clsSLRODatabase where missing.</summary>
     Friend Shared Sub UseRemoteOrderTables()
         UseCompany()

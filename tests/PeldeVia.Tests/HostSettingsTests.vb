@@ -73,6 +73,7 @@ Public Class HostSettingsTests
 
     <Fact>
     Public Sub UserIsAddedWithSettingsPriceAndHistoryThenDeleted()
+        DatabaseTests.UsePostedHistory()
         Using dlgAdd As New PeldeVia.diaSLAddUserLicense
             dlgAdd.Show()
             dlgAdd.cboMode.SelectedIndex = dlgAdd.cboMode.Items.Cast(Of Object).ToList.FindIndex(Function(m) CStr(m).StartsWith("S"))

@@ -21,22 +21,9 @@ Public Class MainWindowJobsTests
         Return GetType(PeldeVia.frmSLROMmain).GetMethod(pstrFunction, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pfrmMain, pobjArgs)
     End Function
 
-    ''' <summary>A posted sales order of customer 1004 for item 100, posted that many days ago.</summary>
-    Private Shared Sub PostedOrder(ByVal intDaysAgo As Integer, ByVal intQty As Integer)
-        Dim dtePosted As Date = Today.AddDays(-intDaysAgo)
-        Dim intSO As Integer = CInt(DatabaseTests.Scalar("SET NOCOUNT ON INSERT INTO seltavo.SalesOrder (OrderType, CustomerOID, Status, InvoicedDate, PostedDate) " &
-            "VALUES (0, 1504, 5, @p0, @p0) SELECT @@IDENTITY", dtePosted))
-        DatabaseTests.Scalar("INSERT INTO seltavo.SalesOrderLine (SalesOrderOID, LineNum, Status, Type, ItemOID, OrderedQty, PickedQty, Unit) " &
-            "VALUES (@p0, 1, 5, 0, 201, @p1, @p1, 1)", intSO, intQty)
-    End Sub
-
     <Fact>
     Public Sub HistoryFilesOfTheLastThirteenWeeksArePublishedPerSalesRep()
-        If CInt(DatabaseTests.Scalar("select count(*) from seltavo.SalesOrder where CustomerOID = 1504")) = 0 Then
-            PostedOrder(7, 3)
-            PostedOrder(20, 5)
-            PostedOrder(200, 40)
-        End If
+        DatabaseTests.UsePostedHistory()
         Directory.CreateDirectory(Path.Combine(mstrAccount, "DACOFF", "S7"))
         File.WriteAllText(Path.Combine(mstrAccount, "DACOFF", "S7", "C009999.OSH"), "old")
         Using frmMain As New PeldeVia.frmSLROMmain
