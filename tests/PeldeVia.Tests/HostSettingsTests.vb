@@ -8,33 +8,15 @@ Imports System.Windows.Forms
 ''' MessageBoxes.
 ''' </summary>
 Public Class HostSettingsTests
-    Implements IDisposable
+    Inherits FormTest(Of PeldeVia.frmDEMaintenance)
 
     Private Shared ReadOnly mstrAccount As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
         Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"))
-    Private ReadOnly mobjBoxes As MessageBoxes
-    Private ReadOnly mfrm As PeldeVia.frmDEMaintenance
 
     Public Sub New()
-        DatabaseTests.UseCompany()
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        mobjBoxes = New MessageBoxes
-        mfrm = New PeldeVia.frmDEMaintenance
         mfrm.Show()
         Application.DoEvents()
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mfrm.Close()
-        mobjBoxes.Dispose()
-    End Sub
-
-    ''' <summary>Runs a handler or function of the form as its button or section runs it.</summary>
-    Private Function Run(ByVal pstrMember As String, ParamArray pobjArgs() As Object) As Object
-        Dim objMethod As Reflection.MethodInfo = GetType(PeldeVia.frmDEMaintenance).GetMethod(pstrMember, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        If objMethod.GetParameters.Length = 2 AndAlso pobjArgs.Length = 0 Then pobjArgs = {mfrm, EventArgs.Empty}
-        Return objMethod.Invoke(mfrm, pobjArgs)
-    End Function
 
     Private Shared Function Host(ByVal pstrFolder As String, ByVal pstrFile As String) As String
         Return Path.Combine(mstrAccount, pstrFolder, pstrFile)

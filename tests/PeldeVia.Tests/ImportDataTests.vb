@@ -7,26 +7,7 @@ Imports System.Windows.Forms
 ''' inventory snapshot grid. Run through the dialog's own handlers; MessageBoxes answers its boxes.
 ''' </summary>
 Public Class ImportDataTests
-    Implements IDisposable
-
-    Private ReadOnly mobjBoxes As MessageBoxes
-    Private ReadOnly mfrm As PeldeVia.diaSLImport
-
-    Public Sub New()
-        DatabaseTests.UseRemoteOrderTables()
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        mobjBoxes = New MessageBoxes
-        mfrm = New PeldeVia.diaSLImport
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mfrm.Close()
-        mobjBoxes.Dispose()
-    End Sub
-
-    Private Sub Run(ByVal pstrHandler As String)
-        GetType(PeldeVia.diaSLImport).GetMethod(pstrHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mfrm, {mfrm, EventArgs.Empty})
-    End Sub
+    Inherits FormTest(Of PeldeVia.diaSLImport)
 
     ''' <summary>Writes a file into the program's folder and opens the dialog, which lists it.</summary>
     Private Function Prepare(ByVal pstrPrefix As String, ByVal ParamArray pstrRows() As String) As String

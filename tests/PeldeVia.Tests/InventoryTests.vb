@@ -6,27 +6,11 @@ Imports System.Windows.Forms
 ''' the clear-inventory batch (the items grid into an INV file, loaded and made a batch).
 ''' </summary>
 Public Class InventoryTests
-    Implements IDisposable
-
-    Private ReadOnly mobjBoxes As MessageBoxes
-    Private ReadOnly mfrm As PeldeVia.diaSLInventory
+    Inherits FormTest(Of PeldeVia.diaSLInventory)
 
     Public Sub New()
-        DatabaseTests.UseRemoteOrderTables()
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        mobjBoxes = New MessageBoxes
-        mfrm = New PeldeVia.diaSLInventory
         mfrm.Show()
         Application.DoEvents()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        mfrm.Close()
-        mobjBoxes.Dispose()
-    End Sub
-
-    Private Sub Run(ByVal pstrHandler As String)
-        GetType(PeldeVia.diaSLInventory).GetMethod(pstrHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mfrm, {mfrm, EventArgs.Empty})
     End Sub
 
     <Fact>

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 ''' Answers the program's message boxes while a test runs: each one's text is kept and the box is
 ''' closed with its first button. A timer of the test's thread ticks inside the box's modal loop.
 ''' </summary>
-Friend Class MessageBoxes
+Public Class MessageBoxes
     Implements IDisposable
 
     Public ReadOnly Texts As New List(Of String)
@@ -26,5 +26,38 @@ Friend Class MessageBoxes
         mtmrAnswer.Stop()
         mtmrAnswer.Dispose()
     End Sub
+
+End Class
+
+''' <summary>
+''' A form of the program for a test: made after the test company and remote-order tables are in
+''' place, its message boxes answered, its handlers and functions run as its buttons run them.
+''' </summary>
+Public MustInherit Class FormTest(Of TForm As {Form, New})
+    Implements IDisposable
+
+    Protected ReadOnly mobjBoxes As MessageBoxes
+    Protected ReadOnly mfrm As TForm
+
+    Protected Sub New()
+        DatabaseTests.UseRemoteOrderTables()
+        ' The VELVEVO objects the forms make would otherwise finalize through the forms' message
+        ' loop, which is gone when the test run ends.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        mobjBoxes = New MessageBoxes
+        mfrm = New TForm
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mfrm.Close()
+        mobjBoxes.Dispose()
+    End Sub
+
+    ''' <summary>Runs a member of the form; an event handler gets the form and empty arguments.</summary>
+    Protected Function Run(ByVal pstrMember As String, ParamArray pobjArgs() As Object) As Object
+        Dim objMethod As Reflection.MethodInfo = GetType(TForm).GetMethod(pstrMember, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        If objMethod.GetParameters.Length = 2 AndAlso pobjArgs.Length = 0 Then pobjArgs = {mfrm, EventArgs.Empty}
+        Return objMethod.Invoke(mfrm, pobjArgs)
+    End Function
 
 End Class
