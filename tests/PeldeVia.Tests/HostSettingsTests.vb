@@ -78,11 +78,19 @@ Public Class HostSettingsTests
     <Fact>
     Public Sub DeviceSettingsAreSavedPublishedAndDeleted()
         mfrm.txtManualLoad.Text = "C0010019"
+        mfrm.chkBinary.Checked = True
+        mfrm.nudDownloadMethod.Value = 7
         Run("btnINISave_Click")
         Dim strINI As String = File.ReadAllText(Host("DEVICES", "C0010019.INI"))
         ' Sections of lines Setting^Value.
         Assert.Matches("(?m)^\[H", strINI)
-        Assert.Matches("(?m)^\w+\^", strINI)
+        Assert.Matches("(?m)^DownloadMethod\^7\r?$", strINI)
+        ' Loaded back from the host into the section's controls.
+        Run("clearSettingsDetail")
+        mfrm.cboINI.Text = "C0010019.INI"
+        Assert.True(CBool(Run("PerformRestrictionRefresh")))
+        Assert.Equal(7D, mfrm.nudDownloadMethod.Value)
+        Assert.True(mfrm.chkBinary.Checked)
         Run("btnDealSave_Click")
         Assert.True(File.Exists(Host("OUT", "C0010019.TCK")), String.Join("|", mobjBoxes.Texts))
         mfrm.cboINI.Text = "C0010019.INI"
