@@ -53,8 +53,7 @@ def database(name):
         return DATABASES[key]
 
 
-for typename in ('decimal_float', 'money_float'):
-    sqlite3.register_converter(typename, lambda b: decimal.Decimal(b.decode()))
+sqlite3.register_converter('decimal_float', lambda b: decimal.Decimal(b.decode()))
 for typename in ('datetime', 'date', 'smalldatetime'):
     sqlite3.register_converter(typename, lambda b: parse_datetime(b.decode()))
 sqlite3.register_converter('bit', lambda b: bool(int(float(b))))
@@ -324,6 +323,7 @@ class Session:
         self.identity = None
         self.transaction = 0
         self.owns_transaction = False
+        self.out = []
 
     def end_transaction(self, how):
         """Commits or rolls back the transaction this session began (all sessions share one SQLite connection)."""
@@ -335,15 +335,20 @@ class Session:
     def conn(self):
         return database(self.db_name)
 
+    def variables(self, parameters):
+        """A batch's or procedure's variables: its parameters, @@IDENTITY and @@ERROR."""
+        variables = {'identity': self.identity, 'error': 0}
+        variables.update({k.lstrip('@').lower(): v for k, v in parameters.items()})
+        return variables
+
     def run_batch(self, sql, parameters, in_procedure=False):
         """Runs a batch; returns the response tokens (without the final DONE)."""
-        variables = {'identity': self.identity, 'error': 0, 'rowcount': 0}
-        variables.update({k.lstrip('@').lower(): v for k, v in parameters.items()})
+        self.out = []
+        variables = self.variables(parameters)
         tokens = tokenize(sql)
         first = [w.upper() for w in words(tokens)[:2]]
         if first[:1] == ['CREATE'] and first[1] in ('PROC', 'PROCEDURE'):
             return self.create_procedure(tokens)
-        self.out = []
         self.run_block(parse_block(split_statements(tokens)), variables, in_procedure)
         return self.out
 
@@ -406,14 +411,11 @@ class Session:
             rows = cursor.fetchall()
             self.emit(result_set([d[0] for d in cursor.description], rows),
                       done_token(0x10, 0xC1, len(rows), token))
-            variables['rowcount'] = len(rows)
             return
         command = {'INSERT': 0xC3, 'DELETE': 0xC4, 'UPDATE': 0xC5}.get(verb, 0)
         if verb == 'INSERT' and cursor.lastrowid and self.has_identity(sql):
             self.identity = variables['identity'] = cursor.lastrowid
-        count = max(cursor.rowcount, 0)
-        variables['rowcount'] = count
-        self.emit(done_token(0x10 if command and not self.nocount else 0, command, count, token))
+        self.emit(done_token(0x10 if command and not self.nocount else 0, command, max(cursor.rowcount, 0), token))
 
     def has_identity(self, sql):
         table = re.search(r'INTO\s+(?:\[?seltavo\]?\.)?\[?(\w+)\]?', sql, re.I)
@@ -444,7 +446,7 @@ class Session:
         declared = [re.match(r'\s*@(\w+)\s+(\w+)\s*(?:\(\s*(\d+)\s*\))?', p).groups()
                     for p in row[0].split(',') if p.strip()]
         arguments = split_arguments(rest[next_word(rest, 0) + len(name_tokens(rest)):])
-        inner = {'identity': self.identity, 'error': 0, 'rowcount': 0}
+        inner = self.variables({})
         for n, (pname, ptype, plength) in enumerate(declared):
             if n >= len(arguments):
                 raise SqlError(201, "Procedure or function '%s' expects parameter '@%s', which was not supplied."
@@ -761,7 +763,7 @@ def respond(session, work, token):
     except Exception as e:
         number = e.number if isinstance(e, SqlError) else 50000
         print('error %d: %s' % (number, e), file=sys.stderr, flush=True)
-        return finish(session.out if hasattr(session, 'out') else [], message_token(number, str(e)) + done_token(0x02, 0, 0, token))
+        return finish(session.out, message_token(number, str(e)) + done_token(0x02, 0, 0, token))
 
 
 def main():
