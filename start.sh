@@ -2,7 +2,7 @@
 # Builds the program and starts it under Mono, in a virtual display when there is none.
 set -euo pipefail
 cd "$(dirname "$0")"
-# The stand-ins (FTP host, SQL Server) and the program's settings that point at them.
+# The stand-ins (FTP host, SQL Server, VELVEVO server) and the program's settings that point at them.
 source stubs/standins.sh
 dotnet build 002_PeldeVia/src/PeldeVia.vbproj -c Release -nologo -v quiet
 export MONO_IOMAP=all

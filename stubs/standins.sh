@@ -1,8 +1,8 @@
 #!/usr/bin/env bash
 # Starts the stand-ins of the hosts the program needs (FTP host, SQL Server, the VELVEVO COM server)
-# and, where the program's
-# settings (Mono's registry, HKCU\SOFTWARE\SELTAVO\WELVAZO) do not name them yet, points the settings
-# at them and at local folders under PELDEVIA_HOME, as a user would in the Settings dialogs.
+# and, where the program's settings (Mono's registry, HKCU\SOFTWARE\SELTAVO\WELVAZO) do not name
+# them yet, points the settings at them and at local folders under PELDEVIA_HOME, as a user would in
+# the Settings dialogs.
 set -euo pipefail
 here=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 home=${PELDEVIA_HOME:-/var/tmp/peldevia}

@@ -50,9 +50,13 @@ namespace VELVEVO.Server
             return command;
         }
 
+        /// <summary>Read once: the server is set up with the program's database when it starts.</summary>
+        static readonly Lazy<string> ConnectionString = new Lazy<string>(() =>
+            "Data Source=" + Setting("DBServerName") + ";Database=" + Setting("DatabaseName") + ";User ID=velvevo;Password=server;");
+
         static SqlConnection Open()
         {
-            var connection = new SqlConnection("Data Source=" + Setting("DBServerName") + ";Database=" + Setting("DatabaseName") + ";User ID=velvevo;Password=server;");
+            var connection = new SqlConnection(ConnectionString.Value);
             connection.Open();
             return connection;
         }
