@@ -4,9 +4,6 @@
 ''' </summary>
 Public Class DataFileTests
 
-    Private Shared ReadOnly mstrOut As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
-        Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"), "OUT")
-
     Public Sub New()
         DatabaseTests.UseCompany()
     End Sub
@@ -14,7 +11,7 @@ Public Class DataFileTests
     ''' <summary>The local file's lines, after checking the host holds the same file.</summary>
     Private Shared Function Published(ByVal pstrFile As String) As String()
         Dim strLocal As String = PeldeVia.objSettings.strLocalImportPath & "/" & pstrFile
-        Assert.Equal(File.ReadAllText(strLocal), File.ReadAllText(Path.Combine(mstrOut, pstrFile)))
+        Assert.Equal(File.ReadAllText(strLocal), File.ReadAllText(HostServerTests.HostFolder("OUT", pstrFile)))
         Return File.ReadAllLines(strLocal)
     End Function
 

@@ -8,6 +8,11 @@ Public Class HostServerTests
     Private Shared ReadOnly mstrAccount As String = Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT")
     Private Shared ReadOnly mstrPass As String = Environment.GetEnvironmentVariable("PELDEVIA_FTP_PASS")
 
+    ''' <summary>A path in the account's folder on the host, /WelvaZo/&lt;account&gt;/...</summary>
+    Friend Shared Function HostFolder(ParamArray pstrParts() As String) As String
+        Return Path.Combine({mstrRoot, "WelvaZo", mstrAccount}.Concat(pstrParts).ToArray)
+    End Function
+
     Private Shared Function NewHost(ByVal pstrPass As String) As PeldeVia.clsSLROHostServer
         Dim objHost As New PeldeVia.clsSLROHostServer
         objHost.strDACHost = "127.0.0.1"
@@ -20,15 +25,11 @@ Public Class HostServerTests
     <Fact>
     Public Sub LoadOrdersListsTheHostInFolder()
         Dim strName As String = "R" & Guid.NewGuid.ToString("N").Substring(0, 7) & ".001"
-        File.WriteAllText(Path.Combine(mstrRoot, "WelvaZo", mstrAccount, "IN", strName), "H000001")
+        File.WriteAllText(HostFolder("IN", strName), "H000001")
         Dim objHost As PeldeVia.clsSLROHostServer = NewHost(mstrPass)
         Assert.True(objHost.LoadOrders(), objHost.strError & objHost.strMessageDetail)
         Assert.Contains(strName, objHost.dtOrders.Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r("Order"))))
     End Sub
-
-    Private Shared Function HostFolder(ByVal pstrFolder As String) As String
-        Return Path.Combine(mstrRoot, "WelvaZo", mstrAccount, pstrFolder)
-    End Function
 
     <Fact>
     Public Sub HostOrdersAreDownloadedToTheLocalInFolderAndDeleted()
@@ -55,7 +56,7 @@ Public Class HostServerTests
     <Fact>
     Public Sub MisplacedOrdersInTheAccountFolderAreDownloaded()
         Dim strName As String = "M" & Guid.NewGuid.ToString("N").Substring(0, 7) & ".103"
-        File.WriteAllText(Path.Combine(mstrRoot, "WelvaZo", mstrAccount, strName), "H000001")
+        File.WriteAllText(HostFolder(strName), "H000001")
         Dim objHost As PeldeVia.clsSLROHostServer = NewHost(mstrPass)
         Assert.True(objHost.DownloadMisplacedOrders(), objHost.strError & objHost.strMessageDetail)
         Assert.True(File.Exists(PeldeVia.objSettings.strLocalPath & "/IN/" & strName))

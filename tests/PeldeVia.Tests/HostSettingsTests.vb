@@ -10,17 +10,10 @@ Imports System.Windows.Forms
 Public Class HostSettingsTests
     Inherits FormTest(Of PeldeVia.frmDEMaintenance)
 
-    Private Shared ReadOnly mstrAccount As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
-        Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"))
-
     Public Sub New()
         mfrm.Show()
         Application.DoEvents()
     End Sub
-
-    Private Shared Function Host(ByVal pstrFolder As String, ByVal pstrFile As String) As String
-        Return Path.Combine(mstrAccount, pstrFolder, pstrFile)
-    End Function
 
     Private Shared Function Rows(ByVal pdg As DataGridView) As Integer
         Return pdg.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
@@ -39,8 +32,8 @@ Public Class HostSettingsTests
 
     <Fact>
     Public Sub SummaryListsTheHostsUsersAndTheirSettings()
-        File.WriteAllText(Host("DEVICES", "S000008.DAT"), "user")
-        File.WriteAllText(Host("DEVICES", "S000008.INI"), "[Host Settings]" & vbCrLf)
+        File.WriteAllText(HostServerTests.HostFolder("DEVICES", "S000008.DAT"), "user")
+        File.WriteAllText(HostServerTests.HostFolder("DEVICES", "S000008.INI"), "[Host Settings]" & vbCrLf)
         Run("clearUsers") : Run("clearOrders") : Run("clearSettings")
         Assert.True(CBool(Run("getUsers")))
         Assert.True(CBool(Run("getOrders")))
@@ -62,17 +55,17 @@ Public Class HostSettingsTests
             dlgAdd.txtNumber.Text = "7"
             dlgAdd.cboDevice.SelectedIndex = 0
             dlgAdd.chkINI.Checked = True
-            GetType(PeldeVia.diaSLAddUserLicense).GetMethod("btnPublish_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dlgAdd, {dlgAdd, EventArgs.Empty})
+            FormMember.Run(dlgAdd, "btnPublish_Click")
         End Using
-        Assert.True(File.Exists(Host("DEVICES", "S7A.DAT")), String.Join("|", mobjBoxes.Texts))
-        Assert.Contains("Mode^Salesrep Mode", File.ReadAllText(Host("DEVICES", "S7A.INI")))
+        Assert.True(File.Exists(HostServerTests.HostFolder("DEVICES", "S7A.DAT")), String.Join("|", mobjBoxes.Texts))
+        Assert.Contains("Mode^Salesrep Mode", File.ReadAllText(HostServerTests.HostFolder("DEVICES", "S7A.INI")))
         ' The user's history folder gets the rep's order-history files.
         Assert.Contains(mobjBoxes.Texts, Function(t) t.Contains("Files published successfully."))
         Run("clearUsers") : Run("clearOrders")
         Assert.True(CBool(Run("getUsers")))
         mfrm.cboDevice.Text = "S7A.DAT"
         Assert.True(CBool(Run("PerformUserDelete")), String.Join("|", mobjBoxes.Texts))
-        Assert.False(File.Exists(Host("DEVICES", "S7A.DAT")))
+        Assert.False(File.Exists(HostServerTests.HostFolder("DEVICES", "S7A.DAT")))
     End Sub
 
     <Fact>
@@ -81,7 +74,7 @@ Public Class HostSettingsTests
         mfrm.chkBinary.Checked = True
         mfrm.nudDownloadMethod.Value = 7
         Run("btnINISave_Click")
-        Dim strINI As String = File.ReadAllText(Host("DEVICES", "C0010019.INI"))
+        Dim strINI As String = File.ReadAllText(HostServerTests.HostFolder("DEVICES", "C0010019.INI"))
         ' Sections of lines Setting^Value.
         Assert.Matches("(?m)^\[H", strINI)
         Assert.Matches("(?m)^DownloadMethod\^7\r?$", strINI)
@@ -92,10 +85,10 @@ Public Class HostSettingsTests
         Assert.Equal(7D, mfrm.nudDownloadMethod.Value)
         Assert.True(mfrm.chkBinary.Checked)
         Run("btnDealSave_Click")
-        Assert.True(File.Exists(Host("OUT", "C0010019.TCK")), String.Join("|", mobjBoxes.Texts))
+        Assert.True(File.Exists(HostServerTests.HostFolder("OUT", "C0010019.TCK")), String.Join("|", mobjBoxes.Texts))
         mfrm.cboINI.Text = "C0010019.INI"
         Run("PerformINIDelete")
-        Assert.False(File.Exists(Host("DEVICES", "C0010019.INI")), String.Join("|", mobjBoxes.Texts))
+        Assert.False(File.Exists(HostServerTests.HostFolder("DEVICES", "C0010019.INI")), String.Join("|", mobjBoxes.Texts))
     End Sub
 
     <Fact>
@@ -106,7 +99,7 @@ Public Class HostSettingsTests
         Run("btnExportScans_Click")
         Run("btnPublishScans_Click")
         Assert.Equal({"File cleared", "file created", "Scans file published successfully"}, mobjBoxes.Texts.ToArray)
-        Assert.StartsWith("012345678905   000100", File.ReadAllText(Host("OUT", "SCANS.DAT")))
+        Assert.StartsWith("012345678905   000100", File.ReadAllText(HostServerTests.HostFolder("OUT", "SCANS.DAT")))
     End Sub
 
     <Fact>
@@ -116,9 +109,9 @@ Public Class HostSettingsTests
                              "btnClassesClear_Click", "btnClassesImport_Click", "btnClassesExport_Click", "btnClassesPublish_Click"}
             Run(strStep)
         Next
-        Assert.StartsWith("IB1     000100", File.ReadAllText(Host("OUT", "ITEMS.DAT")))
-        Assert.Contains(File.ReadAllLines(Host("OUT", "CUSTS.DAT")), Function(l) l.StartsWith("CU001001Corner Store"))
-        Assert.Contains(File.ReadAllLines(Host("OUT", "CLASSES.DAT")), Function(l) l.Contains("301-Beverages"))
+        Assert.StartsWith("IB1     000100", File.ReadAllText(HostServerTests.HostFolder("OUT", "ITEMS.DAT")))
+        Assert.Contains(File.ReadAllLines(HostServerTests.HostFolder("OUT", "CUSTS.DAT")), Function(l) l.StartsWith("CU001001Corner Store"))
+        Assert.Contains(File.ReadAllLines(HostServerTests.HostFolder("OUT", "CLASSES.DAT")), Function(l) l.Contains("301-Beverages"))
     End Sub
 
     <Fact>
@@ -144,8 +137,8 @@ Public Class HostSettingsTests
         Run("btnPriceExport_Click")
         Run("btnPricePublish_Click")
         Assert.Empty(mobjBoxes.Texts)
-        Assert.Contains(File.ReadAllLines(Host("OUT", "C1001.PRC")), Function(l) l.StartsWith("001001,000100,1,1,29.75,"))
-        Assert.True(File.Exists(Host("OUT", "C1001.ZIP")))
+        Assert.Contains(File.ReadAllLines(HostServerTests.HostFolder("OUT", "C1001.PRC")), Function(l) l.StartsWith("001001,000100,1,1,29.75,"))
+        Assert.True(File.Exists(HostServerTests.HostFolder("OUT", "C1001.ZIP")))
     End Sub
 
     <Fact>
@@ -161,7 +154,7 @@ Public Class HostSettingsTests
         mfrm.chkPublishAll.Checked = True
         Run("btnPublishOS_Click")
         Assert.Equal("Files published successfully.", mfrm.lblActiveMessage.Text)
-        Assert.True(File.Exists(Host("DACOFF", "S7/C001001.OSH")))
+        Assert.True(File.Exists(HostServerTests.HostFolder("DACOFF", "S7/C001001.OSH")))
     End Sub
 
 End Class

@@ -7,9 +7,6 @@ Imports System.IO.Compression
 ''' </summary>
 Public Class MainWindowJobsTests
 
-    Private Shared ReadOnly mstrAccount As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
-        Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"))
-
     Public Sub New()
         DatabaseTests.UseRemoteOrderTables()
         ' The VELVEVO objects the forms make would otherwise finalize through the forms' message
@@ -17,19 +14,15 @@ Public Class MainWindowJobsTests
         System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
     End Sub
 
-    Private Shared Function Run(ByVal pfrmMain As PeldeVia.frmSLROMmain, ByVal pstrFunction As String, ParamArray pobjArgs() As Object) As Object
-        Return GetType(PeldeVia.frmSLROMmain).GetMethod(pstrFunction, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pfrmMain, pobjArgs)
-    End Function
-
     <Fact>
     Public Sub HistoryFilesOfTheLastThirteenWeeksArePublishedPerSalesRep()
         DatabaseTests.UsePostedHistory()
-        Directory.CreateDirectory(Path.Combine(mstrAccount, "DACOFF", "S7"))
-        File.WriteAllText(Path.Combine(mstrAccount, "DACOFF", "S7", "C009999.OSH"), "old")
+        Directory.CreateDirectory(HostServerTests.HostFolder("DACOFF", "S7"))
+        File.WriteAllText(HostServerTests.HostFolder("DACOFF", "S7", "C009999.OSH"), "old")
         Using frmMain As New PeldeVia.frmSLROMmain
-            Assert.True(CBool(Run(frmMain, "CreateLocalHistoryFile", "S7")))
+            Assert.True(CBool(FormMember.Run(frmMain, "CreateLocalHistoryFile", "S7")))
         End Using
-        Dim strHost As String = Path.Combine(mstrAccount, "DACOFF", "S7")
+        Dim strHost As String = HostServerTests.HostFolder("DACOFF", "S7")
         Dim strLines() As String = File.ReadAllLines(Path.Combine(strHost, "C001004.OSH"))
         Assert.StartsWith("whse,CatNo,SCNo,PCNo,Brand,PHNo,ItemNo,Item,SSU,Unit,Sellable,YTDQty,TotInv", strLines(0))
         ' The order posted 200 days ago is outside the window: 3 + 5 in two invoices.
@@ -49,11 +42,11 @@ Public Class MainWindowJobsTests
         Assert.True(New PeldeVia.clsSLRemoteOrders().CreateSalesOrder(intRO))
         Using frmMain As New PeldeVia.frmSLROMmain
             frmMain.Show()
-            Run(frmMain, "SendUsageReport", False)
+            FormMember.Run(frmMain, "SendUsageReport", False)
             Assert.Contains("Usage report sent", frmMain.rtbLog.Text)
             frmMain.Close()
         End Using
-        Dim strFile As String = Path.Combine(mstrAccount, "DEVICES", "Usage-" & Today.Year & Today.Month & ".dat")
+        Dim strFile As String = HostServerTests.HostFolder("DEVICES", "Usage-" & Today.Year & Today.Month & ".dat")
         ' One line per month and sales rep: month-rep-orders.
         Assert.Matches("(?m)^" & Today.Month & "-000007-\d+\r?$", File.ReadAllText(strFile))
     End Sub
@@ -62,10 +55,10 @@ Public Class MainWindowJobsTests
     Public Sub AutomaticBackupIsZippedAndPublished()
         Using frmMain As New PeldeVia.frmSLROMmain
             frmMain.Show()
-            Assert.True(CBool(Run(frmMain, "PerformAutoBackup")))
+            Assert.True(CBool(FormMember.Run(frmMain, "PerformAutoBackup")))
             frmMain.Close()
         End Using
-        Dim strZip As String = Directory.GetFiles(mstrAccount, "Seltavo*.zip").OrderBy(Function(f) f).Last
+        Dim strZip As String = Directory.GetFiles(HostServerTests.HostFolder(), "Seltavo*.zip").OrderBy(Function(f) f).Last
         Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(strZip)
             Dim objBackup As ZipArchiveEntry = objZip.Entries.Single
             Assert.EndsWith(".bak", objBackup.Name)

@@ -53,11 +53,22 @@ Public MustInherit Class FormTest(Of TForm As {Form, New})
         mobjBoxes.Dispose()
     End Sub
 
-    ''' <summary>Runs a member of the form; an event handler gets the form and empty arguments.</summary>
     Protected Function Run(ByVal pstrMember As String, ParamArray pobjArgs() As Object) As Object
-        Dim objMethod As Reflection.MethodInfo = GetType(TForm).GetMethod(pstrMember, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        If objMethod.GetParameters.Length = 2 AndAlso pobjArgs.Length = 0 Then pobjArgs = {mfrm, EventArgs.Empty}
-        Return objMethod.Invoke(mfrm, pobjArgs)
+        Return FormMember.Run(mfrm, pstrMember, pobjArgs)
     End Function
 
 End Class
+
+Friend Module FormMember
+
+    ''' <summary>
+    ''' Runs a member of a form as its button or timer runs it; an event handler gets the form and
+    ''' empty arguments.
+    ''' </summary>
+    Friend Function Run(ByVal pfrm As Form, ByVal pstrMember As String, ParamArray pobjArgs() As Object) As Object
+        Dim objMethod As Reflection.MethodInfo = pfrm.GetType.GetMethod(pstrMember, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        If objMethod.GetParameters.Length = 2 AndAlso pobjArgs.Length = 0 Then pobjArgs = {pfrm, EventArgs.Empty}
+        Return objMethod.Invoke(pfrm, pobjArgs)
+    End Function
+
+End Module

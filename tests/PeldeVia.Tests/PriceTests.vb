@@ -8,19 +8,16 @@ Imports System.IO.Compression
 ''' </summary>
 Public Class PriceTests
 
-    Private Shared ReadOnly mstrOut As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo",
-        Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"), "OUT")
-
     Public Sub New()
         DatabaseTests.UseCompany()
     End Sub
 
     Private Shared Function PublishedLines(ByVal pstrFile As String) As String()
-        Dim strZip As String = Path.Combine(mstrOut, pstrFile.Replace(".PRC", ".ZIP"))
+        Dim strZip As String = HostServerTests.HostFolder("OUT", pstrFile.Replace(".PRC", ".ZIP"))
         Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(strZip)
             Assert.Contains(pstrFile, objZip.Entries.Select(Function(e) e.Name))
         End Using
-        Return File.ReadAllLines(Path.Combine(mstrOut, pstrFile)).Where(Function(l) l.Trim <> "").ToArray
+        Return File.ReadAllLines(HostServerTests.HostFolder("OUT", pstrFile)).Where(Function(l) l.Trim <> "").ToArray
     End Function
 
     <Fact>

@@ -21,20 +21,16 @@ Public Class SettingsDialogsTests
         mobjBoxes.Dispose()
     End Sub
 
-    Private Shared Sub Run(ByVal pfrm As Form, ByVal pstrHandler As String)
-        pfrm.GetType.GetMethod(pstrHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pfrm, {pfrm, EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub BackupDialogBacksUpZipsAndPublishes()
         Using dlg As New PeldeVia.diaSLBackup
             dlg.Show()
-            Run(dlg, "btnBackup_Click")
+            FormMember.Run(dlg, "btnBackup_Click")
             Assert.StartsWith("Backup complete", dlg.lblMessage.Text)
-            Run(dlg, "btnZip_Click")
-            Run(dlg, "btnPublish_Click")
+            FormMember.Run(dlg, "btnZip_Click")
+            FormMember.Run(dlg, "btnPublish_Click")
             Dim strZip As String = dlg.txtBackupFile.Text.Replace(".bak", ".zip")
-            Dim strHost As String = Path.Combine(Environment.GetEnvironmentVariable("PELDEVIA_FTP_ROOT"), "WelvaZo", Environment.GetEnvironmentVariable("PELDEVIA_FTP_ACCOUNT"), strZip)
+            Dim strHost As String = HostServerTests.HostFolder(strZip)
             Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(strHost)
                 Assert.Equal(dlg.txtBackupFile.Text, objZip.Entries.Single.Name)
             End Using
@@ -47,8 +43,8 @@ Public Class SettingsDialogsTests
             dlg.Show()
             dlg.txtCommPort.Text = "4"
             dlg.cboScanTypes.SelectedIndex = 1
-            GetType(PeldeVia.diaSLCollectionDevice).GetMethod("PerformSave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dlg, Nothing)
-            Run(dlg, "btnTest_Click")
+            FormMember.Run(dlg, "PerformSave")
+            FormMember.Run(dlg, "btnTest_Click")
             Assert.Contains("No device answered at comm port 4.", dlg.lbxCommMessages.Items.Cast(Of Object).Select(Function(i) CStr(i)))
         End Using
         Dim objSettings As New PeldeVia.clsSLSettings
@@ -63,7 +59,7 @@ Public Class SettingsDialogsTests
         Try
             Using dlg As New PeldeVia.diaSLRegistry
                 dlg.nudInventoryPostSeconds.Value = 17
-                Run(dlg, "btnSave_Click")
+                FormMember.Run(dlg, "btnSave_Click")
                 Assert.Equal(DialogResult.OK, dlg.DialogResult)
             End Using
             Dim objSettings As New PeldeVia.clsSLSettings
@@ -92,7 +88,7 @@ Public Class SettingsDialogsTests
         PeldeVia.objSettings.WriteToLogFile(1, "Marker for the log dialog")
         Using dlg As New PeldeVia.diaSLLogFile
             Assert.Contains("Marker for the log dialog", dlg.txtLog.Text)
-            Run(dlg, "btnClear_Click")
+            FormMember.Run(dlg, "btnClear_Click")
             Assert.Equal("", dlg.txtLog.Text)
         End Using
     End Sub
