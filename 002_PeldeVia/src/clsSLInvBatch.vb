@@ -541,7 +541,8 @@ Public Class clsSLInvBatch
     End Property
 
     ''' <summary>
-    ''' Lists only file names matching INV*.CSV in the host path, without reading their contents.
+    ''' Lists only file names matching INV*.CSV in the export folder, where CreateFile writes them,
+    ''' without reading their contents.
     ''' </summary>
     Public Function LoadInvFiles() As Boolean
 
@@ -558,7 +559,7 @@ Public Class clsSLInvBatch
                 mdtINVFiles.Columns.Add("Filename")
             End If
 
-            myDirInfo = New DirectoryInfo(objSettings.strPath)
+            myDirInfo = New DirectoryInfo(mstrDirectory)
             fiFiles = myDirInfo.GetFiles("INV*.CSV")
 
             For Each fiFile As FileInfo In fiFiles
@@ -596,9 +597,8 @@ Public Class clsSLInvBatch
     End Property
 
     ''' <summary>
-    ''' Builds the six-column table in the same layout that LoadFile fills. The first column here is
-    ''' named Item, but CreateInvBatch reads ItemNum, so the batch must be posted from a table built
-    ''' by ImportFile.
+    ''' Builds the six-column table in the same layout that LoadFile fills, with the first column
+    ''' named ItemNum as ImportFile names it, which CreateInvBatch reads.
     ''' </summary>
     Public Function LoadInvFile() As Boolean
 
@@ -608,7 +608,7 @@ Public Class clsSLInvBatch
             If mdtINVFile IsNot Nothing Then mdtINVFile = Nothing
             mdtINVFile = New DataTable
             If mdtINVFile.Columns.Count = 0 Then
-                mdtINVFile.Columns.Add("Item")
+                mdtINVFile.Columns.Add("ItemNum")
                 mdtINVFile.Columns.Add("Unit")
                 mdtINVFile.Columns.Add("Qty")
                 mdtINVFile.Columns.Add("ItemOID")   'add ItemOIDs
@@ -628,8 +628,7 @@ Public Class clsSLInvBatch
     End Function
 
     ''' <summary>
-    ''' Reads the selected file from the local export directory, not from the host path that
-    ''' ImportFile uses.
+    ''' Reads the selected file from the export folder, as ImportFile does.
     ''' </summary>
     Private Function LoadFile() As Boolean
 
@@ -715,7 +714,7 @@ Public Class clsSLInvBatch
     ''' </summary>
     Public Function DeleteFile(ByVal pstrDestFolder As String, ByVal pstrFilename As String) As Boolean
         Try
-            Dim strSourceFname = objSettings.strPath & "\" & pstrFilename
+            Dim strSourceFname = mstrDirectory & "\" & pstrFilename
             Dim strNow As String = Now.Year() & Now.Month().ToString.PadLeft(2, "0") & Now.Day().ToString.PadLeft(2, "0") & Now.Hour().ToString.PadLeft(2, "0") & Now.Minute().ToString.PadLeft(2, "0") & Now.Second().ToString.PadLeft(2, "0")
             Dim strFilename = pstrFilename.Replace(".CSV", strNow & ".CSV")
             Dim strDestFname = objSettings.strPath & "\" & pstrDestFolder & "\" & strFilename
@@ -759,14 +758,13 @@ Public Class clsSLInvBatch
 
 
     ''' <summary>
-    ''' Same parsing and item lookup as LoadFile, but it reads from the host path and names the
-    ''' first column ItemNum, which CreateInvBatch uses.
+    ''' Same parsing and item lookup as LoadFile, from the same export folder.
     ''' </summary>
     Public Function ImportFile(ByVal pstrFilename As String) As Boolean
 
         Try
 
-            Dim strFullFilename As String = objSettings.strPath & "\" & pstrFilename
+            Dim strFullFilename As String = mstrDirectory & "\" & pstrFilename
 
             Try
                 Dim FileReader As Microsoft.VisualBasic.FileIO.TextFieldParser

@@ -624,7 +624,7 @@ Public Class clsSLInvSnapshot
 
             mdtINVFile = New DataTable
             If mdtINVFile.Columns.Count = 0 Then
-                mdtINVFile.Columns.Add("Item")
+                mdtINVFile.Columns.Add("ItemNum")
                 mdtINVFile.Columns.Add("Unit")
                 mdtINVFile.Columns.Add("Qty")
                 mdtINVFile.Columns.Add("ItemOID")
@@ -1011,9 +1011,6 @@ Public Class clsSLInvSnapshot
             For intCnt = 0 To (mdtINVFile.Rows.Count - 1)
                 drInvLine = mdtINVFile.Rows(intCnt)
 
-                ' Reads the ItemNum column, so mdtINVFile must have been built by ImportFile. The
-                ' table from LoadInvFile names that column Item, and reading ItemNum there throws,
-                ' which rolls back the batch.
                 If drInvLine.Item("Notes").ToString.Trim.Length > 0 Then
                     gclsSLSettings.WriteToLogFile(LogFile.invCountImport, "*** Problem line: " & intObjID & "-" & drInvLine.Item("ItemNum"))
                     intLine2 += 1

@@ -948,8 +948,8 @@ Public Class clsSLROHostServer
                         End If
                     Next
                     mstrMessageDetail = mstrMessageDetail & "Total number of orders = " & lintOrderCount & vbNewLine
-                    mintOrderCount = lintOrderCount
                 End If
+                mintOrderCount = lintOrderCount
             End If
 
             Return True
@@ -3271,6 +3271,8 @@ Public Class clsSLROHostServer
 
             lblnSuccess = True
 
+            lblnSuccess = mftp.ChangeRemoteDir("WelvaZo")
+            lblnSuccess = mftp.ChangeRemoteDir(mftp.Username)
             If pstrFilename.IndexOf(".DOR") <= 0 Then
                 lblnSuccess = mftp.ChangeRemoteDir("DACOFF")
                 If lblnSuccess = False Then

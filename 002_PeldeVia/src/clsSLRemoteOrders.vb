@@ -1914,11 +1914,9 @@ Finished:
                 ' for the same order, and one instance cannot build two orders interleaved.
                 mintOrderType = 0
                 mintOrderStatus = 0
-                ' A route shorter than two characters makes Substring throw. The empty Catch then
-                ' leaves type 0 and status 0, whatever blnOrderedStatus says. createROforCustomer
-                ' stores an empty route and so always ends here, while createRCforCustomer's "CR"
-                ' gives type 1.
-                If pobjRO.strRCVRoute.Substring(0, 2) = "CR" Then
+                ' createROforCustomer stores an empty route (type 0), createRCforCustomer's "CR"
+                ' gives type 1; blnOrderedStatus sets the status of either.
+                If pobjRO.strRCVRoute.StartsWith("CR") Then
                     mintOrderType = 1
                     If mblnOrderedStatus Then
                         mintOrderStatus = 3
@@ -1957,7 +1955,7 @@ Finished:
             Else
                 strRet &= " , 0"
             End If
-            If pobjRO.objCustomer.blnExcludeFromAllowances Then
+            If pobjRO.objCustomer.blnAcceptsSubstitutions Then
                 strRet &= " , 1"
             Else
                 strRet &= " , 0"

@@ -48,8 +48,8 @@ Public Class clsSLSettings
     Dim mstrDACPath As String = "c:\SL"
     ''' <summary>
     ''' These initializers read mstrDACPath. Field initializers run in declaration order, so
-    ''' mstrDACPath must stay declared above them. Later changes to mstrDACPath do not move these
-    ''' paths.
+    ''' mstrDACPath must stay declared above them. The constructor (Sub New) moves them with a
+    ''' LocalImportPath setting.
     ''' </summary>
     Dim mstrDECreatePath As String = (mstrDACPath & "\Create")
     Dim mstrDEPublishPath As String = (mstrDACPath & "\Publish")

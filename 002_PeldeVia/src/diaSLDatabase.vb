@@ -55,7 +55,7 @@ Public Class diaSLDatabase
         mobjDatabase.intSelectedTable = lbxTables.SelectedIndex
         Dim dtTable As DataTable = mobjDatabase.objTable
         dgvInfo.DataSource = dtTable
-        ShowResult(dtTable.Rows.Count > 0, lbxTables.Text & ": " & dtTable.Rows.Count & " rows")
+        ShowResult(mobjDatabase.strError = "", lbxTables.Text & ": " & dtTable.Rows.Count & " rows")
     End Sub
 
     Private Sub lbxSPs_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lbxSPs.SelectedIndexChanged

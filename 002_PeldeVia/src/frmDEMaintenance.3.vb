@@ -315,6 +315,7 @@ Partial Public Class frmDEMaintenance
     Private Function getOrders() As Boolean
         Try
             GetOrdersFromDB()
+            objSettings.objHostServer.GetOrders(tdtOrders)
             Return True
         Catch Excep As Exception
             Return False

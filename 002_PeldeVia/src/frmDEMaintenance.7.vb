@@ -467,7 +467,7 @@ Partial Public Class frmDEMaintenance
             ' PadLeft only changes names shorter than six characters, so a generated name such as
             ' "C000123.OSH" passes through unchanged.
             strFileName = txtOSFile.Text.Trim.PadLeft(6, "0"c)
-            strPubDir = objSettings.strDEPublishPath & "\" & strFileName
+            strPubDir = objSettings.strDECreatePath & "\" & strFileName
 
             strSRNum = ""
 

@@ -34,6 +34,7 @@ Public Class HostSettingsTests
     Public Sub SummaryListsTheHostsUsersAndTheirSettings()
         File.WriteAllText(HostServerTests.HostFolder("DEVICES", "S000008.DAT"), "user")
         File.WriteAllText(HostServerTests.HostFolder("DEVICES", "S000008.INI"), "[Host Settings]" & vbCrLf)
+        File.WriteAllText(HostServerTests.HostFolder("COPY", "S000008.001"), "H")
         Run("clearUsers") : Run("clearOrders") : Run("clearSettings")
         Assert.True(CBool(Run("getUsers")))
         Assert.True(CBool(Run("getOrders")))
@@ -42,6 +43,8 @@ Public Class HostSettingsTests
         Dim dtSummary As DataTable = CType(mfrm.dgSummary.DataSource, DataTable)
         ' A user with its own settings file shows it; a sales rep without one gets SALESREP.INI.
         Assert.Equal("S000008.INI", CStr(dtSummary.Select("User = 'S000008'")(0)("Settings")))
+        ' Its orders are those in the host's COPY folder.
+        Assert.Equal(1, CInt(dtSummary.Select("User = 'S000008'")(0)("Orders")))
         mfrm.cboDevice.Text = "S000008.DAT"
         Assert.True(CBool(Run("PerformOrderRefresh")))
     End Sub
@@ -149,6 +152,10 @@ Public Class HostSettingsTests
         Run("btnImportos_Click")
         Run("btnExportos_Click")
         Assert.True(File.Exists(PeldeVia.objSettings.strDECreatePath & "/" & mfrm.txtOSFile.Text))
+        ' Publish one sends the file that export one wrote to the rep's folder on the host.
+        Run("btnPublishOS_Click")
+        Assert.Equal("File published successfully.", mfrm.lblActiveMessage.Text)
+        Assert.True(File.Exists(HostServerTests.HostFolder("DACOFF", "S7", mfrm.txtOSFile.Text)))
         mfrm.chkCreateAll.Checked = True
         Run("btnExportos_Click")
         mfrm.chkPublishAll.Checked = True

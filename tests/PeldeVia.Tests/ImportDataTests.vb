@@ -9,10 +9,12 @@ Imports System.Windows.Forms
 Public Class ImportDataTests
     Inherits FormTest(Of PeldeVia.diaSLImport)
 
-    ''' <summary>Writes a file into the program's folder and opens the dialog, which lists it.</summary>
+    ''' <summary>Writes a file into the program's folder (inventory files: its export folder) and
+    ''' opens the dialog, which lists it.</summary>
     Private Function Prepare(ByVal pstrPrefix As String, ByVal ParamArray pstrRows() As String) As String
         Dim strFile As String = pstrPrefix & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper & ".CSV"
-        File.WriteAllLines(PeldeVia.objSettings.strPath & "/" & strFile, pstrRows)
+        Dim strFolder As String = If(pstrPrefix = "INV", PeldeVia.objSettings.strLocalExportPath, PeldeVia.objSettings.strPath)
+        File.WriteAllLines(strFolder.Replace("\", "/") & "/" & strFile, pstrRows)
         mfrm.Show()
         Application.DoEvents()
         Return strFile
@@ -43,11 +45,12 @@ Public Class ImportDataTests
         mfrm.chkImportWithO.Checked = True
         Check(mfrm.clbROs, CStr(intRO))
         Run("btnROImport_Click")
-        Dim drSO As DataRow = DatabaseTests.Query("select ObjID, Status, OrderType from seltavo.SalesOrder where ObjID = (select SalesOrderOID from seltavo.RemoteOrder where ObjID = @p0)", intRO).Rows(0)
-        ' An imported sales order has no route, so it stays a draft whatever the ordered box says
-        ' (clsSLRemoteOrders.sqlCreateSOfromRO).
-        Assert.Equal(0, CInt(drSO("Status")))
+        Dim drSO As DataRow = DatabaseTests.Query("select ObjID, Status, OrderType, ExcludeFromAllowances, AcceptsSubstitutions from seltavo.SalesOrder where ObjID = (select SalesOrderOID from seltavo.RemoteOrder where ObjID = @p0)", intRO).Rows(0)
+        ' An imported sales order has no route: an order, in ordered status as the box says.
+        Assert.Equal(1, CInt(drSO("Status")))
         Assert.Equal(0, CInt(drSO("OrderType")))
+        ' Customer 1002 accepts substitutions (the customer's default) and is not excluded from allowances.
+        Assert.Equal({0, 1}, {CInt(drSO("ExcludeFromAllowances")), CInt(drSO("AcceptsSubstitutions"))})
         Assert.Equal({"201:3:2", "202:1:2"}, DatabaseTests.Query("select ItemOID, OrderedQty, Unit from seltavo.SalesOrderLine where SalesOrderOID = @p0 order by LineNum", drSO("ObjID")).Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2)).ToArray)
     End Sub
 

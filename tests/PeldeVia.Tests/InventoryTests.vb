@@ -33,13 +33,18 @@ Public Class InventoryTests
         Dim dtItems As DataTable = CType(mfrm.dg.DataSource, DataTable)
         dtItems.Select("ItemNum = 100")(0)("Unit2Qty") = 2
         Run("btnExport_Click")
+        Dim strFile As String = Path.GetFileName(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/"))
         Assert.Equal("100,2,2", File.ReadAllText(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/")).Trim)
-        mfrm.cboFiles.Text = Path.GetFileName(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/"))
+        ' Review Remote File lists the file when the dialog loads, and loads the listed file.
+        Run("diaSLInventory_Load")
+        Assert.Contains(strFile, mfrm.cboFiles.Items.Cast(Of Object).Select(Function(i) mfrm.cboFiles.GetItemText(i)))
+        mfrm.cboFiles.Text = strFile
         Run("btnLoad_Click")
-        ' The file comes back with each item's ObjID and standard sell unit. (Its first column is
-        ' Item, not the ItemNum that CreateInvBatch reads: clsSLInvBatch.LoadInvFile.)
+        ' The file comes back with each item's ObjID and standard sell unit.
         Dim drLoaded As DataRow = CType(mfrm.dg2.DataSource, DataTable).Rows(0)
-        Assert.Equal({"100", "2", "2", "201", "1"}, {drLoaded("Item"), drLoaded("Unit"), drLoaded("Qty"), drLoaded("ItemOID"), drLoaded("SSU")}.Select(Function(v) CStr(v)).ToArray)
+        Assert.Equal({"100", "2", "2", "201", "1"}, {drLoaded("ItemNum"), drLoaded("Unit"), drLoaded("Qty"), drLoaded("ItemOID"), drLoaded("SSU")}.Select(Function(v) CStr(v)).ToArray)
+        Run("btnCreateBatch_Click")
+        Assert.Equal("201:2", DatabaseTests.Query("select ItemOID, Unit2Qty from seltavo.InvBatchDetail where BatchOID = (select max(ObjID) from seltavo.InvBatch)").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1)).Single)
     End Sub
 
 End Class
