@@ -1,8 +1,8 @@
 #!/usr/bin/env bash
-# Starts the stand-ins of the hosts the program needs (FTP host, SQL Server, the VELVEVO COM server)
-# and, where the program's settings (Mono's registry, HKCU\SOFTWARE\SELTAVO\WELVAZO) do not name
-# them yet, points the settings at them and at local folders under PELDEVIA_HOME, as a user would in
-# the Settings dialogs.
+# Starts the stand-ins of the hosts the program needs (FTP host, authentication host, SQL Server, the
+# VELVEVO COM server) and, where the program's settings (Mono's registry, HKCU\SOFTWARE\SELTAVO\WELVAZO)
+# do not name them yet, points the settings at them and at local folders under PELDEVIA_HOME, as a
+# user would in the Settings dialogs.
 set -euo pipefail
 here=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 home=${PELDEVIA_HOME:-/var/tmp/peldevia}
@@ -10,6 +10,7 @@ export PELDEVIA_FTP_ROOT=${PELDEVIA_FTP_ROOT:-$home/ftp} PELDEVIA_FTP_ACCOUNT=${
 export PELDEVIA_FTP_PASS=${PELDEVIA_FTP_PASS:-hostpass} PELDEVIA_SQL_PORT=${PELDEVIA_SQL_PORT:-14330}
 export PELDEVIA_SL=${PELDEVIA_SL:-$home/sl}
 bash "$here/FtpHost/ftphost.sh" "$PELDEVIA_FTP_ROOT" "$PELDEVIA_FTP_ACCOUNT" "$PELDEVIA_FTP_PASS"
+bash "$here/AuthHost/authhost.sh" 127.0.0.2
 bash "$here/SqlServer/sqlserver.sh" "$home/sql" "$PELDEVIA_SQL_PORT" Seltavo "$here/../002_PeldeVia/sql/seltavo.sql"
 mkdir -p "$PELDEVIA_SL"/{FilesToImport,OrdersToExport,SavedOrders,IN,OUT,Copy,Devices,Backup} "$home/lib"
 # The program names some folders in two spellings (Copy and COPY, Devices and DEVICES), one folder on
@@ -31,7 +32,7 @@ os.makedirs(os.path.dirname(path), exist_ok=True)
 root = ET.parse(path).getroot() if os.path.exists(path) else ET.Element('values')
 settings = {'DBServerName': '127.0.0.1,$PELDEVIA_SQL_PORT', 'DatabaseName': 'Seltavo', 'TrustedCnn': 'False',
             'DACHost': '127.0.0.1', 'HostAccount': '$PELDEVIA_FTP_ACCOUNT', 'HostPass': '$PELDEVIA_FTP_PASS',
-            'AuthSite': '127.0.0.1', 'LocalImportPath': '$PELDEVIA_SL/FilesToImport',
+            'AuthSite': '127.0.0.2', 'LocalImportPath': '$PELDEVIA_SL/FilesToImport',
             'LocalExportPath': '$PELDEVIA_SL/OrdersToExport', 'LocalSavePath': '$PELDEVIA_SL/SavedOrders'}
 present = {v.get('name') for v in root}
 for name, value in settings.items():

@@ -49,8 +49,28 @@ def database(name):
             conn.create_function('len', 1, lambda v: None if v is None else len(str(v).rstrip(' ')))
             for part in ('year', 'month', 'day'):
                 conn.create_function(part, 1, lambda v, p=part: None if v is None else getattr(parse_datetime(str(v)), p))
+            conn.create_aggregate('avg', 1, Average)
             DATABASES[key] = conn
         return DATABASES[key]
+
+
+class Average:
+    """AVG as SQL Server takes it: over integer values the average is an integer, truncated."""
+    def __init__(self):
+        self.total, self.count, self.whole = 0, 0, True
+
+    def step(self, value):
+        if value is not None:
+            value = value if isinstance(value, (int, float)) else float(value)
+            self.total, self.count = self.total + value, self.count + 1
+            self.whole = self.whole and isinstance(value, int)
+
+    def finalize(self):
+        if not self.count:
+            return None
+        if self.whole:
+            return abs(self.total) // self.count * (1 if self.total >= 0 else -1)
+        return self.total / self.count
 
 
 sqlite3.register_converter('decimal_float', lambda b: decimal.Decimal(b.decode()))
