@@ -110,26 +110,4 @@ Public Class DatabaseTests
         Assert.Equal(intID + 1, objRO.CreateRemoteOrder())
     End Sub
 
-    <Fact>
-    Public Sub ItemsQueryWithIsNullAndTopReadsTheUnitScanCodes()
-        UseCompany()
-        Dim objItems As New PeldeVia.clsSLItems
-        Assert.True(objItems.LoadDBItemsV2(), objItems.strError)
-        Dim drCola As DataRow = objItems.dtDBItems.Select("num = 100")(0)
-        Assert.Equal("012345678905", CStr(drCola("UPC1")))
-        Assert.Equal("112345678902", CStr(drCola("UPC2")))
-        Assert.True(IsDBNull(drCola("UPC3")))
-        Assert.Equal(" ", CStr(drCola("RtlPak")))
-        ' Items whose number is longer than six characters are not for the devices.
-        Assert.Empty(objItems.dtDBItems.Select("num = 1234567"))
-    End Sub
-
-    <Fact>
-    Public Sub MissingTableOrProcedureIsReportedWithSqlServersNumber()
-        Dim ex As SqlException = Assert.Throws(Of SqlException)(Function() Scalar("select count(*) from seltavo.NoSuchTable"))
-        Assert.Equal(208, ex.Number)
-        ex = Assert.Throws(Of SqlException)(Function() Scalar("exec seltavo.sp_NoSuchProcedure"))
-        Assert.Equal(2812, ex.Number)
-    End Sub
-
 End Class

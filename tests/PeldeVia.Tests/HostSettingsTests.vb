@@ -28,6 +28,21 @@ Public Class HostSettingsTests
         Assert.False(mfrm.grpUsers.Enabled)
         Assert.False(mfrm.grpScans1.Enabled)
         Assert.False(mfrm.grpPrice1.Enabled)
+        ' The support unlock (SupportAdmin and the support login) is refused as well.
+        mfrm.txtAuthUser.Text = "SupportAdmin"
+        Run("txtAuthUser_Validated")
+        Using tmrLogin As New Timer With {.Interval = 50}
+            AddHandler tmrLogin.Tick, Sub()
+                                          For Each dlg As PeldeVia.diaLogin In Application.OpenForms.OfType(Of PeldeVia.diaLogin).ToList
+                                              dlg.txtUsername.Text = "SupportAdmin"
+                                              FormMember.Run(dlg, "btnOK_Click")
+                                          Next
+                                      End Sub
+            tmrLogin.Start()
+            Run("btnUnlock_Click")
+        End Using
+        Assert.Contains(mobjBoxes.Texts, Function(t) t.StartsWith("Incorrect password"))
+        Assert.False(mfrm.TabControl1.Enabled)
     End Sub
 
     <Fact>

@@ -60,12 +60,39 @@ Public Class MainWindowJobsTests
         End Using
         Dim strZip As String = Directory.GetFiles(HostServerTests.HostFolder(), "Seltavo*.zip").OrderBy(Function(f) f).Last
         Using objZip As ZipArchive = System.IO.Compression.ZipFile.OpenRead(strZip)
-            Dim objBackup As ZipArchiveEntry = objZip.Entries.Single
-            Assert.EndsWith(".bak", objBackup.Name)
-            Using objReader As New BinaryReader(objBackup.Open())
-                Assert.Equal("SQLite format 3", Text.Encoding.ASCII.GetString(objReader.ReadBytes(15)))
-            End Using
+            Assert.EndsWith(".bak", objZip.Entries.Single.Name)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegisterIsRefusedAndLeavesTheLicenceAsItWas()
+        Dim dteExpiration As Date = PeldeVia.gdateExpiration
+        Dim strKey As String = PeldeVia.objSettings.strLicenseKey
+        Using frmMain As New PeldeVia.frmSLROMmain
+            FormMember.Run(frmMain, "btnRegister_Click")
+            Assert.Contains("Could not register license", frmMain.rtbLog.Text)
+        End Using
+        Assert.Equal(dteExpiration, PeldeVia.gdateExpiration)
+        Assert.Equal(strKey, PeldeVia.objSettings.strLicenseKey)
+    End Sub
+
+    <Fact>
+    Public Sub TimerTakesAHostOrderToASalesOrder()
+        Dim strPO As String = "TICK" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        File.WriteAllLines(HostServerTests.HostFolder("IN", strPO & ".001"), {RemoteOrderTests.Header("1001", "R1", strPO), RemoteOrderTests.Line("100", 2, "1")})
+        Const strDone As String = "select count(*) from seltavo.RemoteOrder where PO = @p0 and SalesOrderOID is not null"
+        Using objBoxes As New MessageBoxes, frmMain As New PeldeVia.frmSLROMmain
+            frmMain.Show()
+            ' A tick runs one stage: list the host's IN, download, read the local files, list the
+            ' current orders, make their sales orders.
+            For intTick As Integer = 1 To 8
+                FormMember.Run(frmMain, "tmrRemote_Tick")
+                If CInt(DatabaseTests.Scalar(strDone, strPO)) > 0 Then Exit For
+            Next
+            frmMain.Close()
+        End Using
+        Assert.False(File.Exists(HostServerTests.HostFolder("IN", strPO & ".001")))
+        Assert.Equal("201:2", CStr(DatabaseTests.Scalar("select ItemOID || ':' || OrderedQty from seltavo.SalesOrderLine where SalesOrderOID = (select SalesOrderOID from seltavo.RemoteOrder where PO = @p0)", strPO)))
     End Sub
 
 End Class

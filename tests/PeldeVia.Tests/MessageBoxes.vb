@@ -72,3 +72,32 @@ Friend Module FormMember
     End Function
 
 End Module
+
+''' <summary>
+''' The program's registry values (HKCU\SOFTWARE\SELTAVO\WELVAZO) as they stood when made; Dispose
+''' puts them back, for a test that saves settings.
+''' </summary>
+Public Class RegistryValues
+    Implements IDisposable
+
+    Private Const mstrKey As String = "SOFTWARE\SELTAVO\WELVAZO"
+    Private ReadOnly mdicValues As Dictionary(Of String, Object)
+
+    Public Sub New()
+        Using objKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(mstrKey)
+            mdicValues = objKey.GetValueNames.ToDictionary(Function(n) n, Function(n) objKey.GetValue(n))
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using objKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(mstrKey)
+            For Each strName As String In objKey.GetValueNames.Except(mdicValues.Keys).ToList
+                objKey.DeleteValue(strName)
+            Next
+            For Each kvValue As KeyValuePair(Of String, Object) In mdicValues
+                objKey.SetValue(kvValue.Key, kvValue.Value)
+            Next
+        End Using
+    End Sub
+
+End Class

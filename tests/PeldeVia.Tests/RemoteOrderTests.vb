@@ -49,6 +49,8 @@ Public Class RemoteOrderTests
     Public Sub RemoteOrderBecomesDraftSalesOrderWithItsLines()
         Dim intRO As Integer = CreateFromFile(Header("1001", "R1", NewPO()), Line("100", 5, "2"), Line("200", 3, " "), Line("999", 1, "1"))
         Dim objROs As New PeldeVia.clsSLRemoteOrders
+        Assert.True(objROs.GetRemoteOrders(), objROs.strError)
+        Assert.Single(objROs.dtRemoteOrders.Select("ObjID = " & intRO))
         Assert.True(objROs.CreateSalesOrder(intRO), objROs.strError)
         Dim intSO As Integer = CInt(DatabaseTests.Scalar("select SalesOrderOID from seltavo.RemoteOrder where ObjID = @p0", intRO))
         Dim drSO As DataRow = DatabaseTests.Query("select * from seltavo.SalesOrder where ObjID = @p0", intSO).Rows(0)
@@ -60,7 +62,8 @@ Public Class RemoteOrderTests
         Dim dtLines As DataTable = DatabaseTests.Query("select ItemOID, OrderedQty, Unit from seltavo.SalesOrderLine where SalesOrderOID = @p0 order by LineNum", intSO)
         Assert.Equal({"201:5:2", "202:3:2"}, dtLines.Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2)).ToArray)
         ' Processed orders leave the current list for the history.
-        Assert.True(objROs.GetRemoteOrders() = False OrElse objROs.dtRemoteOrders.Select("ObjID = " & intRO).Length = 0)
+        Assert.True(objROs.GetRemoteOrders(), objROs.strError)
+        Assert.Empty(objROs.dtRemoteOrders.Select("ObjID = " & intRO))
         Assert.True(objROs.GetHistoryRemoteOrders(), objROs.strError)
         Assert.Single(objROs.dtRemoteOrdersH.Select("ObjID = " & intRO))
     End Sub

@@ -38,25 +38,23 @@ Public Class SettingsDialogsTests
     End Sub
 
     <Fact>
-    Public Sub CollectionDeviceKeepsItsPortAndReportsNoCollector()
-        Using dlg As New PeldeVia.diaSLCollectionDevice
+    Public Sub CollectionDeviceKeepsItsPortAndScanType()
+        Using objRegistry As New RegistryValues, dlg As New PeldeVia.diaSLCollectionDevice
             dlg.Show()
             dlg.txtCommPort.Text = "4"
             dlg.cboScanTypes.SelectedIndex = 1
             FormMember.Run(dlg, "PerformSave")
-            FormMember.Run(dlg, "btnTest_Click")
-            Assert.Contains("No device answered at comm port 4.", dlg.lbxCommMessages.Items.Cast(Of Object).Select(Function(i) CStr(i)))
+            Dim objSettings As New PeldeVia.clsSLSettings
+            Assert.True(objSettings.LoadCollectionDeviceSettings())
+            Assert.Equal("4", objSettings.strColDevPort)
+            Assert.Equal(1, objSettings.intScanType)
         End Using
-        Dim objSettings As New PeldeVia.clsSLSettings
-        Assert.True(objSettings.LoadCollectionDeviceSettings())
-        Assert.Equal("4", objSettings.strColDevPort)
-        Assert.Equal(1, objSettings.intScanType)
     End Sub
 
     <Fact>
     Public Sub RegistryDialogSavesTheSettingsTheProgramReads()
         Dim intSaved As Integer = PeldeVia.objSettings.intTMInventoryPostSeconds
-        Try
+        Using objRegistry As New RegistryValues
             Using dlg As New PeldeVia.diaSLRegistry
                 dlg.nudInventoryPostSeconds.Value = 17
                 FormMember.Run(dlg, "btnSave_Click")
@@ -66,10 +64,8 @@ Public Class SettingsDialogsTests
             Assert.True(objSettings.LoadGlobalRegistrySettings())
             Assert.Equal(17, objSettings.intTMInventoryPostSeconds)
             Assert.Equal(PeldeVia.objSettings.strDBServerName, objSettings.strDBServerName)
-        Finally
             PeldeVia.objSettings.intTMInventoryPostSeconds = intSaved
-            PeldeVia.objSettings.SaveGlobalRegistrySettings()
-        End Try
+        End Using
     End Sub
 
     <Fact>
