@@ -92,7 +92,8 @@ Public Class MainWindowJobsTests
             frmMain.Close()
         End Using
         Assert.False(File.Exists(HostServerTests.HostFolder("IN", strPO & ".001")))
-        Assert.Equal("201:2", CStr(DatabaseTests.Scalar("select ItemOID || ':' || OrderedQty from seltavo.SalesOrderLine where SalesOrderOID = (select SalesOrderOID from seltavo.RemoteOrder where PO = @p0)", strPO)))
+        Dim drLine As DataRow = DatabaseTests.Query("select ItemOID, OrderedQty from seltavo.SalesOrderLine where SalesOrderOID = (select SalesOrderOID from seltavo.RemoteOrder where PO = @p0)", strPO).Rows.Cast(Of DataRow).Single
+        Assert.Equal({201, 2}, {CInt(drLine("ItemOID")), CInt(drLine("OrderedQty"))})
     End Sub
 
 End Class
