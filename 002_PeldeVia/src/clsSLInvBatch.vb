@@ -541,8 +541,7 @@ Public Class clsSLInvBatch
     End Property
 
     ''' <summary>
-    ''' Lists only file names matching INV*.CSV in the export folder, where CreateFile writes them,
-    ''' without reading their contents.
+    ''' Lists only file names matching INV*.CSV in the host path, without reading their contents.
     ''' </summary>
     Public Function LoadInvFiles() As Boolean
 
@@ -559,7 +558,7 @@ Public Class clsSLInvBatch
                 mdtINVFiles.Columns.Add("Filename")
             End If
 
-            myDirInfo = New DirectoryInfo(mstrDirectory)
+            myDirInfo = New DirectoryInfo(objSettings.strPath)
             fiFiles = myDirInfo.GetFiles("INV*.CSV")
 
             For Each fiFile As FileInfo In fiFiles
@@ -628,7 +627,7 @@ Public Class clsSLInvBatch
     End Function
 
     ''' <summary>
-    ''' Reads the selected file from the export folder, as ImportFile does.
+    ''' Reads the selected file from the host path, as ImportFile does.
     ''' </summary>
     Private Function LoadFile() As Boolean
 
@@ -642,7 +641,7 @@ Public Class clsSLInvBatch
             Dim intSSUColumn As Integer
             Dim intNotesColumn As Integer
 
-            FileReader = New Microsoft.VisualBasic.FileIO.TextFieldParser(mstrDirectory & "\" & strSelInvFile)
+            FileReader = New Microsoft.VisualBasic.FileIO.TextFieldParser(objSettings.strPath & "\" & strSelInvFile)
             FileReader.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
             FileReader.SetDelimiters(",")
 
@@ -714,7 +713,7 @@ Public Class clsSLInvBatch
     ''' </summary>
     Public Function DeleteFile(ByVal pstrDestFolder As String, ByVal pstrFilename As String) As Boolean
         Try
-            Dim strSourceFname = mstrDirectory & "\" & pstrFilename
+            Dim strSourceFname = objSettings.strPath & "\" & pstrFilename
             Dim strNow As String = Now.Year() & Now.Month().ToString.PadLeft(2, "0") & Now.Day().ToString.PadLeft(2, "0") & Now.Hour().ToString.PadLeft(2, "0") & Now.Minute().ToString.PadLeft(2, "0") & Now.Second().ToString.PadLeft(2, "0")
             Dim strFilename = pstrFilename.Replace(".CSV", strNow & ".CSV")
             Dim strDestFname = objSettings.strPath & "\" & pstrDestFolder & "\" & strFilename
@@ -758,13 +757,13 @@ Public Class clsSLInvBatch
 
 
     ''' <summary>
-    ''' Same parsing and item lookup as LoadFile, from the same export folder.
+    ''' Same parsing and item lookup as LoadFile, from the same host path.
     ''' </summary>
     Public Function ImportFile(ByVal pstrFilename As String) As Boolean
 
         Try
 
-            Dim strFullFilename As String = mstrDirectory & "\" & pstrFilename
+            Dim strFullFilename As String = objSettings.strPath & "\" & pstrFilename
 
             Try
                 Dim FileReader As Microsoft.VisualBasic.FileIO.TextFieldParser

@@ -29,6 +29,7 @@ Partial Class diaSLInventory
         Me.dg = New System.Windows.Forms.DataGridView
         Me.btnLoadClear = New System.Windows.Forms.Button
         Me.btnCreateClear = New System.Windows.Forms.Button
+        Me.btnUpdate = New System.Windows.Forms.Button
         Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.grpSalesLive = New System.Windows.Forms.GroupBox
@@ -122,12 +123,21 @@ Partial Class diaSLInventory
         '
         'btnCreateClear
         '
-        Me.btnCreateClear.Location = New System.Drawing.Point(525, 6)
+        Me.btnCreateClear.Location = New System.Drawing.Point(617, 6)
         Me.btnCreateClear.Name = "btnCreateClear"
         Me.btnCreateClear.Size = New System.Drawing.Size(86, 21)
         Me.btnCreateClear.TabIndex = 5
         Me.btnCreateClear.Text = "Create Batch"
         Me.btnCreateClear.UseVisualStyleBackColor = True
+        '
+        'btnUpdate
+        '
+        Me.btnUpdate.Location = New System.Drawing.Point(525, 6)
+        Me.btnUpdate.Name = "btnUpdate"
+        Me.btnUpdate.Size = New System.Drawing.Size(86, 21)
+        Me.btnUpdate.TabIndex = 4
+        Me.btnUpdate.Text = "Update"
+        Me.btnUpdate.UseVisualStyleBackColor = True
         '
         'TabControl1
         '
@@ -312,6 +322,7 @@ Partial Class diaSLInventory
         Me.TabPage1.Controls.Add(Me.btnCreateClear)
         Me.TabPage1.Controls.Add(Me.cboInv)
         Me.TabPage1.Controls.Add(Me.btnLoadClear)
+        Me.TabPage1.Controls.Add(Me.btnUpdate)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
@@ -427,6 +438,7 @@ Partial Class diaSLInventory
     Friend WithEvents dg As System.Windows.Forms.DataGridView
     Friend WithEvents btnLoadClear As System.Windows.Forms.Button
     Friend WithEvents btnCreateClear As System.Windows.Forms.Button
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents cboInv As System.Windows.Forms.ComboBox

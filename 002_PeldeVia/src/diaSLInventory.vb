@@ -134,7 +134,7 @@ Public Class diaSLInventory
         End Try
     End Sub
 
-    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Try
             mobjInvBatch.UpdateSSU()
         Catch ex As Exception

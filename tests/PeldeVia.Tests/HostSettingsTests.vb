@@ -161,22 +161,28 @@ Public Class HostSettingsTests
 
     <Fact>
     Public Sub OrderHistoryTabExportsAndPublishesTheRepsFiles()
+        ' Rep 7's customer 1004 has posted orders; the tab lists only customers with orders.
+        DatabaseTests.UsePostedHistory()
         mfrm.cboSR.Text = "7"
         Run("cboSR_SelectedIndexChanged")
-        mfrm.cboOSNum.Text = "1001"
+        mfrm.cboOSNum.Text = "1004"
         Run("btnImportos_Click")
         Run("btnExportos_Click")
-        Assert.True(File.Exists(PeldeVia.objSettings.strDECreatePath & "/" & mfrm.txtOSFile.Text))
+        Assert.Equal("C001004.OSH", mfrm.txtOSFile.Text)
+        Assert.True(File.Exists(PeldeVia.objSettings.strDECreatePath & "/C001004.OSH"))
         ' Publish one sends the file that export one wrote to the rep's folder on the host.
         Run("btnPublishOS_Click")
         Assert.Equal("File published successfully.", mfrm.lblActiveMessage.Text)
-        Assert.True(File.Exists(HostServerTests.HostFolder("DACOFF", "S7", mfrm.txtOSFile.Text)))
+        Dim strHostFile As String = HostServerTests.HostFolder("DACOFF", "S7", "C001004.OSH")
+        Assert.True(File.Exists(strHostFile))
+        ' Publish all sends it again, with the rep's other customers' files.
+        File.Delete(strHostFile)
         mfrm.chkCreateAll.Checked = True
         Run("btnExportos_Click")
         mfrm.chkPublishAll.Checked = True
         Run("btnPublishOS_Click")
         Assert.Equal("Files published successfully.", mfrm.lblActiveMessage.Text)
-        Assert.True(File.Exists(HostServerTests.HostFolder("DACOFF", "S7/C001001.OSH")))
+        Assert.True(File.Exists(strHostFile))
     End Sub
 
 End Class

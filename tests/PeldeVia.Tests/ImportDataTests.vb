@@ -9,12 +9,10 @@ Imports System.Windows.Forms
 Public Class ImportDataTests
     Inherits FormTest(Of PeldeVia.diaSLImport)
 
-    ''' <summary>Writes a file into the program's folder (inventory files: its export folder) and
-    ''' opens the dialog, which lists it.</summary>
+    ''' <summary>Writes a file into the program's folder and opens the dialog, which lists it.</summary>
     Private Function Prepare(ByVal pstrPrefix As String, ByVal ParamArray pstrRows() As String) As String
         Dim strFile As String = pstrPrefix & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper & ".CSV"
-        Dim strFolder As String = If(pstrPrefix = "INV", PeldeVia.objSettings.strLocalExportPath, PeldeVia.objSettings.strPath)
-        File.WriteAllLines(strFolder.Replace("\", "/") & "/" & strFile, pstrRows)
+        File.WriteAllLines(PeldeVia.objSettings.strPath & "/" & strFile, pstrRows)
         mfrm.Show()
         Application.DoEvents()
         Return strFile

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Settings > Inventory (diaSLInventory): a customer's sales orders into a sample SALES file, and
-''' the clear-inventory batch (the items grid into an INV file, loaded and made a batch).
+''' the clear-inventory file from the items grid, and a remote INV file made an inventory batch.
 ''' </summary>
 Public Class InventoryTests
     Inherits FormTest(Of PeldeVia.diaSLInventory)
@@ -28,13 +28,25 @@ Public Class InventoryTests
     End Sub
 
     <Fact>
-    Public Sub ClearInventoryBatchFromTheItemsGrid()
-        Run("btnRefresh_Click")
+    Public Sub ClearInventoryWritesTenOfEachItemsStandardSellUnit()
+        Dim strFile As String = PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/")
+        If File.Exists(strFile) Then File.Delete(strFile)
+        ' A button clicks only while its tab is the one shown.
+        mfrm.TabControl1.SelectedTab = mfrm.TabPage1
+        Application.DoEvents()
+        mfrm.btnLoadClear.PerformClick()
+        mfrm.btnUpdate.PerformClick()
+        mfrm.btnCreateClear.PerformClick()
         Dim dtItems As DataTable = CType(mfrm.dg.DataSource, DataTable)
-        dtItems.Select("ItemNum = 100")(0)("Unit2Qty") = 2
-        Run("btnExport_Click")
-        Dim strFile As String = Path.GetFileName(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/"))
-        Assert.Equal("100,2,2", File.ReadAllText(PeldeVia.objSettings.strInventoryPathFile.Replace("\", "/")).Trim)
+        Assert.Contains("100,1,10", File.ReadAllLines(strFile))
+        Assert.Equal(dtItems.Rows.Cast(Of DataRow).Select(Function(r) r("ItemNum") & "," & r("SSU") & ",10"), File.ReadAllLines(strFile))
+    End Sub
+
+    <Fact>
+    Public Sub RemoteFileInTheProgramFolderBecomesInventoryBatch()
+        Dim strFile As String = "INV" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper & ".CSV"
+        Dim strPathFile As String = PeldeVia.objSettings.strPath & "/" & strFile
+        File.WriteAllLines(strPathFile, {"100,2,2", "888,1,1"})
         ' Review Remote File lists the file when the dialog loads, and loads the listed file.
         Run("diaSLInventory_Load")
         Assert.Contains(strFile, mfrm.cboFiles.Items.Cast(Of Object).Select(Function(i) mfrm.cboFiles.GetItemText(i)))
@@ -44,7 +56,9 @@ Public Class InventoryTests
         Dim drLoaded As DataRow = CType(mfrm.dg2.DataSource, DataTable).Rows(0)
         Assert.Equal({"100", "2", "2", "201", "1"}, {drLoaded("ItemNum"), drLoaded("Unit"), drLoaded("Qty"), drLoaded("ItemOID"), drLoaded("SSU")}.Select(Function(v) CStr(v)).ToArray)
         Run("btnCreateBatch_Click")
+        ' The unknown item's line is left out of the batch.
         Assert.Equal("201:2", DatabaseTests.Query("select ItemOID, Unit2Qty from seltavo.InvBatchDetail where BatchOID = (select max(ObjID) from seltavo.InvBatch)").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1)).Single)
+        File.Delete(strPathFile)
     End Sub
 
 End Class
