@@ -116,6 +116,7 @@ Public Class clsDEOrderSheet ' Data Entry Order Sheet
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCn IsNot Nothing Then sqlCn.Dispose()
             Return False
         End Try
     End Function
@@ -210,6 +211,7 @@ Public Class clsDEOrderSheet ' Data Entry Order Sheet
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCn IsNot Nothing Then sqlCn.Dispose()
             Return False
         End Try
     End Function
@@ -311,6 +313,7 @@ Public Class clsDEOrderSheet ' Data Entry Order Sheet
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCn IsNot Nothing Then sqlCn.Dispose()
             Return False
         End Try
     End Function
@@ -425,9 +428,9 @@ Public Class clsDEOrderSheet ' Data Entry Order Sheet
             If Not Directory.Exists(strPath) Then
                 Directory.CreateDirectory(strPath)
             End If
-            Dim outputWriter As StreamWriter = New StreamWriter(mstrFile)
-            outputWriter.WriteLine(pstrData)
-            outputWriter.Close()
+            Using outputWriter As StreamWriter = New StreamWriter(mstrFile)
+                outputWriter.WriteLine(pstrData)
+            End Using
             Return True
 
         Catch ex As Exception
