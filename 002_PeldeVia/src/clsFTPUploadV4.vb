@@ -59,7 +59,7 @@ Public Class clsFTPUploadV4
             pstrLog &= "Upload to to Server: " & pstrPathFile & vbNewLine
 
             'Check file
-            If System.IO.File.Exists(pstrPathFile) = False Then System.IO.File.WriteAllText(pstrPathFile, "test on " & Now)
+            If System.IO.File.Exists(pstrPathFile) = False AndAlso strFolder = objSettings.strHostDACFolder Then System.IO.File.WriteAllText(pstrPathFile, "test on " & Now)
 
             'Upload File
             If blnConnected Then
@@ -81,7 +81,7 @@ Public Class clsFTPUploadV4
             End If
 
             pstrLog &= "Uploading file..."
-            ftps.UploadFile(pstrPathFile, pstrFile)
+            ftps.UploadFile(pstrPathFile, strFolder & "/" & pstrFile)
 
             pstrLog &= "Attempting to close connection to " & ftps.ServerAddress & ". "
             ftps.Close()
@@ -91,7 +91,12 @@ Public Class clsFTPUploadV4
         Catch exServer As Exception
             'GENERAL ERROR
             mstrError = exServer.Message
+            pstrError = mstrError
             pstrLog &= mstrError
+            Try
+                If ftps.IsConnected Then ftps.Close()
+            Catch
+            End Try
             Return False
         End Try
     End Function
@@ -134,6 +139,10 @@ Public Class clsFTPUploadV4
             'GENERAL ERROR
             mstrError = exServer.Message
             pstrLog &= mstrError
+            Try
+                If ftps.IsConnected Then ftps.Close()
+            Catch
+            End Try
             Return False
         End Try
     End Function
