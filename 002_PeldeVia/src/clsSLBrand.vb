@@ -93,6 +93,7 @@ Public Class clsSLBrand
         ' strError.
         mstrError = ""
         intCount = 0
+        Dim blnFillOK As Boolean = True
 
         '2 with cnn, fill obj props from current values
         Try
@@ -107,7 +108,12 @@ Public Class clsSLBrand
             ' wins.
             While dr.Read()
                 'fill the properties from each record
-                FillBrandRecord(dr)
+                If Not FillBrandRecord(dr) Then
+                    blnFillOK = False
+                    mblnBrandLoaded = False
+                    gclsSLSettings.WriteToLogFile(2, mstrError)
+                    Exit While
+                End If
                 intCount = intCount + 1
                 mblnBrandLoaded = True
             End While
@@ -135,9 +141,9 @@ Public Class clsSLBrand
             objConn.Close()
             objConn.Dispose()
             objConn = Nothing
-            ' True here means only that cleanup finished. A query failure still returns True, with
-            ' the message in strError.
-            LoadBrandByOID = True
+            ' True here means cleanup finished and every matched row was copied. A query failure
+            ' still returns True, with the message in strError.
+            LoadBrandByOID = blnFillOK
         Catch ex As Exception
             mstrError = "Problem finding Brand. " & ex.Message
             gclsSLSettings.WriteToLogFile(2, mstrError)
