@@ -82,7 +82,7 @@ Public Class clsSLBrands
         Dim strSQL As String = ""   'SQL statment
         Dim objConn As New SqlClient.SqlConnection
         Dim objComm As New SqlClient.SqlCommand
-        Dim dr As SqlClient.SqlDataReader 'to hold records
+        Dim dr As SqlClient.SqlDataReader = Nothing 'to hold records
         Dim strImportFile As String = ""
 
         Try '1
@@ -167,6 +167,8 @@ Public Class clsSLBrands
         Catch ex As Exception '1
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If Not dr Is Nothing Then dr.Close()
+            If Not objConn Is Nothing Then objConn.Dispose()
             LoadDBBrands = False
         End Try
     End Function
@@ -272,6 +274,8 @@ Public Class clsSLBrands
             Exit Function
 
         Catch ex As Exception
+            mstrError = ex.Message
+            mstrMessage = "file could not be created."
             CreateClassesFile = False
         End Try
     End Function
