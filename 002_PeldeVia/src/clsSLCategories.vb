@@ -73,7 +73,7 @@ Public Class clsSLCategories
     ''' </summary>
     Public Function LoadDBCategories() As Boolean
         Dim cmd As SqlCommand
-        Dim dr As SqlDataReader
+        Dim dr As SqlDataReader = Nothing
         Dim strSQL As String = ""
         Dim cnnSLSQL As SqlConnection = New SqlConnection()
         cmd = New SqlCommand()
@@ -144,6 +144,8 @@ Public Class clsSLCategories
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & Me.strError)
+            If dr IsNot Nothing Then dr.Close()
+            If cnnSLSQL IsNot Nothing Then cnnSLSQL.Dispose()
             Return False
         End Try
 
@@ -345,8 +347,8 @@ Public Class clsSLCategories
         End Try
     End Function
     ''' <summary>
-    ''' Returns True when the file is missing, when reading its time fails, or when it was created
-    ''' on an earlier calendar day. Subtracting the creation date at midnight makes a file from
+    ''' Returns True when the file is missing, when reading its time fails, or when it was last
+    ''' written on an earlier calendar day. Subtracting the write date at midnight makes a file from
     ''' 23:50 yesterday expire at 00:10 today (24 h 20 min, Days = 1), while a file from 08:00 today
     ''' does not.
     ''' </summary>
@@ -354,7 +356,7 @@ Public Class clsSLCategories
         Try
             If System.IO.File.Exists(Me.strPathFile) Then
                 Dim dtNow As DateTime = DateTime.Now
-                Dim dtCreate As DateTime = System.IO.File.GetCreationTime(Me.strPathFile)
+                Dim dtCreate As DateTime = System.IO.File.GetLastWriteTime(Me.strPathFile)
 
                 Dim tsTimeDiff As TimeSpan = dtNow.Subtract(dtCreate.Date)
                 If tsTimeDiff.Days > 0 Then
