@@ -8,8 +8,8 @@ Public Class clsSLCategory
     Private mstrError As String = ""
 
     ''' <summary>
-    ''' This flag is only ever set to True, never reset. After one successful load it stays True
-    ''' even when a later lookup finds nothing.
+    ''' This flag is reset at the start of each lookup and set to True only when a row is read,
+    ''' so it is False when a later lookup finds nothing.
     ''' </summary>
     Private mblnCategoryLoaded As Boolean = False
 
@@ -90,6 +90,10 @@ Public Class clsSLCategory
 
         mstrError = ""
         intCount = 0
+        mblnCategoryLoaded = False
+        mintObjID = 0
+        mstrNum = ""
+        mstrName = ""
         Try
             strSQL = "Select * from seltavo.category where objid = @OID "
             cmd = New SqlCommand(strSQL, cnn)
@@ -165,6 +169,10 @@ Public Class clsSLCategory
 
         mstrError = ""
         intCount = 0
+        mblnCategoryLoaded = False
+        mintObjID = 0
+        mstrNum = ""
+        mstrName = ""
         Try
             strSQL = "Select * from seltavo.category where num = @Num "
             cmd = New SqlCommand(strSQL, cnn)
@@ -236,6 +244,10 @@ Public Class clsSLCategory
 
         mstrError = ""
         intCount = 0
+        mblnCategoryLoaded = False
+        mintObjID = 0
+        mstrNum = ""
+        mstrName = ""
         Try
             strSQL = "Select * from seltavo.category where name = @Name "
             cmd = New SqlCommand(strSQL, cnn)
