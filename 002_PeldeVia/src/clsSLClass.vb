@@ -117,6 +117,7 @@ Public Class clsSLClass
         Try
 
 
+            mblnClassLoaded = False
             strSQL = "Select * from seltavo.class where objid = @OID "
 
             cmdSQL = New SqlClient.SqlCommand(strSQL, cnnSQL)
@@ -128,12 +129,12 @@ Public Class clsSLClass
             ' row read wins.
             While drData.Read
 
-                FillClassRecord(drData)
-
-                'Increment your counter for comparison if no records exist
-                intRecords += 1
-                'Tell the user that the record is loaded
-                mblnClassLoaded = True
+                If FillClassRecord(drData) Then
+                    'Increment your counter for comparison if no records exist
+                    intRecords += 1
+                    'Tell the user that the record is loaded
+                    mblnClassLoaded = True
+                End If
             End While
             'Loop back
             'Check to see if records were loaded
@@ -152,8 +153,8 @@ Public Class clsSLClass
 
         Catch exAll As Exception
             ' After a failed query the fields keep whatever they held before. blnClassLoaded is
-            ' only ever set to True, never back to False, so it stays True after a later lookup
-            ' that finds nothing.
+            ' reset to False before each lookup, so it stays False when the query fails or finds
+            ' nothing.
             mstrError = exAll.Message
             gclsSLSettings.WriteToLogFile(2, mstrError)
         End Try
@@ -219,6 +220,7 @@ Public Class clsSLClass
         Try
 
 
+            mblnClassLoaded = False
             strSQL = "Select * from seltavo.class where num = @Num "
 
             cmdSQL = New SqlClient.SqlCommand(strSQL, cnnSQL)
@@ -228,12 +230,12 @@ Public Class clsSLClass
 
             While drData.Read
 
-                FillClassRecord(drData)
-
-                'Increment your counter for comparison if no records exist
-                intRecords += 1
-                'Tell the user that the record is loaded
-                mblnClassLoaded = True
+                If FillClassRecord(drData) Then
+                    'Increment your counter for comparison if no records exist
+                    intRecords += 1
+                    'Tell the user that the record is loaded
+                    mblnClassLoaded = True
+                End If
             End While
             'Loop back
             'Check to see if records were loaded
@@ -315,6 +317,7 @@ Public Class clsSLClass
         Try
 
 
+            mblnClassLoaded = False
             strSQL = "Select * from seltavo.Class where name = @Name "
 
             cmdSQL = New SqlClient.SqlCommand(strSQL, cnnSQL)
@@ -324,12 +327,12 @@ Public Class clsSLClass
 
             While drData.Read
 
-                FillClassRecord(drData)
-
-                'Increment your counter for comparison if no records exist
-                intRecords += 1
-                'Tell the user that the record is loaded
-                mblnClassLoaded = True
+                If FillClassRecord(drData) Then
+                    'Increment your counter for comparison if no records exist
+                    intRecords += 1
+                    'Tell the user that the record is loaded
+                    mblnClassLoaded = True
+                End If
             End While
             'Loop back
             'Check to see if records were loaded
@@ -371,7 +374,7 @@ Public Class clsSLClass
 #Region "Private Methods"
 
     ''' <summary>
-    ''' The loaders ignore this result. A row that fails conversion is still counted and still sets
+    ''' The loaders check this result. A row that fails conversion is not counted and does not set
     ''' blnClassLoaded.
     ''' </summary>
     Private Function FillClassRecord(ByVal pdr As SqlClient.SqlDataReader) As Boolean
@@ -379,12 +382,16 @@ Public Class clsSLClass
         'define the classes internal variables
 
         Try
-            ' A null or non-convertible column throws here. Fields assigned before the failing one
-            ' keep their new values, and later ones keep their old values.
-            intObjID = CInt(pdr("objid"))
-            strNum = CStr(pdr("Num"))
-            strName = CStr(pdr("Name"))
-            lngCatOID = CLng(pdr("CategoryOID"))
+            ' A null or non-convertible column throws here. All columns are converted before any
+            ' field is assigned, so on failure every field keeps its old value.
+            Dim intNewObjID As Integer = CInt(pdr("objid"))
+            Dim strNewNum As String = CStr(pdr("Num"))
+            Dim strNewName As String = CStr(pdr("Name"))
+            Dim lngNewCatOID As Long = CLng(pdr("CategoryOID"))
+            intObjID = intNewObjID
+            strNum = strNewNum
+            strName = strNewName
+            lngCatOID = lngNewCatOID
             FillClassRecord = True
 
         Catch exAll As Exception
