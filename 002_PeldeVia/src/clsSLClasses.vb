@@ -88,7 +88,7 @@ Public Class clsSLClasses
         Dim cnnSQL As New SqlClient.SqlConnection
         'define the SQL Command Object
         Dim cmdSQL As New SqlClient.SqlCommand
-        Dim drData As SqlClient.SqlDataReader
+        Dim drData As SqlClient.SqlDataReader = Nothing
         Dim strDefaultClass As String = ""
 
         Try
@@ -163,6 +163,8 @@ Public Class clsSLClasses
             'I should log an error,
             mstrError = exAll.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & Me.strError)
+            If drData IsNot Nothing Then drData.Close()
+            If cnnSQL IsNot Nothing Then cnnSQL.Dispose()
             LoadDBClasses = False
         End Try
 
@@ -190,9 +192,12 @@ Public Class clsSLClasses
 
             strField = ""
             strLine = ""
-            ' Reading the count triggers the load. If the load fails, the table stays empty, the
-            ' loop does nothing and no file is written.
-            intCount = Me.intDBClassCount
+            ' An empty table triggers the load. If the load fails, the function returns False and
+            ' no file is written.
+            If mdtDBClasses Is Nothing OrElse mdtDBClasses.Rows.Count = 0 Then
+                If Not LoadDBClasses() Then Return False
+            End If
+            intCount = mdtDBClasses.Rows.Count
 
             For intCount = 0 To mdtDBClasses.Rows.Count - 1
                 'customer number not used 1-48
@@ -250,7 +255,7 @@ Public Class clsSLClasses
 
             Return True
         Catch ex As Exception
-            ' Returns False without setting strError, so the cause is lost.
+            mstrError = ex.Message
             Return False
         End Try
 
