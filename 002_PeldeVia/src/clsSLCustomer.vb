@@ -411,6 +411,7 @@ Public Class clsSLCustomer
         ' but never strError. If the open failed, ExecuteReader throws on the closed connection,
         ' and that message lands in strError instead.
         mstrError = ""
+        mblnCustomerLoaded = False
 
         intRecCnt = 0
 
@@ -432,9 +433,9 @@ Public Class clsSLCustomer
                 FillCustomerRecord(dr)
                 intRecCnt = intRecCnt + 1
                 ' This is set even when FillCustomerRecord returns False; strError then holds its
-                ' message and some fields may keep earlier values. Nothing here sets it back to
-                ' False, so a later lookup on the same instance that finds nothing still reports
-                ' the earlier load.
+                ' message and some fields may keep earlier values. It is set back to False before
+                ' each query, so a later lookup on the same instance that finds nothing reports
+                ' no load.
                 mblnCustomerLoaded = True
             End While
 
