@@ -165,7 +165,7 @@ Public Class clsSLCustomerPrice
       ' Without a tax jurisdiction no stamp is applied, and the price stays at the contract or
       ' list price after a message box.
       If mobjTaxJurisdiction.LoadObjects(mlngCustomerNumber) Then
-        InternalCalculateTaxStamp()
+        If Not InternalCalculateTaxStamp() Then Throw New Exception(mstrError)
         mstrPriceDetails = mstrTaxStampComment
         mcurPrice = mcurUnitTaxStampedPrice
         InternalCalculateOtherTax()
@@ -309,11 +309,11 @@ Public Class clsSLCustomerPrice
             sngFactor = 1.0
             If pintToUnit < pintFromUnit Then
               For intLoop = pintToUnit + 1 To pintFromUnit
-                sngFactor = sngFactor / Me.intUnitMultiplier(intIndex)
+                sngFactor = sngFactor / Me.intUnitMultiplier(intLoop)
               Next intLoop
             ElseIf pintToUnit > pintFromUnit Then
               For intLoop = pintFromUnit + 1 To pintToUnit
-                sngFactor = sngFactor * Me.intUnitMultiplier(intIndex)
+                sngFactor = sngFactor * Me.intUnitMultiplier(intLoop)
               Next intLoop
             End If
           End If
@@ -543,6 +543,7 @@ Public Class clsSLCustomerPrice
     ' plus the unit discount times quantity. Sales tax is always 0 at this point.
     Try
       mcurFinalExtendedNetCost = FormatNumber(mcurUnitNetCost * mlngQuantity, 2)
+      mcurFinalExtendedPrice = FormatNumber(mcurPrice * mlngQuantity, 2)
       If mcurOverrideUnitPrice <> modSLGlobal.curcSELTAVONull Then
         mcurFinalTotalPrice = mcurOverrideExtendedPrice + mcurExtendedSalesTax
       Else
