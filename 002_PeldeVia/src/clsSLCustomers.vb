@@ -74,7 +74,7 @@ Public Class clsSLCustomers
         Dim strCommand As String = ""
         Dim Cnn As SqlClient.SqlConnection = New SqlClient.SqlConnection
         Dim objCmd As SqlClient.SqlCommand = New SqlClient.SqlCommand
-        Dim objDR As SqlClient.SqlDataReader
+        Dim objDR As SqlClient.SqlDataReader = Nothing
         Dim strReaderError As String = ""
 
         ' Each inner step rethrows as a plain Exception. The outer catch logs it, leaves the
@@ -149,6 +149,8 @@ Public Class clsSLCustomers
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & CStr(Today) & ": " & strError)
+            If objDR IsNot Nothing Then objDR.Close()
+            If Cnn IsNot Nothing Then Cnn.Dispose()
             Return False
         End Try
 
@@ -315,6 +317,7 @@ Public Class clsSLCustomers
 
 
         Catch ex As Exception
+            mstrError = ex.Message
             Return False
         End Try
 
@@ -383,6 +386,7 @@ Public Class clsSLCustomers
             End If
 
             strContents = ""
+            mstrProblemContents = ""
             For i = 0 To dg.Rows.Count - 1
 
                 ' A cell whose Value is Nothing makes ToString throw. The call then returns False
@@ -437,6 +441,8 @@ Public Class clsSLCustomers
             If strTest.Trim.Length > pintLen Then
                 mstrProblemContents = mstrProblemContents & "Too Long (" & pintLen.ToString & "): " & pstrValue & vbCrLf
                 strTest = strTest.Trim.Substring(0, pintLen)
+            ElseIf strTest.Length > pintLen Then
+                strTest = strTest.Trim
             End If
 
             If strTest.Length < pintLen Then
@@ -512,11 +518,11 @@ Public Class clsSLCustomers
 
         Try
             If IO.File.Exists(strPathFile) Then
-                ' Measured from midnight of the creation day, so any file made before today counts
+                ' Measured from midnight of the last write day, so any file made before today counts
                 ' as expired. Example: made yesterday at 23:00 and checked at 00:30 gives 24.5
                 ' hours, Days = 1, so it is rebuilt. A file made earlier today gives Days = 0 and
                 ' is kept.
-                Dim tsDif As TimeSpan = DateTime.Now.Subtract(IO.File.GetCreationTime(strPathFile).Date)
+                Dim tsDif As TimeSpan = DateTime.Now.Subtract(IO.File.GetLastWriteTime(strPathFile).Date)
                 If tsDif.Days > 0 Then
                     Return True
                 End If
