@@ -167,6 +167,7 @@ Public Class clsSLInvBatch
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & Me.strError)
+            If sqlConnect IsNot Nothing Then sqlConnect.Dispose()
             Return False
         End Try
 
@@ -324,6 +325,7 @@ Public Class clsSLInvBatch
             Dim strHostFile As String = objSettings.strPath
 
             If Not Directory.Exists(mstrDirectory) Then Directory.CreateDirectory(mstrDirectory)
+            If Not Directory.Exists(objSettings.strLocalImportPath) Then Directory.CreateDirectory(objSettings.strLocalImportPath)
 
             Dim strContents As String = ""
 
@@ -365,7 +367,7 @@ Public Class clsSLInvBatch
     ''' Writes one fixed-width record per grid row. Cell 0 is not padded. Cells 1 to 7 take 6, 35,
     ''' 30, 30, 2, 6 and 6 characters. Cell 1 is zero-filled on the left and the rest are
     ''' space-filled on the right. The lines are appended to the file from ClearFile, together with
-    ''' the accumulated problem text.
+    ''' the problem text found in this call.
     ''' </summary>
     Public Function WriteToFile(ByVal pstrFile As String, ByVal dg As DataGridView) As Boolean
 
@@ -378,6 +380,7 @@ Public Class clsSLInvBatch
             If Not Directory.Exists(strLocalPath) Then Directory.CreateDirectory(strLocalPath)
 
             Dim strContents As String = ""
+            Dim intProblemStart As Integer = mstrProblemContents.Length
 
             For i As Integer = 0 To dg.Rows.Count - 1
                 strContents &= dg.Rows(i).Cells(0).Value.ToString
@@ -404,7 +407,7 @@ Public Class clsSLInvBatch
             Next
 
             System.IO.File.AppendAllText(mstrFile, strContents)
-            System.IO.File.AppendAllText(mstrProblemFile, mstrProblemContents)
+            System.IO.File.AppendAllText(mstrProblemFile, mstrProblemContents.Substring(intProblemStart))
 
 
             Return True
@@ -500,8 +503,8 @@ Public Class clsSLInvBatch
 
 
     ''' <summary>
-    ''' Returns True when the file is missing, was created before today, or its date cannot be read.
-    ''' The difference is measured from midnight of the creation day. Example: created yesterday at
+    ''' Returns True when the file is missing, was last written before today, or its date cannot be read.
+    ''' The difference is measured from midnight of the day it was written. Example: written yesterday at
     ''' 23:00 and checked at 08:00 gives 1 day 8 hours, so Days is 1 and the file is expired.
     ''' Created today at 06:00 gives under one day, so it is not expired.
     ''' </summary>
@@ -512,7 +515,7 @@ Public Class clsSLInvBatch
             If File.Exists(strPathFile) Then
 
                 Dim dtmToday As DateTime = Date.Now
-                Dim dtmCreated As DateTime = File.GetCreationTime(strPathFile)
+                Dim dtmCreated As DateTime = File.GetLastWriteTime(strPathFile)
 
                 tspDiff = dtmToday.Subtract(dtmCreated.Date)
 
@@ -615,7 +618,7 @@ Public Class clsSLInvBatch
                 mdtINVFile.Columns.Add("Notes")     'add notes/errors
             End If
 
-            LoadFile()
+            If Not LoadFile() Then Return False
 
             LoadInvFile = True
 
@@ -764,9 +767,9 @@ Public Class clsSLInvBatch
         Try
 
             Dim strFullFilename As String = objSettings.strPath & "\" & pstrFilename
+            Dim FileReader As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
 
             Try
-                Dim FileReader As Microsoft.VisualBasic.FileIO.TextFieldParser
                 Dim Line As String()
                 Dim dr As DataRow
                 Dim intCol As Integer
@@ -841,6 +844,7 @@ Public Class clsSLInvBatch
 
             Catch ex As Exception
                 mstrError = ex.Message
+                If FileReader IsNot Nothing Then FileReader.Dispose()
                 Return False
             End Try
 
@@ -924,6 +928,8 @@ Public Class clsSLInvBatch
         Catch ex As Exception
             'Response back with the error
             gclsSLSettings.WriteToLogFile(2, "Problem adding audit batch")
+            mstrError = ex.Message
+            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
             blnOK = False
         End Try
 
@@ -1040,11 +1046,16 @@ Public Class clsSLInvBatch
         End If
 
         'Check if line has been added
-        If blnOK Then
-            sqlTran.Commit()
-        Else
-            sqlTran.Rollback()
-        End If
+        Try
+            If blnOK Then
+                sqlTran.Commit()
+            Else
+                sqlTran.Rollback()
+            End If
+        Catch ex As Exception
+            mstrError = ex.Message
+            blnOK = False
+        End Try
 
         Try
 
@@ -1213,12 +1224,12 @@ Public Class clsSLInvBatch
             strSQL += " ,[ItemOID]"
 
 
-            ' Unit "0" or a single space writes the quantity to the item's standard sell unit
+            ' Unit "0", a blank or a single space writes the quantity to the item's standard sell unit
             ' column. Units 1 to 4 name the column directly. If no column is chosen, the VALUES
             ' list has one more value than the column list, so the insert fails and the batch
             ' rolls back.
             Select Case dr.Item("Unit")
-                Case "0", " "
+                Case "0", " ", ""
                     Select Case dr.Item("SSU")
                         Case 1
                             strSQL += " ,[Unit1Qty]"
