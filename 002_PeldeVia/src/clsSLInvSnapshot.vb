@@ -174,6 +174,8 @@ Public Class clsSLInvSnapshot
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(LogFile.Debug, "*** Error: " & Today & ": " & strError)
+            If rd IsNot Nothing Then rd.Close()
+            If cnn IsNot Nothing Then cnn.Dispose()
             Return False
         End Try
 
@@ -477,7 +479,7 @@ Public Class clsSLInvSnapshot
 
             Dim blnExp As Boolean
 
-            ' The file is rebuilt only when it is missing or was created before today. Otherwise
+            ' The file is rebuilt only when it is missing or was last written before today. Otherwise
             ' the existing file is published again.
             blnExp = isFileExpired()
             If blnExp Then
@@ -533,11 +535,11 @@ Public Class clsSLInvSnapshot
 
 
                 Dim fcDateTime As DateTime = DateTime.Now
-                Dim flDateTime As DateTime = File.GetCreationTime(strPathFile)
+                Dim flDateTime As DateTime = File.GetLastWriteTime(strPathFile)
                 Dim diff As System.TimeSpan
-                ' Measures from midnight of the creation date, so any file created before today
-                ' gives at least one day. For example, created yesterday at 23:50 and checked
-                ' today at 00:10 gives 24h10m, which is 1 day and so expired. Created today at
+                ' Measures from midnight of the last write date, so any file written before today
+                ' gives at least one day. For example, written yesterday at 23:50 and checked
+                ' today at 00:10 gives 24h10m, which is 1 day and so expired. Written today at
                 ' 00:01 and checked at 23:59 gives 0 days.
                 diff = fcDateTime.Subtract(flDateTime.Date)
                 Dim dd As Integer = 0
@@ -632,9 +634,8 @@ Public Class clsSLInvSnapshot
                 mdtINVFile.Columns.Add("Notes")
             End If
 
-            ' The result of LoadFile is not checked, so True is returned even when the file could
-            ' not be read.
-            LoadFile()
+            ' False is returned when the file could not be read.
+            If Not LoadFile() Then Return False
 
             Return True
         Catch exc As Exception
@@ -658,9 +659,8 @@ Public Class clsSLInvSnapshot
 
         Try
 
-            ' Reads from the export folder, not from objSettings.strPath where LoadInvFiles lists
-            ' the files.
-            iFile = New FileIO.TextFieldParser(mstrDirectory & "\" & strSelInvFile)
+            ' Reads from objSettings.strPath, where LoadInvFiles lists the files.
+            iFile = New FileIO.TextFieldParser(objSettings.strPath & "\" & strSelInvFile)
             iFile.TextFieldType = FieldType.Delimited
             iFile.SetDelimiters(",")
 
@@ -725,6 +725,7 @@ Public Class clsSLInvSnapshot
             Return True
         Catch exc As Exception
             mstrError = exc.Message
+            If iFile IsNot Nothing Then iFile.Dispose()
             Return False
         End Try
 
@@ -744,10 +745,10 @@ Public Class clsSLInvSnapshot
 
             strOldFilename = objSettings.strPath & "\" & pstrFilename
             ' Inserts yyyyMMddHHmmss before the extension, so INV01.CSV becomes INV01 plus 14
-            ' digits plus .CSV. Replace is case-sensitive, so a name ending in ".csv" is archived
-            ' under its own name.
-            strSaveFilename = pstrFilename.Replace(".CSV", Now.Year & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & _
-                                                            Now.Hour.ToString.PadLeft(2, "0") & Now.Minute.ToString.PadLeft(2, "0") & Now.Second.ToString.PadLeft(2, "0") & ".CSV")
+            ' digits plus .CSV. The match ignores case, so a name ending in ".csv" gets the
+            ' timestamp too.
+            strSaveFilename = Strings.Replace(pstrFilename, ".CSV", Now.Year & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & _
+                                                            Now.Hour.ToString.PadLeft(2, "0") & Now.Minute.ToString.PadLeft(2, "0") & Now.Second.ToString.PadLeft(2, "0") & ".CSV", 1, -1, CompareMethod.Text)
 
             strSaveFile = objSettings.strPath & "\" & pstrDestFolder & "\" & strSaveFilename
 
@@ -826,8 +827,7 @@ Public Class clsSLInvSnapshot
                     Try
 
                         sLine = iFile.ReadFields
-                        ' The same three-field rule as LoadFile applies: ItemOID, SSU and Notes
-                        ' line up only with exactly three fields.
+                        ' Lookup results always go into the ItemOID, SSU and Notes columns.
                         intQty = sLine.GetUpperBound(0)
 
                         If sLine IsNot Nothing Then
@@ -837,9 +837,9 @@ Public Class clsSLInvSnapshot
                                 dr.Item(intRow) = sLine(intRow).ToString
                             Next
 
-                            intItem = intRow
-                            intSSU = intRow + 1
-                            intNote = intRow + 2
+                            intItem = mdtINVFile.Columns("ItemOID").Ordinal
+                            intSSU = mdtINVFile.Columns("SSU").Ordinal
+                            intNote = mdtINVFile.Columns("Notes").Ordinal
 
                             objItem = New clsSLItem
                             If Not objItem.LoadItemByNumber(dr.Item(0)) Then
@@ -872,6 +872,7 @@ Public Class clsSLInvSnapshot
                 Return True
             Catch exc As Exception
                 mstrError = exc.Message
+                If iFile IsNot Nothing Then iFile.Dispose()
                 Return False
             End Try
 
@@ -920,8 +921,12 @@ Public Class clsSLInvSnapshot
             gclsSLSettings.WriteToLogFile(LogFile.invCountImport, "Connection exception: " & Today & ": " & exc.Message)
         End Try
 
-        ' Connection failures above are only logged. If the connection is not open,
-        ' BeginTransaction throws straight out to the caller, with nothing to roll back.
+        ' Connection failures above are only logged. If the connection is not open, False is
+        ' returned with nothing to roll back.
+        If cnn.State <> ConnectionState.Open Then
+            cnn.Dispose()
+            Return False
+        End If
         trans = cnn.BeginTransaction()
         mstrError = ""
 
@@ -1030,9 +1035,9 @@ Public Class clsSLInvSnapshot
                     ElseIf intRows > 1 Then
                         gclsSLSettings.WriteToLogFile(LogFile.invCountImport, "Added All RO Lines's for " & drInvLine.Item("ItemNum") & " Line: " & intCnt.ToString)
                     ElseIf intRows = 0 Then
-                        gclsSLSettings.WriteToLogFile(LogFile.invCountImport, "No RO Lines exist for " & drInvLine.Item("Item") & " Line: " & intCnt.ToString)
+                        gclsSLSettings.WriteToLogFile(LogFile.invCountImport, "No RO Lines exist for " & drInvLine.Item("ItemNum") & " Line: " & intCnt.ToString)
                     Else
-                        gclsSLSettings.WriteToLogFile(LogFile.Debug, "Problem Adding RO Lines " & drInvLine.Item("Item") & " Line: " & intCnt.ToString)
+                        gclsSLSettings.WriteToLogFile(LogFile.Debug, "Problem Adding RO Lines " & drInvLine.Item("ItemNum") & " Line: " & intCnt.ToString)
                         blnGood = False
                         GoTo CustomerExit
                     End If
@@ -1216,12 +1221,12 @@ CustomerExit:
             strSQL = strSQL & " ,[SubLineNum]"
             strSQL = strSQL & " ,[Status]"
             strSQL = strSQL & " ,[ItemOID]"
-            ' Unit must be "0", a single space, or "1" to "4". Any other value, including an empty
-            ' field, adds no quantity column while a quantity value is still appended. The column
+            ' Unit must be "0", a single space, an empty field, or "1" to "4". Any other value
+            ' adds no quantity column while a quantity value is still appended. The column
             ' and value counts then differ, and the insert fails and rolls back the batch.
             Select Case dr.Item("Unit")
-                Case "0", " " ' if no unit selected in file then use SSU
-                    ' For unit "0" or a space, the item's standard sell unit picks the column. SSU
+                Case "0", " ", "" ' if no unit selected in file then use SSU
+                    ' For unit "0", a space or an empty field, the item's standard sell unit picks the column. SSU
                     ' 0 only occurs on not-found rows, which never reach here.
                     Select Case dr.Item("SSU")
                         Case 1
