@@ -85,7 +85,16 @@ CREATE TABLE [seltavo].[Item] (
     [Unit4Width] [decimal](18,4) NULL,
     [Unit4Height] [decimal](18,4) NULL,
     [Unit4Depth] [decimal](18,4) NULL,
-    [Unit1Ounces] [decimal](18,4) NULL
+    [Unit1Ounces] [decimal](18,4) NULL,
+    [ClsID] [int] NOT NULL,
+    [ObjInstance] [int] NULL,
+    [ObjCreated] [datetime] NOT NULL,
+    [ObjCreatedByOID] [int] NULL,
+    [ObjModified] [datetime] NOT NULL,
+    [ObjModifiedByOID] [int] NULL,
+    [ObjDeleted] [int] NOT NULL,
+    [ObjReadOnly] [int] NULL,
+    [ObjValid] [int] NULL
 ) ON [PRIMARY]
 GO
 CREATE TABLE [seltavo].[ScanCode] (

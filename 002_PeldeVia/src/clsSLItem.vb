@@ -1177,11 +1177,11 @@ Public Class clsSLItem
             mdr = cmd.ExecuteReader
 
             ' Every matching row is filled into this same instance, so when several rows
-            ' match, the last one read wins. Fill's return value is ignored, so a row that
-            ' fails part way leaves that row's first fields mixed with earlier values.
+            ' match, the last one read wins. A row that fails part way stops the loop, is not
+            ' counted, and makes the method return False.
             While mdr.Read
                 'Fill this object with data.
-                Fill(mdr)
+                If Not Fill(mdr) Then Exit While
                 intCount = intCount + 1
             End While
 
@@ -1212,11 +1212,10 @@ Public Class clsSLItem
             cnn.Close()
             cnn.Dispose()
             cnn = Nothing
-            ' Returns True whenever cleanup succeeds, even when the connection failed to open,
-            ' the query threw or no row matched. strError is cleared before the query and is
-            ' the only sign of those failures. It also carries the message of any row that
-            ' Fill could not convert.
-            Return True
+            ' Returns True only when at least one row was filled and no error was recorded.
+            ' strError is cleared before the query and carries the message of a failed query
+            ' or of any row that Fill could not convert.
+            Return mstrError = "" AndAlso intCount > 0
         Catch ex As Exception
             mstrError = "Problem finding customer. " & ex.Message
             gclsSLSettings.WriteToLogFile(2, mstrError)
