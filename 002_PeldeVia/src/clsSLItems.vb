@@ -180,7 +180,12 @@ Public Class clsSLItems
       End If
 
 
-      dr = mdtItems.Rows.Find(aobjKey)
+      Dim adrFound() As DataRow = mdtItems.Select(strIDTColumn(2) & " = '" & aobjKey(0).Replace("'", "''") & "'")
+      If adrFound.Length > 0 Then
+        dr = adrFound(0)
+      Else
+        dr = Nothing
+      End If
       If dr Is Nothing Then
         ' NewRow is not added to the table, so a miss never grows the item list. The caller gets
         ' an item carrying the padded number and a placeholder name.
@@ -279,9 +284,11 @@ Public Class clsSLItems
     Try
       ' The table always has 29 columns named by strIDTColumn, in the same order as the fields in
       ' a file line.
-      For intCtr = 0 To 28
-        mdtItems.Columns.Add(strIDTColumn(intCtr))
-      Next
+      If mdtItems.Columns.Count = 0 Then
+        For intCtr = 0 To 28
+          mdtItems.Columns.Add(strIDTColumn(intCtr))
+        Next
+      End If
     Catch ex As Exception
       mstrError = "Error: InternalLoadItems - problem with columns. " & ex.Message
       Return False
@@ -367,9 +374,9 @@ Public Class clsSLItems
                 End If
 
               Catch ex2 As Exception
-                ' A line too short to hold the topic ends the whole read, not just that line.
-                ' Every line after it is ignored, and the rows read so far are kept.
-                Exit Do
+                ' A line too short to hold the topic, such as an empty line, is skipped, and
+                ' reading goes on with the next line.
+                Continue Do
               End Try
             ElseIf intColNum = 1 Then ' whse
               Try
@@ -503,6 +510,7 @@ Public Class clsSLItems
       Catch exSQL As Exception
         mstrError = exSQL.Message
         gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & Today & ": " & strError)
+        pSqlConnection.Dispose()
         Throw New Exception(mstrError)
       End Try
 
@@ -519,6 +527,8 @@ Public Class clsSLItems
       Catch exLoad As Exception
         mstrError = exLoad.Message
         gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & Today & ": " & strError)
+        pSqlDataReader.Close()
+        pSqlConnection.Dispose()
         Throw New Exception(mstrError)
 
       End Try
@@ -599,6 +609,7 @@ Public Class clsSLItems
         mstrError = exSQL.Message
         gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & Today & ": " & strError)
         gclsSLSettings.WriteToLogFile(2, "*** " & pstrSQL)
+        pSqlConnection.Dispose()
         Throw New Exception(mstrError)
       End Try
 
@@ -614,6 +625,8 @@ Public Class clsSLItems
       Catch exLoad As Exception
         mstrError = exLoad.Message
         gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & Today & ": " & strError)
+        pSqlDataReader.Close()
+        pSqlConnection.Dispose()
         Throw New Exception(mstrError)
 
       End Try
@@ -659,6 +672,7 @@ Public Class clsSLItems
         ' The file always starts with one empty line before any item record.
         sw.WriteLine("")
       End Using
+      System.IO.File.SetCreationTime(strPathFile, DateTime.Now)
 
       strTopic = ""
       strRecord = ""
@@ -895,12 +909,12 @@ Public Class clsSLItems
 
   Private Function formatYesNo(ByVal pstrvalue As String) As String
     Try
-      ' Only "1" gives "Y". "0", any other text and Nothing all give "N".
+      ' Only "1" or "Y" gives "Y". "0", any other text and Nothing all give "N".
       Select Case pstrvalue
 
         Case "0"
           pstrvalue = "N"
-        Case "1"
+        Case "1", "Y"
           pstrvalue = "Y"
         Case Else
           pstrvalue = "N"
@@ -935,7 +949,7 @@ Public Class clsSLItems
       ' path set here.
       mstrFile = objSettings.strLocalImportPath & "\" & pstrFile
       mstrProblemFile = objSettings.strLocalImportPath & "\" & "Problem" & pstrFile
-      Dim strPath As String = objSettings.strPath
+      Dim strPath As String = objSettings.strLocalImportPath
       Dim strErr As String = ""
 
       ' Check if exists... if not create path.
@@ -1081,6 +1095,9 @@ Public Class clsSLItems
         ' An overlong value is logged to the problem text and then cut after trimming. For
         ' example, a 40-character name at width 35 keeps its first 35 characters.
         strTest = strTest.Trim.Substring(0, pintLen)
+      End If
+      If strTest.Length > pintLen Then
+        strTest = strTest.Trim
       End If
       ' Values that fit are padded to the exact width. For example, "12" at width 6, left, with
       ' "0" gives "000012".
