@@ -17,8 +17,7 @@ Public Class clsSLMnfr
     Private Const strcClass As String = "clsSLMnfr"
     Private mstrError As String = ""
     ''' <summary>
-    ''' Set to True by the Load methods as soon as a row is read. No code in this class sets it back
-    ''' to False.
+    ''' Cleared at the start of each Load method and set from the result of filling each row read.
     ''' </summary>
     Private mblnMnfrLoaded As Boolean = False
 
@@ -114,6 +113,7 @@ Public Class clsSLMnfr
         mstrError = ""
         intRecs = 0
         Try
+            mblnMnfrLoaded = False
             strSQL = "Select * from seltavo.manufacturer where objid = @OID "
 
             cmd = New SqlCommand(strSQL, cnn)
@@ -126,9 +126,8 @@ Public Class clsSLMnfr
             ' If records have been found then read them
             '****************************************************************
             While (dr.Read())
-                FillMnfrRecord(dr)
+                mblnMnfrLoaded = FillMnfrRecord(dr)
                 intRecs = intRecs + 1
-                mblnMnfrLoaded = True
             End While
 
             '****************************************************************
@@ -205,6 +204,7 @@ Public Class clsSLMnfr
         intRecs = 0
 
         Try
+            mblnMnfrLoaded = False
             strSQL = "Select * from seltavo.Manufacturer where code = @Code "
 
             cmd = New SqlCommand(strSQL, cnn)
@@ -214,9 +214,8 @@ Public Class clsSLMnfr
             ' If records have been found then read them
             '****************************************************************
             While (dr.Read())
-                FillMnfrRecord(dr)
+                mblnMnfrLoaded = FillMnfrRecord(dr)
                 intRecs = intRecs + 1
-                mblnMnfrLoaded = True
             End While
             '****************************************************************
             ' See if records where displayed
@@ -290,6 +289,7 @@ Public Class clsSLMnfr
         intRecs = 0
 
         Try
+            mblnMnfrLoaded = False
             strSQL = "Select * from seltavo.Manufacturer where name = @Name "
 
             cmd = New SqlCommand(strSQL, cnn)
@@ -299,9 +299,8 @@ Public Class clsSLMnfr
             ' If records have been found then read them
             '****************************************************************
             While (dr.Read())
-                FillMnfrRecord(dr)
+                mblnMnfrLoaded = FillMnfrRecord(dr)
                 intRecs = intRecs + 1
-                mblnMnfrLoaded = True
             End While
             '****************************************************************
             ' See if records where displayed
@@ -341,8 +340,8 @@ Public Class clsSLMnfr
     ''' <summary>
     ''' Columns are read by name, so they must match the names in seltavo.Manufacturer. A NULL Code or
     ''' Name makes CStr throw. That error is caught and kept in mstrError, and any fields already
-    ''' assigned keep their new values. Callers do not check the return value, so a failed fill
-    ''' shows only in strError.
+    ''' assigned keep their new values. Callers set blnMnfrLoaded from the return value, and the
+    ''' error shows in strError.
     ''' </summary>
     Private Function FillMnfrRecord(ByVal pdr As SqlDataReader) As Boolean
 
