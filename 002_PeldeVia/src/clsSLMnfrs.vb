@@ -87,7 +87,7 @@ Public Class clsSLMnfrs
 
         Dim cmd As New SqlCommand
         Dim cnn As New SqlConnection
-        Dim dr As SqlDataReader
+        Dim dr As SqlDataReader = Nothing
         Dim strSQL As String = ""
         Dim strErrorFile As String = ""
 
@@ -172,6 +172,9 @@ Public Class clsSLMnfrs
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today() & ": " & strError)
             LoadDBMnfrs = False
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            If cnn IsNot Nothing Then cnn.Dispose()
         End Try
 
     End Function
