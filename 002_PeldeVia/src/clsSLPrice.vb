@@ -250,6 +250,8 @@ Public Class clsSLPrice
         Catch excpt As OleDb.OleDbException
         Catch excpt As InvalidExpressionException
         Catch excpt As Exception
+            mstrError = excpt.Message
+            gclsSLSettings.WriteToLogFile("Problem opening SQL connection: " & Today & ": " & strError)
         End Try
 
         Try
@@ -434,6 +436,7 @@ Public Class clsSLPrice
                                 curU1Price = 0
                             End If
                         Catch ex As Exception
+                            curU1Price = 0
                         End Try
                     End If
                     If curU2Price > 0 Then
@@ -501,6 +504,7 @@ Public Class clsSLPrice
                 sw.WriteLine(mstrCustItems)
             End Using
             If pblnFirstCust Then
+                mintPriceChangesV2 = mintPriceChanges
                 ' saves the first cust with the tag of 000000
                 Try
                     ' The first customer's block becomes a template. Every occurrence of its
@@ -738,6 +742,7 @@ Public Class clsSLPrice
                             gclsSLSettings.WriteToLogFile("...Could not zip file: " & strPathZip)
                         End If
                     Catch ex As Exception
+                        gclsSLSettings.WriteToLogFile("...Could not zip file: " & strPathZip & ": " & ex.Message)
                     End Try
                     If blnZipFile Then
                         'temporary just to get the orders
@@ -1004,6 +1009,7 @@ Public Class clsSLPrice
         Dim objPrice As New clsSELTAVOPrice
 
         Dim blnPriceChange As Boolean
+        Dim blnCustLoaded As Boolean = False
         Try
             ' The computed price columns can come back read-only from DataTable.Load; they are
             ' unlocked so priced values can be written back into the rows.
@@ -1028,9 +1034,11 @@ Public Class clsSLPrice
                         objCust = Nothing
                     End If
                     objCust = New clsSELTAVOCustomer
+                    blnCustLoaded = True
                     If Not objCust.GetObject(lngCust) Then
+                        blnCustLoaded = False
                     End If
-                    lngCustCash = objCust.lngNum
+                    lngCustCash = lngCust
 
                     If Not objPrice Is Nothing Then
                         objPrice = Nothing
@@ -1042,6 +1050,7 @@ Public Class clsSLPrice
 
                     RaiseEvent UpdateCustomer(objCust.lngNum)
                 End If
+                If Not blnCustLoaded Then Continue For
                 ' LPC-only runs, and customers in the LPC group whose tax jurisdiction is "Non-Tax
                 ' Jurisdiction", are not priced; their rows go to the file with the query's list
                 ' prices.
@@ -1052,6 +1061,8 @@ Public Class clsSLPrice
                 Else
                     If lngItem <> lngItemCash Then
                         If Not objItem.GetObject(lngItem) Then
+                            lngItemCash = -1
+                            Continue For
                         End If
                         lngItemCash = objItem.lngNum
                         RaiseEvent UpdateCustomerItem(objCust.lngNum, objItem.lngNum)
@@ -1082,6 +1093,7 @@ Public Class clsSLPrice
                             End If
 skip100:
                         Catch ex As Exception
+                            dtrPrices.Item("U1Price") = 0
                         End Try
                     End If
                     curU1Price = dtrPrices.Item("U2Price")
@@ -1134,7 +1146,7 @@ skip100:
                 End If
                 ' Row 0 truncates the price file, so writing must stay after pricing and intRowID
                 ' must start at 0.
-                CreatePriceFileRow(intRowID, dtrPrices)
+                If Not CreatePriceFileRow(intRowID, dtrPrices) Then Throw New Exception("File in use")
                 intRowID += 1
 
                 ' Cancelling leaves the rows written so far in the file and still returns True.
@@ -1416,7 +1428,7 @@ skip100:
             Dim BufferBlockSize As Integer = 65536
             ' Append mode keeps earlier exports. UTF-8 writes a byte order mark only at the start
             ' of a new or empty file.
-            Dim outfile As StreamWriter = New StreamWriter(strPathFile, True, System.Text.Encoding.UTF8, BufferBlockSize)
+            Using outfile As StreamWriter = New StreamWriter(strPathFile, True, System.Text.Encoding.UTF8, BufferBlockSize)
             Dim strColumn As String = ""
             Dim strData As String = ""
             ' A cell whose Value is Nothing raises and ends the export with False; lines flushed
@@ -1445,6 +1457,7 @@ skip100:
                 strData = ""
             Next
             outfile.Close()
+            End Using
             Return True
         Catch ex As Exception
             mstrError = ex.Message
@@ -1638,7 +1651,8 @@ skip100:
                     mstrError &= "Could not clear zip file: " & strZip & vbNewLine
                 End If
                 ' LoadDBPrice starts by clearing mstrError, so the clear-file messages added above
-                ' do not survive it.
+                ' are kept aside and put back in front after it.
+                Dim strClearError As String = mstrError
                 If Not LoadDBPrice(pblnLPCOnly) Then
                     mstrError &= "Could not load DB. " & vbNewLine
                 Else
@@ -1661,6 +1675,7 @@ skip100:
                         mstrError &= "Could not publish file. " & vbNewLine
                     End If
                 End If
+                mstrError = strClearError & mstrError
             Else
                 mstrMessage = "Already published file today."
             End If
@@ -1675,8 +1690,8 @@ skip100:
 
     End Function
     ''' <summary>
-    ''' True when the price file is missing, cannot be checked, or was created before today. The
-    ''' creation time is cut to midnight. Example: a file made yesterday at 23:00 and checked today
+    ''' True when the price file is missing, cannot be checked, or was last written before today. The
+    ''' last write time is cut to midnight. Example: a file made yesterday at 23:00 and checked today
     ''' at 08:00 gives 32 hours, Days 1, so it is expired; a file made today gives Days 0.
     ''' </summary>
     Public Function isFileExpired() As Boolean
@@ -1684,7 +1699,7 @@ skip100:
         Try
 
             If System.IO.File.Exists(strPathFile) Then
-                Dim ts As TimeSpan = DateTime.Now.Subtract(System.IO.File.GetCreationTime(strPathFile).Date)
+                Dim ts As TimeSpan = DateTime.Now.Subtract(System.IO.File.GetLastWriteTime(strPathFile).Date)
                 If ts.Days > 0 Then
                     Return True
                 Else
