@@ -133,7 +133,7 @@ Public Class clsSLRODatabase
 
             ' The fallback to gstrCnn runs only when opening with gstrAdminCnn throws.
             ' gblnCnnTrusted is cleared before the retry. If the retry also fails, its error is
-            ' swallowed, and the failure shows up at ExecuteReader below.
+            ' shown and the method returns False.
             Try
                 gblnCnnTrusted = False
                 mconSQL.ConnectionString = gstrCnn
@@ -142,6 +142,9 @@ Public Class clsSLRODatabase
             Catch OleDb As OleDb.OleDbException
             Catch Inv As InvalidExpressionException
             Catch ex As Exception
+                mstrError = ex.Message
+                MsgBox("Error: " & mstrError)
+                Return False
             End Try
         End Try
 
@@ -172,8 +175,8 @@ Public Class clsSLRODatabase
 
                     strSQL &= " ORDER BY T.RemoteOrderOID, T.LineNum "
 
-                ' Any selection index outside the enum falls back to seltavo.RemoteOrder. DeleteTable
-                ' and CreateTable do the same, so an unknown index drops or creates RemoteOrder.
+                ' Any selection index outside the enum falls back to seltavo.RemoteOrder. CreateTable
+                ' does the same, so an unknown index creates RemoteOrder; DeleteTable drops nothing.
                 Case Else
                     strSQL &= " seltavo.RemoteOrder T "
 
@@ -188,6 +191,7 @@ Public Class clsSLRODatabase
         Catch ex As Exception
             mstrError = ex.Message
             MsgBox("Error: Table doesn't exist. " & mstrError)
+            mconSQL.Dispose()
             Return False
         End Try
 
@@ -206,6 +210,8 @@ Public Class clsSLRODatabase
         Catch ex As Exception
             mstrError = ex.Message
             MsgBox("Error: problem with reader. " & mstrError)
+            sdrSQL.Close()
+            mconSQL.Dispose()
             Return False
         End Try
 
@@ -246,14 +252,17 @@ Public Class clsSLRODatabase
         ' Connect
 
         Try
-            ' Unlike LoadTableInfo, only gstrAdminCnn is tried. A failed open is swallowed and
-            ' shows up when the command runs.
+            ' Unlike LoadTableInfo, only gstrAdminCnn is tried. A failed open is shown and the
+            ' method returns False.
             mconSQL.ConnectionString = gstrAdminCnn
             mconSQL.Open()
             If mconSQL.State <> 1 Then Exit Try
         Catch OleDb As OleDb.OleDbException
         Catch Inv As InvalidExpressionException
         Catch e As Exception
+            mstrError = e.Message
+            MsgBox("Error: " & mstrError)
+            Return False
         End Try
 
         Try
@@ -269,7 +278,7 @@ Public Class clsSLRODatabase
                     strSQL &= " seltavo.RemoteOrderLine "
 
                 Case Else
-                    strSQL &= " seltavo.RemoteOrder "
+                    strSQL = ""
 
             End Select
 
@@ -334,6 +343,9 @@ Public Class clsSLRODatabase
         Catch OleDb As OleDb.OleDbException
         Catch Inv As InvalidExpressionException
         Catch e As Exception
+            mstrError = e.Message
+            MsgBox("Error: " & mstrError)
+            Return False
         End Try
 
         Try
@@ -504,6 +516,9 @@ Public Class clsSLRODatabase
         Catch OleDb As OleDb.OleDbException
         Catch Inv As InvalidExpressionException
         Catch e As Exception
+            mstrError = e.Message
+            MsgBox("Error: " & mstrError)
+            Return False
         End Try
 
         Try
@@ -544,6 +559,7 @@ Public Class clsSLRODatabase
         Catch ex As Exception
             mstrError = ex.Message
             MsgBox("Error: Table doesn't exist. " & mstrError)
+            mconSQL.Dispose()
             Return False
         End Try
 
@@ -606,6 +622,9 @@ Public Class clsSLRODatabase
         Catch OleDb As OleDb.OleDbException
         Catch Inv As InvalidExpressionException
         Catch e As Exception
+            mstrError = e.Message
+            MsgBox("Error: " & mstrError)
+            Return False
         End Try
 
         Try
@@ -630,8 +649,7 @@ Public Class clsSLRODatabase
                     strSQL &= " DROP PROCEDURE [seltavo].[sp_slCreateRemoteOrderLine]  "
 
                 ' An index outside the enum leaves only a space, which the check below rejects, so
-                ' nothing is dropped. This differs from DeleteTable, which falls back to
-                ' RemoteOrder.
+                ' nothing is dropped. DeleteTable does the same.
                 Case Else
                     strSQL &= " "
 
@@ -702,6 +720,9 @@ Public Class clsSLRODatabase
         Catch OleDb As OleDb.OleDbException
         Catch Inv As InvalidExpressionException
         Catch e As Exception
+            mstrError = e.Message
+            MsgBox("Error: " & mstrError)
+            Return False
         End Try
 
         Try
