@@ -450,6 +450,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to validate settings." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                InternalDisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -713,6 +714,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to load files." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                InternalDisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -795,8 +797,8 @@ Public Class clsSLROHostServer
                             If mdteLastUpload < mftp.GetLastModifiedTime(llngCount).ToShortDateString Then
                                 mdteLastUpload = mftp.GetLastModifiedTime(llngCount).Date
                             End If
-                            If llngCount > 0 And mdteLastUpload > mftp.GetLastModifiedTime(llngCount).ToShortDateString Then
-                                mdteFirstUpload = mftp.GetLastModifiedTime(llngCount).ToShortDateString
+                            If mdteFirstUpload > mftp.GetLastModifiedTime(llngCount).Date Then
+                                mdteFirstUpload = mftp.GetLastModifiedTime(llngCount).Date
                             End If
                         End If
                     Next
@@ -875,6 +877,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to validate settings." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                InternalDisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1052,7 +1055,7 @@ Public Class clsSLROHostServer
             mftp.ListPattern = "*.*"
             mstrMessageDetail = mstrMessageDetail & mftp.ListPattern & vbNewLine
             lintDeletedFiles = mftp.DeleteMatching("*.*")
-            lblnSuccess = (lintDeletedFiles > 0)
+            lblnSuccess = (lintDeletedFiles >= 0)
             If lblnSuccess = True Then
                 mstrMessage = mstrMessage _
                                 & "Deleted Orders!" & vbNewLine
@@ -1219,6 +1222,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to dowload orders." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                InternalDisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1316,6 +1320,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to dowload orders." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                InternalDisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1422,6 +1427,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to upload file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                InternalDisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1459,6 +1465,10 @@ Public Class clsSLROHostServer
             Try
                 mstrMessage = mstrMessage & "...change directory " & pstrRemoteFolder & vbNewLine
                 lblnSuccess = mftp.ChangeRemoteDir(pstrRemoteFolder)
+                If lblnSuccess = False Then
+                    mstrMessage = mstrMessage & mftp.LastErrorText & vbNewLine
+                    Return lblnSuccess
+                End If
             Catch ex As Exception
                 mstrMessage = mstrMessage & mftp.LastErrorText & vbNewLine
                 Return lblnSuccess
@@ -1530,8 +1540,8 @@ Public Class clsSLROHostServer
                             mdtLocalFiles.Columns.Add("Time")
                         End If
                         lrowFile("File") = dra.Name
-                        lrowFile("Modified") = dra.LastAccessTime.ToShortDateString
-                        lrowFile("Time") = dra.LastAccessTime.ToLongTimeString
+                        lrowFile("Modified") = dra.LastWriteTime.ToShortDateString
+                        lrowFile("Time") = dra.LastWriteTime.ToLongTimeString
                         mdtLocalFiles.Rows.Add(lrowFile)
                         mstrLocalFilesMessage = mstrLocalFilesMessage & "...Local File: " & dra.Name & " on " & dra.LastAccessTime.ToShortDateString & vbNewLine
                     End If
@@ -1759,6 +1769,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to load users." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1862,6 +1873,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to delete user account." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1912,6 +1924,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to delete user price file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -1962,6 +1975,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to delete user history." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2137,6 +2151,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to load orders." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2189,6 +2204,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to load orders." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2359,6 +2375,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to load INI files." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2476,6 +2493,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to load custom INI file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2687,6 +2705,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to delete user account." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2770,6 +2789,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2863,6 +2883,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -2955,6 +2976,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -3057,6 +3079,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -3149,6 +3172,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -3181,6 +3205,7 @@ Public Class clsSLROHostServer
 
             Try
                 lblnSuccess = mftp.ChangeRemoteDir("DACOFF")
+                If lblnSuccess = False Then Throw New Exception(mftp.LastErrorText)
             Catch ex As Exception
                 Try
                     mftp.CreateRemoteDir("DACOFF")
@@ -3245,6 +3270,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -3436,13 +3462,15 @@ Public Class clsSLROHostServer
             lblnSuccess = mftp.PutFile(pstrPath & "\" & lstrFilename, lstrFilename)
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage & "could not publish control file:" & lstrFilename & vbNewLine
+                Return lblnSuccess
             End If
             mstrMessage = mstrMessage & "Published control file:" & lstrFilename & vbNewLine
             lblnSuccess = mftp.PutFile(pstrPath & "\" & lstrFilename2, lstrFilename2)
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage & "could not publish zip file:" & lstrFilename2 & vbNewLine
+                Return lblnSuccess
             End If
-            mstrMessage = mstrMessage & "Published zipped history file:" & lstrFilename & vbNewLine
+            mstrMessage = mstrMessage & "Published zipped history file:" & lstrFilename2 & vbNewLine
 
             lblnSuccess = mftp.MPutFiles(pstrPath & "\" & pstrPattern)
             If lblnSuccess = False Then
@@ -3500,6 +3528,7 @@ Public Class clsSLROHostServer
             Else
                 mstrMessage = mstrMessage & "Failed to publish file." & vbNewLine
                 mstrMessageDetail = mftp.LastErrorText
+                DisconnectFromHost()
                 Throw New Exception(mstrMessage)
             End If
 
@@ -3688,13 +3717,15 @@ Public Class clsSLROHostServer
             lblnSuccess = mftp.PutFile(pstrPath & "\" & lstrFilename, lstrFilename)
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage & "could not publish control file:" & lstrFilename & vbNewLine
+                Return lblnSuccess
             End If
             mstrMessage = mstrMessage & "Published control file:" & lstrFilename & vbNewLine
             lblnSuccess = mftp.PutFile(pstrPath & "\" & lstrFilename2, lstrFilename2)
             If lblnSuccess = False Then
                 mstrMessage = mstrMessage & "could not publish zip file:" & lstrFilename2 & vbNewLine
+                Return lblnSuccess
             End If
-            mstrMessage = mstrMessage & "Published zipped history file:" & lstrFilename & vbNewLine
+            mstrMessage = mstrMessage & "Published zipped history file:" & lstrFilename2 & vbNewLine
 
             lblnSuccess = mftp.MPutFiles(pstrPath & "\" & pstrPattern)
             If lblnSuccess = False Then

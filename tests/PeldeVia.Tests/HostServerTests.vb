@@ -40,6 +40,8 @@ Public Class HostServerTests
         Assert.True(File.Exists(PeldeVia.objSettings.strLocalPath & "/IN/" & strName))
         Assert.True(objHost.DeleteAllOrders(), objHost.strError & objHost.strMessageDetail)
         Assert.False(File.Exists(Path.Combine(HostFolder("IN"), strName)))
+        ' Deleting from the emptied folder is no failure.
+        Assert.True(objHost.DeleteAllOrders(), objHost.strError & objHost.strMessageDetail)
     End Sub
 
     <Fact>
