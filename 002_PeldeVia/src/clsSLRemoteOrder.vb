@@ -112,7 +112,7 @@ Public Class clsSLRemoteOrder
         Dim sqlCnn As New System.Data.SqlClient.SqlConnection
         Dim sqlCmd As New System.Data.SqlClient.SqlCommand
         Dim sqlCmdDetail As New System.Data.SqlClient.SqlCommand
-        Dim sqlDR As System.Data.SqlClient.SqlDataReader
+        Dim sqlDR As System.Data.SqlClient.SqlDataReader = Nothing
         Dim sqlTrans As System.Data.SqlClient.SqlTransaction
         Dim intCount As Integer = 0
         Dim blnOK As Boolean = True
@@ -174,6 +174,9 @@ Public Class clsSLRemoteOrder
             mstrError = "Problem adding RO-" & objException.Message
             Call gclsSLSettings.WriteToLogFile(2, mstrError)
             blnOK = False
+            If sqlDR IsNot Nothing AndAlso Not sqlDR.IsClosed Then
+                sqlDR.Close()
+            End If
         End Try
 
         ' The header is kept only when a positive order ID came back. Any exception or zero ID
@@ -380,7 +383,7 @@ Public Class clsSLRemoteOrder
 
             Try
                 ' This must stay after CustNum is read, since the lookup uses that value. If the
-                ' lookup throws, strCustomer keeps its previous value.
+                ' lookup throws, strCustomer is cleared and the message is kept in strError.
                 If objCustomer.LoadCustomerByNumber(CStr(mstrRCVCustNum)) Then
                     mstrCustomer = objCustomer.strName
                     mblnCustomerLoaded = True
@@ -390,7 +393,9 @@ Public Class clsSLRemoteOrder
                     mblnCustomerLoaded = False
                 End If
             Catch ex As Exception
-
+                mstrCustomer = ""
+                mblnCustomerLoaded = False
+                mstrError = ex.Message
             End Try
 
             Try
@@ -408,7 +413,7 @@ Public Class clsSLRemoteOrder
             Try
                 mstrRCVPO = CStr(pdr.Item("PO"))
             Catch ex As Exception
-                mstrRCVPO = 1
+                mstrRCVPO = ""
             End Try
 
             Try
