@@ -327,8 +327,8 @@ Public Class clsSLRemoteOrderLine
     End Property
     ''' <summary>
     ''' Finds the catalogue item whose number equals the numeric value of pstrNum. Returns True even
-    ''' when no item was found or the query failed. Only a cleanup failure returns False, so check
-    ''' strError and objItem.
+    ''' when no item was found, so check objItem. A failed query or a cleanup failure returns False,
+    ''' and strError holds the message.
     ''' </summary>
     Public Function LoadItemByNumber(ByVal pstrNum As String) As Boolean
         ' --------------------------------------------------------------------------------
@@ -341,6 +341,7 @@ Public Class clsSLRemoteOrderLine
         Dim strSQL As String = ""
 
         Dim intCount As Integer = 0
+        Dim blnSuccess As Boolean = True
         Try
             objCnn.ConnectionString = gstrAdminCnn
             objCnn.Open()
@@ -404,6 +405,7 @@ Public Class clsSLRemoteOrderLine
 
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(cintMAJOR, mstrError)
+            blnSuccess = False
 
         End Try
 
@@ -413,7 +415,7 @@ Public Class clsSLRemoteOrderLine
             objCnn.Close()
             objCnn.Dispose()
             objCnn = Nothing
-            Return True
+            Return blnSuccess
 
         Catch ex As Exception
 
@@ -443,8 +445,8 @@ Public Class clsSLRemoteOrderLine
             mstrZeros = pdr.Item("Zeros")
 
 
-            ' LoadItemByNumber returns False only when closing its connection fails, so this
-            ' blocking message box shows only then. Every call runs one item query.
+            ' LoadItemByNumber returns False when its item query or closing its connection fails, so
+            ' this blocking message box shows only then. Every call runs one item query.
             If LoadItemByNumber(mstrUPC) Then
 
 
