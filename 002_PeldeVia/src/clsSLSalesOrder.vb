@@ -138,6 +138,8 @@ Public Class clsSLSalesOrder
         Catch ex As Exception
             strError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If dr IsNot Nothing Then dr.Close()
+            If cn IsNot Nothing Then cn.Dispose()
             Return False
         End Try
 
@@ -311,6 +313,7 @@ Public Class clsSLSalesOrder
 
                     'Increment next row sequence
                     intNextRowSeq = intNextRowSeq + 1
+                    mintLines = mintLines + 1
                 End If
             End While
 
@@ -322,6 +325,7 @@ Public Class clsSLSalesOrder
             Return True
         Catch ex As Exception
             mstrError = ex.Message
+            If parserImportFile IsNot Nothing Then parserImportFile.Dispose()
             Return False
         End Try
 
@@ -464,6 +468,7 @@ Public Class clsSLSalesOrder
 
                     'Increment next row sequence
                     intNextRowSeq = intNextRowSeq + 1
+                    mintRetLines = mintRetLines + 1
                 End If
             End While
 
@@ -475,6 +480,7 @@ Public Class clsSLSalesOrder
             Return True
         Catch ex As Exception
             mstrError = ex.Message
+            If parserImportFile IsNot Nothing Then parserImportFile.Dispose()
             Return False
         End Try
 
