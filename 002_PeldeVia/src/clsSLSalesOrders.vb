@@ -94,7 +94,8 @@ Public Class clsSLSalesOrders
 
             gclsSLSettings.WriteToLogFile(0, "Getting Customers: " & Now())
             If Not LoadCustomers() Then
-                gclsSLSettings.WriteToLogFile(1, "***Customers: " & dtSalesOrders.Rows.Count)
+                gclsSLSettings.WriteToLogFile(1, "***Customers: " & dtCustomers.Rows.Count)
+                Return False
             End If
 
             gclsSLSettings.WriteToLogFile(0, "Customers Complete: " & Now)
@@ -307,7 +308,7 @@ Public Class clsSLSalesOrders
             sqlCnn.Close()
             sqlCnn.Dispose()
             sqlCnn = Nothing
-            Return True
+            Return mstrError = ""
         Catch ex3 As Exception
             mstrError = ex3.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & strError)
@@ -673,7 +674,7 @@ Public Class clsSLSalesOrders
             sqlCnn.Close()
             sqlCnn.Dispose()
             sqlCnn = Nothing
-            Return True
+            Return mstrError = ""
         Catch ex3 As Exception
             mstrError = ex3.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & strError)
@@ -785,7 +786,7 @@ Public Class clsSLSalesOrders
             sqlCnn.Close()
             sqlCnn.Dispose()
             sqlCnn = Nothing
-            Return True
+            Return mstrError = ""
         Catch ex3 As Exception
             mstrError = ex3.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & strError)
@@ -897,7 +898,7 @@ Public Class clsSLSalesOrders
             sqlCnn.Close()
             sqlCnn.Dispose()
             sqlCnn = Nothing
-            Return True
+            Return mstrError = ""
         Catch ex3 As Exception
             mstrError = ex3.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & strError)
@@ -1116,7 +1117,7 @@ Public Class clsSLSalesOrders
             sqlCnn.Close()
             sqlCnn.Dispose()
             sqlCnn = Nothing
-            Return True
+            Return mstrError = ""
         Catch ex3 As Exception
             mstrError = ex3.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & strError)
@@ -1558,6 +1559,7 @@ Public Class clsSLSalesOrders
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCnn IsNot Nothing Then sqlCnn.Dispose()
             Return False
         End Try
 
@@ -1643,6 +1645,7 @@ Public Class clsSLSalesOrders
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCnn IsNot Nothing Then sqlCnn.Dispose()
             Return False
         End Try
 
@@ -1726,6 +1729,7 @@ Public Class clsSLSalesOrders
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCnn IsNot Nothing Then sqlCnn.Dispose()
             Return False
         End Try
 
@@ -1809,6 +1813,7 @@ Public Class clsSLSalesOrders
         Catch ex As Exception
             mstrError = ex.Message
             gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If sqlCnn IsNot Nothing Then sqlCnn.Dispose()
             Return False
         End Try
 
