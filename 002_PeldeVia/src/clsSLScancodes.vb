@@ -143,6 +143,7 @@ Public Class clsSLScancodes
         Catch ex As Exception
             mstrError = ex.Message
             modSLGlobal.gclsSLSettings.WriteToLogFile(2, "*** Error: " & Today & ": " & strError)
+            If Not cnn Is Nothing Then cnn.Dispose()
             Return False
         End Try
     End Function
@@ -287,9 +288,9 @@ Public Class clsSLScancodes
             End If
             Dim strContent As String = ""
             For i = 0 To dg.Rows.Count - 1
-                ' A cell whose Value is Nothing throws here, and nothing is appended, because
-                ' the text is only written after the loop.
-                If dg.Rows(i).Cells(0).Value.ToString.Trim.Length > 0 AndAlso dg.Rows(i).Cells(1).Value.ToString.Trim.Length <= 6 Then
+                ' A first or second cell whose Value is Nothing counts as empty here. On any
+                ' failure nothing is appended, because the text is only written after the loop.
+                If Convert.ToString(dg.Rows(i).Cells(0).Value).Trim.Length > 0 AndAlso Convert.ToString(dg.Rows(i).Cells(1).Value).Trim.Length <= 6 Then
                     strContent = strContent & Validate(dg.Rows(i).Cells(0).Value.ToString, 15, "R", " ")
                     strContent = strContent & Validate(dg.Rows(i).Cells(1).Value.ToString, 6, "L", "0")
                     strContent = strContent & Validate(dg.Rows(i).Cells(2).Value.ToString, 1, "R", " ")
@@ -322,6 +323,8 @@ Public Class clsSLScancodes
             If strValue.Trim.Length > pintLen Then
                 mstrProblemContents = mstrProblemContents & "Too Long (" & pintLen.ToString & "): " & pstrValue & vbCrLf
                 strValue = strValue.Trim.Substring(0, pintLen)
+            ElseIf strValue.Length > pintLen Then
+                strValue = strValue.Trim
             End If
             If strValue.Length < pintLen Then
                 If pstrLorR = "L" Then
@@ -381,10 +384,10 @@ Public Class clsSLScancodes
         Try
             If File.Exists(strPathFile) Then
                 Dim dtmNow As DateTime = DateTime.Now
-                Dim dtmCreated As DateTime = File.GetCreationTime(strPathFile)
-                ' Measured from midnight of the creation day, so any file created on an
-                ' earlier calendar day counts as expired. Example: created at 23:50 and
-                ' checked at 00:10 the next day gives 24 h 10 min, so Days = 1. A creation
+                Dim dtmCreated As DateTime = File.GetLastWriteTime(strPathFile)
+                ' Measured from midnight of the last write day, so any file written on an
+                ' earlier calendar day counts as expired. Example: written at 23:50 and
+                ' checked at 00:10 the next day gives 24 h 10 min, so Days = 1. A write
                 ' time later than now gives a negative span and counts as current.
                 Dim ts As TimeSpan = dtmNow.Subtract(dtmCreated.Date)
                 If ts.Days > 0 Then
