@@ -11,7 +11,7 @@ Public Class clsSLSelItem
     ''' enumDTColumns. Each entry is converted from text to Integer when a length property is
     ''' read.
     ''' </summary>
-    Private mstrDTColumnLengths As String = "3,6,6,1,35,3,5,6"
+    Private mstrDTColumnLengths As String = "3,6,1,35,3,5,6"
     Private mstrDTColumnLength() As String = mstrDTColumnLengths.Split(",")
     ''' <summary>
     ''' Values are column ordinals in the DataRow passed to Fill and FillNew, not column names.
