@@ -75,7 +75,7 @@ Public Class clsSLSelItems
     End Property
 
     ''' <summary>
-    ''' The schema is built only while the table has no rows, and no data rows are read here.
+    ''' The schema is built only while the table has no columns, and no data rows are read here.
     ''' Returns False with strError set if the columns or key cannot be created.
     ''' </summary>
     Public Function LoadItems() As Boolean
@@ -83,7 +83,7 @@ Public Class clsSLSelItems
             If mdtItems Is Nothing Then
                 mdtItems = New DataTable
             End If
-            If mdtItems.Rows.Count = 0 Then
+            If mdtItems.Columns.Count = 0 Then
                 If InternalLoadItems() = False Then
                     Throw New Exception(mstrError)
                 End If
@@ -163,9 +163,8 @@ Public Class clsSLSelItems
                 LoadItems()
             End If
             dtrRow = mdtItems.Rows.Find(strkey)
-            ' No AcceptChanges here. A row that had already been accepted stays in Rows marked
-            ' Deleted and still counts in Rows.Count.
-            dtrRow.Delete()
+            ' The row is taken out of Rows at once, so it no longer counts in Rows.Count.
+            mdtItems.Rows.Remove(dtrRow)
             RemoveItemUnit = True
         Catch ex As Exception
             RemoveItemUnit = False
@@ -176,10 +175,11 @@ Public Class clsSLSelItems
         Try
             Dim objReturn As New clsSLSelItem
             Dim dtrRow As DataRow
-            dtrRow = mdtItems.NewRow
-            ' The line number comes from the current row count, not the highest line. With 3 rows
-            ' the new line is 4.
-            dtrRow.Item(enumDTColumns.inteColLine) = mdtItems.Rows.Count + 1
+            dtrRow = dtItems.NewRow
+            ' The line number is one past the highest line in use. With lines 1, 3 and 4 the new
+            ' line is 5.
+            Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
+            dtrRow.Item(enumDTColumns.inteColLine) = If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
             dtrRow.Item(enumDTColumns.inteColItem) = pobj.strItemNum
             dtrRow.Item(enumDTColumns.inteColUnit) = pobj.strUnit
             ' An empty quantity defaults to 1, and the value is also written back to the caller's
@@ -211,8 +211,9 @@ Public Class clsSLSelItems
             Dim objReturn As New clsSLSelItem
             Dim dtrRow As DataRow
             dtrRow = mdtItems.NewRow
-            dtrRow.Item(enumDTColumns.inteColLine) = mdtItems.Rows.Count + 1
-            dtrRow.Item(enumDTColumns.inteColItem) = pobj.intNum
+            Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
+            dtrRow.Item(enumDTColumns.inteColLine) = If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
+            dtrRow.Item(enumDTColumns.inteColItem) = CStr(pobj.intNum).PadLeft(Val(mstrDTColumnLength.GetValue(enumDTColumns.inteColItem)), "0")
             dtrRow.Item(enumDTColumns.inteColUnit) = pstrUnit
             dtrRow.Item(enumDTColumns.inteColQty) = pstrQty ' strQty
             dtrRow.Item(enumDTColumns.inteColItemDesc) = pobj.strName
@@ -233,7 +234,8 @@ Public Class clsSLSelItems
             Dim objReturn As New clsSLSelItem
             Dim dtrRow As DataRow
             dtrRow = mdtItems.NewRow
-            dtrRow.Item(enumDTColumns.inteColLine) = mdtItems.Rows.Count + 1
+            Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
+            dtrRow.Item(enumDTColumns.inteColLine) = If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
             dtrRow.Item(enumDTColumns.inteColItem) = pstrItemNo
             dtrRow.Item(enumDTColumns.inteColUnit) = pstrUnit
             dtrRow.Item(enumDTColumns.inteColQty) = pstrQty ' strQty
