@@ -41,7 +41,7 @@ Public Class clsSLSellingContracts
     Public Function LoadObjects(ByVal plngCustomerNumber As Long) As Boolean
         Try
             ' The query runs only when the customer changes. A repeat call for the same customer
-            ' returns the earlier result, including an earlier failure.
+            ' returns the earlier result, and a failed load runs the query again on the next call.
             If mlngCustomerNumber <> plngCustomerNumber Then
                 mlngCustomerNumber = plngCustomerNumber
                 mblnTableLoaded = False
@@ -51,6 +51,9 @@ Public Class clsSLSellingContracts
                     If FillFromTable() = True Then
                         mblnObjectLoaded = True
                     End If
+                End If
+                If mblnObjectLoaded = False Then
+                    mlngCustomerNumber = lngcSELTAVONull
                 End If
             End If
             LoadObjects = mblnObjectLoaded
@@ -65,6 +68,7 @@ Public Class clsSLSellingContracts
         Dim objConnection As New SqlConnection
         Dim objCommand As New SqlCommand
         Dim drReader As SqlDataReader
+        Dim lblnLoaded As Boolean = True
 
 
         'Perform a connection to database
@@ -74,8 +78,11 @@ Public Class clsSLSellingContracts
             If objConnection.State <> ConnectionState.Open Then
             End If
         Catch OleExceptionErr As OleDb.OleDbException
+            lblnLoaded = False
         Catch objErr As InvalidExpressionException
+            lblnLoaded = False
         Catch exc As Exception
+            lblnLoaded = False
         End Try
 
         'Create sql command string
@@ -97,6 +104,7 @@ Public Class clsSLSellingContracts
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & Today & ": " & mstrError)
+            lblnLoaded = False
         End Try
 
         'Load selling Contracts datatable (mdtDB)
@@ -112,6 +120,7 @@ Public Class clsSLSellingContracts
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & Today & ": " & mstrError)
+            lblnLoaded = False
         End Try
 
         'Close connection to database
@@ -119,7 +128,7 @@ Public Class clsSLSellingContracts
             objConnection.Close()
             objConnection.Dispose()
             objConnection = Nothing
-            Return True
+            Return lblnLoaded
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & mstrError)
@@ -140,7 +149,8 @@ Public Class clsSLSellingContracts
 
     ''' <summary>
     ''' Rows are checked as item-level (WhatCID 2), then class-level (4), then category-level (3).
-    ''' mdtDBContract is assigned only when there is no item-level row and a class-level row exists.
+    ''' mdtDBContract is assigned when an item-level row exists, or when there is no item-level row
+    ''' and a class-level row exists.
     ''' Otherwise it keeps its earlier value.
     ''' </summary>
     Public Function GetContract(ByVal plngItemOID As Long, ByVal plngClassOID As Long, ByVal plngCatOID As Long, ByVal pintUnit As Integer) As Boolean
@@ -159,6 +169,8 @@ Public Class clsSLSellingContracts
                     If mdtDB.Select("WhatCID = 3 and WhatOID = " & plngCatOID).Count() > 0 Then
                     End If
                 End If
+            Else
+                mdtDBContract = mdtDB.Select("WhatCID = 2 and WhatOID = " & plngItemOID).CopyToDataTable
             End If
 
             GetContract = True
