@@ -329,7 +329,7 @@ Public Class clsSLSettings
             If LoadRegistryValueWithEncryption("DatabaseName", lstrValue, mstrDatabaseName, mstrError) Then
                 mstrDatabaseName = lstrValue.Trim
             Else
-                mstrDatabaseName = "[ServerName]\SQLExpress"
+                mstrDatabaseName = "Shakespeare"
             End If
 
             lstrValue = ""
@@ -1262,12 +1262,12 @@ Public Class clsSLSettings
             End If
             ' An existing test file is reused as is and not rewritten. mstrMessage collects one
             ' note per step.
-            If File.Exists(mstrTestPathFile) Then
+            If File.Exists(strTestPathFile) Then
                 mstrMessage += "File already exists so do nothing. "
             Else
                 lstrMessage = "test"
                 ' The file holds the four characters "test".
-                File.WriteAllText(mstrTestPathFile, lstrMessage)
+                File.WriteAllText(strTestPathFile, lstrMessage)
                 mstrMessage += "Creating File. "
             End If
             Return True
@@ -1327,7 +1327,11 @@ Public Class clsSLSettings
                 Select Case Val(mstrHostFTPPort)
                     Case "0", "21" : 'do nothing.
                     Case Else
-                        lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & strHostDACFolder & "/" & mstrHostAccount & "/"
+                        If strHostDACFolder = "/" Then
+                            lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/"
+                        Else
+                            lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & strHostDACFolder & "/" & mstrHostAccount & "/"
+                        End If
                 End Select
             End If
 
@@ -1360,9 +1364,9 @@ Public Class clsSLSettings
         mstrMessage = "" 'this results in = to when all done'
         mstrError = ""
         lstrRootFTP = "ftp://" & strHostFTPSite & strHostDACFolder & "/" & mstrHostAccount & "/"
-        ' In this method the port is inserted whenever the port text is not blank, with no 0 or 21
-        ' exception.
-        If mstrHostFTPPort.Trim.Length > 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & strHostDACFolder & "/" & mstrHostAccount & "/"
+        ' In this method the port is inserted whenever the port text is not blank and not 0, with
+        ' no 21 exception.
+        If mstrHostFTPPort.Trim.Length > 0 AndAlso Val(mstrHostFTPPort) <> 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & strHostDACFolder & "/" & mstrHostAccount & "/"
         lstrLocalPath = strTestPathFile
         lstrRemoteFile = strTestFile
 
@@ -1371,17 +1375,17 @@ Public Class clsSLSettings
             mstrMessage = "Test File was sent to the DACEXP folder."
 
             lstrRootFTP = "ftp://" & strHostFTPSite & "/" & strHostDACFolderDevices & "/"
-            If mstrHostFTPPort.Trim.Length > 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderDevices & "/"
+            If mstrHostFTPPort.Trim.Length > 0 AndAlso Val(mstrHostFTPPort) <> 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderDevices & "/"
             If Not UploadViaFTP(lstrRootFTP, lstrLocalPath, lstrRemoteFile, mstrError, False) Then Throw New Exception(mstrError)
             mstrMessage = "Test File was sent to the DACEXP Devices folder."
 
             lstrRootFTP = "ftp://" & strHostFTPSite & "/" & strHostDACFolderIn & "/"
-            If mstrHostFTPPort.Trim.Length > 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderIn & "/"
+            If mstrHostFTPPort.Trim.Length > 0 AndAlso Val(mstrHostFTPPort) <> 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderIn & "/"
             If Not UploadViaFTP(lstrRootFTP, lstrLocalPath, lstrRemoteFile, mstrError, False) Then Throw New Exception(mstrError)
             mstrMessage = "Test File was sent to the DACEXP IN folder."
 
             lstrRootFTP = "ftp://" & strHostFTPSite & "/" & strHostDACFolderOut & "/"
-            If mstrHostFTPPort.Trim.Length > 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderOut & "/"
+            If mstrHostFTPPort.Trim.Length > 0 AndAlso Val(mstrHostFTPPort) <> 0 Then lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderOut & "/"
             If Not UploadViaFTP(lstrRootFTP, lstrLocalPath, lstrRemoteFile, mstrError, False) Then Throw New Exception(mstrError)
             mstrMessage = "Test File was sent to the DACEXP OUT folder."
             Return True
@@ -1411,10 +1415,10 @@ Public Class clsSLSettings
         Try
             mstrMessage = ""
 
-            If File.Exists(mstrTestPathFile) Then
-                ' Deletes the test file at its fixed path. A missing file is reported in
+            If File.Exists(strTestPathFile) Then
+                ' Deletes the test file in the export folder. A missing file is reported in
                 ' mstrMessage and still returns True.
-                File.Delete(mstrTestPathFile)
+                File.Delete(strTestPathFile)
                 mstrMessage = "Local test file deleted." 'clear message and returned complete message
             Else
                 mstrMessage = "Local test file doesn't exist."
@@ -1570,7 +1574,7 @@ Public Class clsSLSettings
             ' The order file is read from the host IN folder. It is saved locally under a
             ' different fixed name, S01L.100, in the export folder.
             lstrRootFTP = "ftp://" & strHostFTPSite & "/" & strHostDACFolderIn & "/"
-            If mstrHostFTPPort.Trim.Length > 0 Then
+            If mstrHostFTPPort.Trim.Length > 0 AndAlso Val(mstrHostFTPPort) <> 0 Then
                 lstrRootFTP = "ftp://" & strHostFTPSite & ":" & mstrHostFTPPort.Trim & "/" & strHostDACFolderIn & "/"
             End If
 
