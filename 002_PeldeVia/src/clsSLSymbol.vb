@@ -160,9 +160,9 @@ Public Class clsSLSymbol
                 If lngPacketLen > 0 Then
                     'Determine what type of codes was read
                     blnDataAvailable = csp2GetCodeType(pBuffer(1), Barcode, Len(Barcode))
-                    ' Each packet replaces the message, so after the loop it holds only the last
-                    ' barcode read.
-                    pstrMessage = Barcode
+                    ' The first packet replaces the message and each later packet is appended, so
+                    ' after the loop it holds every barcode read.
+                    pstrMessage = IIf(lngPacketIndex = 0, "", pstrMessage & vbCrLf) & Barcode
 
                     strTemp = " "
                     ' Packet layout: byte 1 is the code type, bytes 2 to length-5 are the barcode
@@ -178,6 +178,7 @@ Public Class clsSLSymbol
                 End If
             Next lngPacketIndex
         Catch ex As Exception
+            pstrMessage = pstrMessage & vbCrLf & ex.Message & vbCrLf
         End Try
     End Sub
 
