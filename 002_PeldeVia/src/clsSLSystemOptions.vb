@@ -66,18 +66,17 @@ Public Class clsSLSystemOptions
 	End Function
 
 	''' <summary>
-	''' Returns the result of the close step only. If the open, the query or the table load fails,
-	''' the method still returns True after a normal close, leaving an empty table and the message
-	''' in mstrError and the log.
+	''' Returns False if the open, the query, the table load or the close fails, leaving the
+	''' message in mstrError and the log.
 	''' </summary>
 	Private Function InternalLoadObject() As Boolean
 		Dim strSQLQuery As String = ""
 		Dim conclsSLSystemOptions As New Data.SqlClient.SqlConnection
 		Dim cmclsSLSystemOptions As New Data.SqlClient.SqlCommand
 		Dim drclsSLSystemOptions As Data.SqlClient.SqlDataReader
+		Dim blnLoadFailed As Boolean = False
 
-		' An open failure is caught here with no message. It shows up instead when ExecuteReader
-		' fails on the closed connection below.
+		' An open failure is logged here and the load stops without running the query.
 		Try
 			conclsSLSystemOptions.ConnectionString = gstrAdminCnn 'setup the connection based on the connection class
 			conclsSLSystemOptions.Open()
@@ -86,6 +85,11 @@ Public Class clsSLSystemOptions
 		Catch excDb As Data.OleDb.OleDbException
 		Catch excDv As System.Data.InvalidExpressionException
 		Catch Exc As Exception
+			mstrError = Exc.Message
+			gclsSLSettings.WriteToLogFile(2, "Problem opening SQL connection: " & Today & ": " & mstrError)
+			conclsSLSystemOptions.Dispose()
+			InternalLoadObject = False
+			Exit Function
 		End Try
 
 		Try
@@ -101,6 +105,7 @@ Public Class clsSLSystemOptions
 			drclsSLSystemOptions = cmclsSLSystemOptions.ExecuteReader()
 		Catch Exc As Exception
 			mstrError = Exc.Message
+			blnLoadFailed = True
 			gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & Today & ": " & mstrError)
 		End Try
 
@@ -116,16 +121,17 @@ Public Class clsSLSystemOptions
 			drclsSLSystemOptions.Close()
 		Catch Exc As Exception
 			mstrError = Exc.Message
+			blnLoadFailed = True
 			gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & Today & ": " & mstrError)
 		End Try
 
-		' Runs even after the steps above fail, so the connection is closed and disposed on every
-		' path.
+		' Runs even after the query or table load fails, so the connection is closed and disposed
+		' on every path.
 		Try
 			conclsSLSystemOptions.Close()
 			conclsSLSystemOptions.Dispose()
 			conclsSLSystemOptions = Nothing
-			InternalLoadObject = True
+			InternalLoadObject = Not blnLoadFailed
 		Catch Exc As Exception
 			mstrError = Exc.Message
 			gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & mstrError)
