@@ -44,7 +44,7 @@ Public Class clsSLTaxJurisdiction
     Private mlngCustomerNumber As Int64
 
     ''' <summary>
-    ''' Never reset once True, so the type and rate tables are loaded at most once per instance.
+    ''' Reset by LoadObjects for each new customer, so the type and rate tables are loaded at most once per jurisdiction.
     ''' </summary>
     Private mblnRatesLoaded As Boolean
     Private mdtTJTypes As DataTable
@@ -104,6 +104,7 @@ Public Class clsSLTaxJurisdiction
             'Initialize these in case we need to load again
             mblnTableLoaded = False
             mblnObjectLoaded = False
+            mblnRatesLoaded = False
 
             If Not InternalLoadObject() Then Exit Function '(Error string set in InternalLoadObject)
             mblnTableLoaded = True
@@ -137,8 +138,14 @@ Public Class clsSLTaxJurisdiction
             If ConnectionAdmin.State <> ConnectionState.Open Then
             End If
         Catch oleExc As OleDb.OleDbException
+            mstrError = oleExc.Message
+            Return False
         Catch insExc As InvalidExpressionException
+            mstrError = insExc.Message
+            Return False
         Catch exc As Exception
+            mstrError = exc.Message
+            Return False
         End Try
         Try
             mstrError = ""
@@ -165,6 +172,8 @@ Public Class clsSLTaxJurisdiction
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & CStr(Today) & ": " & mstrError)
+            ConnectionAdmin.Close()
+            Return False
         End Try
 
         Try
@@ -178,14 +187,16 @@ Public Class clsSLTaxJurisdiction
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & CStr(Today) & ": " & mstrError)
+            ConnectionAdmin.Close()
+            Return False
         End Try
 
         Try
             ConnectionAdmin.Close()
             ConnectionAdmin.Dispose()
             ConnectionAdmin = Nothing
-            ' True here means only that the connection closed. Query and load failures above are
-            ' recorded in mstrError and logged, not returned.
+            ' Query and load failures above are recorded in mstrError and logged, and return
+            ' False before this point.
             Return True
         Catch exc As Exception
             mstrError = exc.Message
@@ -239,27 +250,27 @@ Public Class clsSLTaxJurisdiction
             'Get the data into local variables from the dataset table
 
             mstrDescription = mdtDB.Rows(pintRow).Item("Description") & ""
-            If mdtDB.Rows(pintRow).Item("StateTaxAuthOID") Is Nothing Then
+            If IsDBNull(mdtDB.Rows(pintRow).Item("StateTaxAuthOID")) Then
                 mlngStateTaxAuthOID = lngcSELTAVONull
             Else
                 mlngStateTaxAuthOID = Val(mdtDB.Rows(pintRow).Item("StateTaxAuthOID"))
             End If
-            If mdtDB.Rows(pintRow).Item("CountyTaxAuthOID") Is Nothing Then
+            If IsDBNull(mdtDB.Rows(pintRow).Item("CountyTaxAuthOID")) Then
                 mlngCountyTaxAuthOID = lngcSELTAVONull
             Else
                 mlngCountyTaxAuthOID = Val(mdtDB.Rows(pintRow).Item("CountyTaxAuthOID"))
             End If
-            If mdtDB.Rows(pintRow).Item("CityTaxAuthOID") Is Nothing Then
+            If IsDBNull(mdtDB.Rows(pintRow).Item("CityTaxAuthOID")) Then
                 mlngCityTaxAuthOID = lngcSELTAVONull
             Else
                 mlngCityTaxAuthOID = Val(mdtDB.Rows(pintRow).Item("CityTaxAuthOID"))
             End If
-            If mdtDB.Rows(pintRow).Item("OtherTaxAuthOID") Is Nothing Then
+            If IsDBNull(mdtDB.Rows(pintRow).Item("OtherTaxAuthOID")) Then
                 mlngOtherTaxAuthOID = lngcSELTAVONull
             Else
                 mlngOtherTaxAuthOID = Val(mdtDB.Rows(pintRow).Item("OtherTaxAuthOID"))
             End If
-            If mdtDB.Rows(pintRow).Item("TaxStampOID") Is Nothing Then
+            If IsDBNull(mdtDB.Rows(pintRow).Item("TaxStampOID")) Then
                 mlngTaxStampOID = lngcSELTAVONull
             Else
                 mlngTaxStampOID = Val(mdtDB.Rows(pintRow).Item("TaxStampOID"))
@@ -387,10 +398,13 @@ Public Class clsSLTaxJurisdiction
                 Select Case intPercentageOf
                     Case 0 'unit price
                         pcurStateAuthTax += curCalcTax + pcurUnitPrice * plngQuantity * sngTaxRate / 100.0#
+                        pcurTotalTax += pcurUnitPrice * plngQuantity * sngTaxRate / 100.0#
                     Case 1 'std act cost
                         pcurStateAuthTax += curCalcTax + curUnitActCost * sngTaxRate / 100.0#
+                        pcurTotalTax += curUnitActCost * sngTaxRate / 100.0#
                     Case 2 'special act cost
                         pcurStateAuthTax += curCalcTax + curSeltavoUnitFee * plngQuantity * sngTaxRate / 100.0#
+                        pcurTotalTax += curSeltavoUnitFee * plngQuantity * sngTaxRate / 100.0#
                 End Select
             End If
 
@@ -445,7 +459,7 @@ Public Class clsSLTaxJurisdiction
         Dim lngGroupingOID As Int64
         Dim curRatePer As Double
         Dim shortRateType As Short
-        Dim shortRate As Short
+        Dim shortRate As Double
         Dim shortRateUnit As Short
         Dim shortPercentageOf As Short
         Dim intTaxRateRow As Integer
@@ -528,12 +542,11 @@ Public Class clsSLTaxJurisdiction
             strError &= "***RateUnit:     " & dtTaxRates.Rows(intTaxRateRow).Item("RateUnit").ToString & vbNewLine
             strError &= "***Priority:     " & dtTaxRates.Rows(intTaxRateRow).Item("Priority").ToString & vbNewLine
             strError &= "***PercentageOf: " & dtTaxRates.Rows(intTaxRateRow).Item("PercentageOf").ToString & vbNewLine
-            MsgBox(strError)
+            System.Diagnostics.Debug.WriteLine(strError)
             strError = ""
 
             shortRateType = Val(dtTaxRates.Rows(intTaxRateRow).Item("RateType").ToString)
-            ' Rate is held as a Short, so a fractional rate is rounded to a whole number, halves
-            ' to even: 6.5 becomes 6 and 7.5 becomes 8.
+            ' Rate is held as a Double, so a fractional rate such as 6.5 keeps its fraction.
             shortRate = Val(dtTaxRates.Rows(intTaxRateRow).Item("Rate").ToString)
             shortRateUnit = Val(dtTaxRates.Rows(intTaxRateRow).Item("RateUnit").ToString)
             shortPercentageOf = Val(dtTaxRates.Rows(intTaxRateRow).Item("PercentageOf").ToString)
@@ -591,7 +604,7 @@ Public Class clsSLTaxJurisdiction
                 End If
             End If
 
-            Return True
+            Return mblnRatesLoaded
 
         Catch ex As Exception
             mstrError = ex.Message
@@ -616,8 +629,14 @@ Public Class clsSLTaxJurisdiction
             If ConnectionAdmin.State <> ConnectionState.Open Then
             End If
         Catch oleExc As OleDb.OleDbException
+            mstrError = oleExc.Message
+            Return False
         Catch insExc As InvalidExpressionException
+            mstrError = insExc.Message
+            Return False
         Catch exc As Exception
+            mstrError = exc.Message
+            Return False
         End Try
         Try
             mstrError = ""
@@ -638,6 +657,8 @@ Public Class clsSLTaxJurisdiction
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & CStr(Today) & ": " & mstrError)
+            ConnectionAdmin.Close()
+            Return False
         End Try
 
         Try
@@ -650,6 +671,8 @@ Public Class clsSLTaxJurisdiction
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & CStr(Today) & ": " & mstrError)
+            ConnectionAdmin.Close()
+            Return False
         End Try
 
         Try
@@ -681,8 +704,14 @@ Public Class clsSLTaxJurisdiction
             If ConnectionAdmin.State <> ConnectionState.Open Then
             End If
         Catch oleExc As OleDb.OleDbException
+            mstrError = oleExc.Message
+            Return False
         Catch insExc As InvalidExpressionException
+            mstrError = insExc.Message
+            Return False
         Catch exc As Exception
+            mstrError = exc.Message
+            Return False
         End Try
         Try
             mstrError = ""
@@ -709,6 +738,8 @@ Public Class clsSLTaxJurisdiction
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem with SQL reader: " & CStr(Today) & ": " & mstrError)
+            ConnectionAdmin.Close()
+            Return False
         End Try
 
         Try
@@ -721,6 +752,8 @@ Public Class clsSLTaxJurisdiction
         Catch exc As Exception
             mstrError = exc.Message
             gclsSLSettings.WriteToLogFile(2, "Problem loading datatable: " & CStr(Today) & ": " & mstrError)
+            ConnectionAdmin.Close()
+            Return False
         End Try
 
         Try
