@@ -471,7 +471,7 @@ Public Class diaSLAddUserLicense
             strZipFileName = strZipFileName.Replace("\", "")
             Dim strZipPathFile As String = pstrPath & "\" & strZipFileName
             If Not zipFile(strZipPathFile, pstrPath, strFileMask) Then
-                strResult = "Could zip order history files. "
+                strResult &= "Could zip order history files. "
             End If
             If Not objSettings.objHostServer.PublishFilesInDOSR(pstrSRNum, pstrPath, strFileMask) Then
                 strError &= "could not publish files:" & strSubject & vbCrLf
@@ -538,7 +538,7 @@ Public Class diaSLAddUserLicense
             strZipFileName = strZipFileName.Replace("\", "")
             Dim strZipPathFile As String = pstrPath & "\" & strZipFileName
             If Not zipFile(strZipPathFile, pstrPath, strFileMask) Then
-                strResult = "Could zip order history files. "
+                strResult &= "Could zip order history files. "
             End If
             If Not objSettings.objHostServer.PublishFilesInDOCust(pstrCustNum, pstrPath, strFileMask) Then
                 strResult &= "could not publish files:" & strSubject & vbCrLf
