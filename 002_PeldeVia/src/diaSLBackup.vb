@@ -49,10 +49,12 @@ Public Class diaSLBackup
 
             If MsgBox("BACKUP should only be done when everyone is OUT of WelvaZo.  Anyone using WelvaZo will be kicked out and lose their data. Are you sure you want to backup WelvaZo now?  Click OK to continue with the backup or Cancel to exit without backing up.", MsgBoxStyle.OkCancel, "BACKUP WelvaZo Database?") = MsgBoxResult.Ok Then
                 If BackupDatabase() = False Then
+                    txtBackupFile.Text = ""
                     Throw New Exception(mstrError)
                 End If
                 lblMessage.Text = "Backup complete: " & txtDBLocation.Text
             Else
+                txtBackupFile.Text = ""
                 lblMessage.Text = "Backup canceled: "
             End If
         Catch ex As Exception
@@ -97,16 +99,21 @@ Public Class diaSLBackup
         'Open Database Connection
         Dim strError As String = ""
 
-        ' An open failure is swallowed here. The command below then fails on the closed
-        ' connection, and that message is shown.
+        ' An open failure returns False here, with its message in mstrError.
         Try
             'Make the connection
             cnnSC.ConnectionString = gstrMasterCnn
             cnnSC.Open()
 
         Catch exO As OleDb.OleDbException
+            mstrError = exO.Message
+            Return False
         Catch exIE As InvalidExpressionException
+            mstrError = exIE.Message
+            Return False
         Catch ex As Exception
+            mstrError = ex.Message
+            Return False
         End Try
 
         Try
@@ -134,6 +141,7 @@ Public Class diaSLBackup
         Catch ex As Exception
             mstrError = ex.Message
             MsgBox("Error: " & mstrError)
+            cnnSC.Dispose()
             Return False        ' *** EXIT POINT
         End Try
 
@@ -222,8 +230,12 @@ Public Class diaSLBackup
             ' zipping, so on its own it does not prove a zip exists.
             If mblnZipped Then
                 If objSettings.objHostServer.PublishFileInUserFolder(mstrDBZipPathFile, mstrDBZipFile) = False Then
-                    mstrError &= "Could not publish zipped backup file. " & vbCrLf
+                    mstrError = "Could not publish zipped backup file. " & vbCrLf
+                    Return False
                 End If
+            Else
+                mstrError = "Zip the backup file before sending"
+                Return False
             End If
 
             Return True
