@@ -61,7 +61,7 @@ Public Class diaSLCollectionDevice
             End If
 
             'Load the UI with data
-            Call LoadUI()
+            If Not LoadUI() Then Throw New Exception(mstrError)
 
         Catch ex As Exception
             mstrError = ex.Message
@@ -264,7 +264,7 @@ Public Class diaSLCollectionDevice
 
     End Sub
     ''' <summary>
-    ''' The wait cursor is reset inside ClearData and ClearDataCS1504 on success, not here.
+    ''' The wait cursor is reset inside ClearData and ClearDataCS1504, not here.
     ''' </summary>
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         '********************************************************************************
@@ -417,6 +417,7 @@ Public Class diaSLCollectionDevice
             Me.Cursor = Cursors.Arrow
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             mstrError = ex.Message
         End Try
     End Sub
@@ -518,6 +519,7 @@ Public Class diaSLCollectionDevice
             Me.Cursor = Cursors.Arrow
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             mstrError = ex.Message
         End Try
     End Sub
