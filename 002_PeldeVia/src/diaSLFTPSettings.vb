@@ -30,7 +30,7 @@ Public Class diaSLFTPSettings
                 mstrError = ex.Message
                 ' If a combo has no items, setting 0 throws too. The outer catch then shows the
                 ' error and LoadUI never runs.
-                cboDownloadMethod.SelectedIndex = 0
+                If cboDownloadMethod.SelectedIndex <> objSettings.intDownloadMethodIndex Then cboDownloadMethod.SelectedIndex = 0
                 cboUploadMethod.SelectedIndex = 0
             End Try
 
@@ -278,10 +278,10 @@ Public Class diaSLFTPSettings
             strMessage("")
             Me.Cursor = Cursors.WaitCursor
 
-            ' If saving fails, the exception skips SetButtons(False), so the dialog stays editable
+            ' If saving fails, the early exit skips SetButtons(False), so the dialog stays editable
             ' and the typed values are not lost.
             If SaveUI(True) = False Then  'True will save to registry.
-                Throw New Exception(mstrError)
+                Exit Sub
             End If
 
             strMessage(objSettings.strMessage)
