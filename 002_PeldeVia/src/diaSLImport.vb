@@ -944,7 +944,7 @@ Public Class diaSLImport
     Private Sub btnCreateSnaps_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateSnaps.Click
         Try
             If mobjInvSnapshot.dtINVFile.Rows.Count = 0 Then Throw New Exception("Batch cannot be created, grid is empty")
-            If Not mobjInvSnapshot.CreateInvBatch() Then Throw New Exception(mobjInvBatch.strError)
+            If Not mobjInvSnapshot.CreateInvBatch() Then Throw New Exception(mobjInvSnapshot.strError)
         Catch ex As Exception
             mstrError = ex.Message
             rtbLog.Text &= "*** : " & mstrError & "." & vbCrLf
