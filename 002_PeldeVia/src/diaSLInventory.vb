@@ -17,7 +17,8 @@ Public Class diaSLInventory
             cboFiles.DataSource = mobjInvBatch.dtINVFiles
             cboFiles.DisplayMember = "Filename"
         Catch ex As Exception
-
+            mstrError = ex.Message
+            MsgBox(mstrError)
         End Try
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
@@ -118,7 +119,8 @@ Public Class diaSLInventory
 
 
         Catch ex As Exception
-
+            mstrError = ex.Message
+            MsgBox(mstrError)
         End Try
     End Sub
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadClear.Click
@@ -130,7 +132,9 @@ Public Class diaSLInventory
                 dg.DataSource = New System.Data.DataTable
             End If
         Catch ex As Exception
-
+            dg.DataSource = New System.Data.DataTable
+            mstrError = ex.Message
+            MsgBox(mstrError)
         End Try
     End Sub
 
@@ -146,7 +150,8 @@ Public Class diaSLInventory
         Try
             mobjInvBatch.CreateFile()
         Catch ex As Exception
-
+            mstrError = ex.Message
+            MsgBox(mstrError)
         End Try
     End Sub
 
@@ -158,16 +163,21 @@ Public Class diaSLInventory
                 dg2.DataSource = mobjInvBatch.dtINVFile
             End If
         Catch ex As Exception
-
+            mstrError = ex.Message
+            MsgBox(mstrError)
         End Try
     End Sub
 
     Private Sub btnCreateBatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateBatch.Click
         Try
             If mobjInvBatch.CreateInvBatch() = True Then
+            Else
+                mstrError = "Inventory batch was not created."
+                MsgBox(mstrError)
             End If
         Catch ex As Exception
-
+            mstrError = ex.Message
+            MsgBox(mstrError)
         End Try
     End Sub
 
