@@ -290,9 +290,9 @@ Public Class diaSLRemoteOrder
                     mstrError = "Could not clear the data on the device at comm port " & lngPort
             End Select
 
-            ' Returns True for every device result code. The outcome is reported only through the
-            ' mstrError text.
-            Return True
+            ' Returns True only when the device reports a successful clear. The mstrError text
+            ' describes the outcome.
+            Return lngRet = 0
         Catch ex As Exception
             mstrError = ex.Message
             Return False
@@ -453,8 +453,8 @@ Public Class diaSLRemoteOrder
             Dim intAns As Integer
             Dim strLines() As String
 
-            strPath = "C:\CALRODOR"
-            strFile = "DEItems.txt"
+            strPath = System.IO.Path.GetDirectoryName(gclsSLSettings.strPathFileLoadText)
+            strFile = System.IO.Path.GetFileName(gclsSLSettings.strPathFileLoadText)
 
             ' Same result-code meanings as the device read, with 1 meaning the file was not found.
             mclsBarCodes = modSLTextfile.getBarcodesViaText(strPath, strFile, lngRet)
@@ -496,8 +496,8 @@ Public Class diaSLRemoteOrder
             Dim intAns As Integer
             Dim strLines() As String
 
-            strPath = "C:\CALRODOR"
-            strFile = "DEItems.csv"
+            strPath = System.IO.Path.GetDirectoryName(gclsSLSettings.strPathFileLoadCSV)
+            strFile = System.IO.Path.GetFileName(gclsSLSettings.strPathFileLoadCSV)
 
             mclsBarCodes = modSLTextfile.getBarcodesViaCSV(strPath, strFile, lngRet)
 
@@ -744,7 +744,7 @@ Public Class diaSLRemoteOrder
 
             If strItemNum.Length > 0 Then
                 GetItemDetails()
-                lblItemDescription.Text = mobjItem.strName
+                If mobjItem IsNot Nothing AndAlso Not mobjItem.blnNewItem Then lblItemDescription.Text = mobjItem.strName
             End If
 
         Catch ex As Exception
@@ -976,7 +976,12 @@ Public Class diaSLRemoteOrder
 
             Select Case e.KeyCode
                 Case Keys.Enter
-                    ' Enter on the unit list adds the line with whatever quantity is typed.
+                    ' Enter on the unit list adds the line with the typed quantity. An empty or
+                    ' zero quantity beeps instead.
+                    If Val(txtQty.Text.Trim) = 0 Then
+                        Beep()
+                        Exit Sub
+                    End If
                     AddItemLine()
                     txtItemNo.Focus()
                     txtItemNo.Select(0, strItemNum.Length)
@@ -1053,10 +1058,15 @@ Public Class diaSLRemoteOrder
                 ' against an existing 4 passes 3.
                 If MsgBox("Would you like to add " & intQty.ToString & " to the existing quantity of " & intX.ToString & "?", MsgBoxStyle.YesNo, "Item Already on the Order") = MsgBoxResult.Yes Then
                     'Update by adding the qty entered just entered to the existing qty
-                    mobjSelItems.UpdateQty(mobjItem.intNum.ToString, strUnit, intQty)
+                    If Not mobjItem.intNum.ToString = gstrNull Then
+                        mobjSelItems.UpdateQty(mobjItem.intNum.ToString, strUnit, intQty)
+                    Else
+                        mobjSelItems.UpdateQty(mstrSelItemNo, strUnit, intQty)
+                    End If
                 Else
-                    ' Declining the merge throws before the fields are cleared. The message box
-                    ' then shows this text and the entry is left for editing.
+                    ' Declining the merge empties the quantity and throws before the other fields
+                    ' are cleared. The message box then shows this text and the item is left for editing.
+                    txtQty.Text = ""
                     Throw New Exception("Quantity was not added to existing line.")
                 End If
 
