@@ -338,6 +338,7 @@ Partial Public Class frmDEMaintenance
             dgOrders.DataSource = tdtDGOrders
         Catch Excep As Exception
             MsgBox(Excep.Message)
+            Throw
         End Try
     End Sub
 
