@@ -221,6 +221,13 @@ Partial Public Class frmDEMaintenance
       chkDisplayTicker.Checked = False
       chkLabelPrinting.Checked = False
       txtLabelExpires.Text = ""
+      chkAutoUpdateFiles.Checked = False
+      For intItem As Integer = 0 To clbSheets.Items.Count - 1
+        clbSheets.SetItemChecked(intItem, False)
+      Next
+      For intItem As Integer = 0 To clbVersions.Items.Count - 1
+        clbVersions.SetItemChecked(intItem, False)
+      Next
       blnReturn = True
 
     Catch ex As Exception
@@ -401,6 +408,7 @@ Partial Public Class frmDEMaintenance
       Dim strMessage As String = ""
       Dim strINI As String = cboINI.Text
       If strINI.Trim.Length = 0 Then
+        If txtManualLoad.Text.Trim.Length = 0 Then Exit Sub
         strINI = txtManualLoad.Text & ".INI"
       End If
       If strINI.IndexOf(".INI") < 0 Then strINI &= ".INI"
