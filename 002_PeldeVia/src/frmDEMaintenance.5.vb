@@ -23,7 +23,7 @@ Partial Public Class frmDEMaintenance
         Try
 
 
-            strINI &= "Mode^" & cboMode.SelectedText & vbCrLf
+            strINI &= "Mode^" & cboMode.Text & vbCrLf
             ' SelectedIndex is -1 when no mode is selected.
             strINI &= "ModeIndex^" & cboMode.SelectedIndex & vbCrLf
 
