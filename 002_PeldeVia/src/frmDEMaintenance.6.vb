@@ -227,19 +227,20 @@ Partial Public Class frmDEMaintenance
             ' PRICES.PRC to PRICES.ZIP. Replace is case-sensitive.
             Dim strZipRemoteFileName As String = strRemoteFileName.Replace(".PRC", ".ZIP")
             Dim strZipLocalPathFile As String = modSLGlobal.objSettings.strZippedPricePathFile
-            ' Zip and zip-publish failures are added to the form's mstrError, not strError, so
-            ' they never reach the message box below. Exceptions from zipping are dropped.
+            ' Zip and zip-publish failures, and exceptions from zipping, are added to strError
+            ' so they reach the message box below.
             Try
                 If zipFile(strZipLocalPathFile, modSLGlobal.objSettings.strLocalImportPath, strRemoteFileName) = True Then
                     If (modSLGlobal.objSettings.objHostServer.PublishFileInOUT(strZipLocalPathFile, strZipRemoteFileName) = False) Then
-                        Me.mstrError &= "Could not publish file. " & vbCrLf
+                        strError &= "Could not publish file. " & vbCrLf
                     Else
                         Me.lblMessage.Text = "File Zipped and published. Devices will now be able to download the current data."
                     End If
                 Else
-                    Me.mstrError &= "Could NOT zip price file. "
+                    strError &= "Could NOT zip price file. "
                 End If
             Catch exZipP As Exception
+                strError &= "Could NOT zip price file: " & exZipP.Message & vbCrLf
             End Try
 
             If strError.Trim.Length > 0 Then
@@ -293,15 +294,17 @@ Partial Public Class frmDEMaintenance
             mobjPrice.intPriceType = Me.cboPriceType.SelectedIndex
             mobjPrice.strPriceNumber = Me.txtPriceSRNum.Text.Trim
             mobjPrice.setFileName(Me.txtPriceFile.Text.Trim)
-            ' On a False load the grid is bound to an empty table, and no message is shown.
+            ' On a False load the error is passed to the caller, which shows it.
             If (mobjPrice.LoadDBPriceLPC = True) Then
                 dt = mobjPrice.dtDBPrice
+            Else
+                Throw New Exception(mobjPrice.strError)
             End If
 
             dgPrice.DataSource = dt
             Me.lblPriceChanges.Text = "#: "
         Catch exError As Exception
-            MsgBox(exError.Message)
+            Throw
         End Try
     End Sub
 
