@@ -98,6 +98,7 @@ Partial Public Class frmDEMaintenance
             fmAddUser.ShowDialog()
 
             ' The lists are reloaded however the dialog was closed.
+            fmAddUser.Dispose()
             fmAddUser = Nothing
 
             clearUsers()
@@ -473,7 +474,7 @@ Partial Public Class frmDEMaintenance
 
             If Not Me.chkPublishAll.Checked Then
                 Me.lblActiveMessage.Text = "Publishing Data..."
-                If Not objSettings.objHostServer.PublishFileInDOSR(cboSR.Text.Trim, strPubDir, strFileName) Then
+                If Not objSettings.objHostServer.PublishFileInDOSR(If(cboSR.Text.Trim = "Misc", "999", cboSR.Text.Trim), strPubDir, strFileName) Then
                     strError &= "could not publish file:" & strFileName & Chr(13) & Chr(10)
                     Me.lblActiveMessage.Text = strError
                     ' Publishing stops here, and the success message is not shown.
