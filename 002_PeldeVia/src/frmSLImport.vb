@@ -170,10 +170,10 @@ Public Class frmSLImport
                             ' from carrying over.
                             objOrder = New clsSLCustomer
                             objOrder.strNum = txtLine.Substring(2, 6)
-                            objOrder.strName = txtLine.Substring(7, 35)
-                            ' Columns 43–72 hold the first address line, so a "CU" line needs at
-                            ' least 72 characters.
-                            objOrder.strShipToAddressLine1 = txtLine.Substring(42, 30)
+                            objOrder.strName = txtLine.Substring(8, 35)
+                            ' Columns 44–73 hold the first address line, so a "CU" line needs at
+                            ' least 73 characters.
+                            objOrder.strShipToAddressLine1 = txtLine.Substring(43, 30)
 
                             lintCount = 0
 
