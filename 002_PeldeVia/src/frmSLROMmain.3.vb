@@ -36,7 +36,7 @@ Partial Public Class frmSLROMmain
                 ' Every tick in the trigger minute returns here, so orders, sales orders and file
                 ' work all wait until the minute has passed.
                 Exit Sub
-            ElseIf lngHour = nudFiles.Value And lngMin = nudMinute.Value + 1 And mblnCreateFiles = True Then
+            ElseIf lngHour = (nudFiles.Value + (nudMinute.Value + 1) \ 60) Mod 24 And lngMin = (nudMinute.Value + 1) Mod 60 And mblnCreateFiles = True Then
                 chkUpdateCusts.Checked = True
                 chkUpdateItems.Checked = True
                 chkUpdateScans.Checked = True
