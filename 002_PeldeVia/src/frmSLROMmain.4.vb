@@ -324,6 +324,7 @@ Partial Public Class frmSLROMmain
             End If
             Return True
         Catch ex As Exception
+            mstrError = ex.Message
             Return False
         End Try
     End Function
@@ -337,6 +338,7 @@ Partial Public Class frmSLROMmain
             End If
             Return True
         Catch ex As Exception
+            mstrError = ex.Message
             Return False
         End Try
     End Function
@@ -350,6 +352,7 @@ Partial Public Class frmSLROMmain
             End If
             Return True
         Catch ex As Exception
+            mstrError = ex.Message
             Return False
         End Try
     End Function
