@@ -548,8 +548,14 @@ Partial Public Class frmSLROMmain
             End If
 
         Catch ex As OleDb.OleDbException
+            mstrError = ex.Message
+            Return False
         Catch ex As InvalidExpressionException
+            mstrError = ex.Message
+            Return False
         Catch ex As Exception
+            mstrError = ex.Message
+            Return False
         End Try
 
         Try
@@ -583,6 +589,9 @@ Partial Public Class frmSLROMmain
             ' The message box waits for a click, so an unattended run halts here until it is
             ' dismissed.
             MsgBox("Error: " + mstrError)
+            cmd.Dispose()
+            cnn.Close()
+            cnn.Dispose()
             Return False
 
         End Try
