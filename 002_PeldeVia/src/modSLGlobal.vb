@@ -280,9 +280,16 @@ Module modSLGlobal
     Public ReadOnly Property gstrCnn() As String
         Get
             ' Same side effect as gstrAdminCnn. Trusted mode uses Windows authentication,
-            ' otherwise a fixed SQL login is used.
+            ' otherwise a SQL login is made with gstrDBUser and gstrDBPass, or a fixed login
+            ' when gstrDBUser is blank.
             If gstrDBUser.Trim <> "" Then gblnCnnTrusted = False
             If gblnCnnTrusted Then Return gstrCnnTrusted
+
+            If gstrDBUser.Trim <> "" Then
+                Return "Data Source=" & gclsSLSettings.strDBServerName & _
+                    ";Database=" & gclsSLSettings.strDatabaseName & _
+                    ";User ID=" & gstrDBUser & "; password=" & gstrDBPass & ";"
+            End If
 
             Dim strcnn As String = _
                 "Data Source=" & gclsSLSettings.strDBServerName & _
@@ -298,16 +305,19 @@ Module modSLGlobal
 
     ''' <summary>
     ''' One connection is shared by the whole module. Its connection string is assigned from gstrCnn
-    ''' on every call, and it is opened only if not already open. Any exception is swallowed, and
+    ''' and it is opened only if not already open. Any exception's message is kept in gstrError, and
     ''' the caller then receives a new connection that is not open and has no connection string.
     ''' </summary>
     Public Function cnn() As SqlClient.SqlConnection
         Try
             If gcnn Is Nothing Then gcnn = New SqlClient.SqlConnection
-            gcnn.ConnectionString = gstrCnn
-            If gcnn.State <> ConnectionState.Open Then gcnn.Open()
+            If gcnn.State <> ConnectionState.Open Then
+                gcnn.ConnectionString = gstrCnn
+                gcnn.Open()
+            End If
             Return gcnn
         Catch exp As Exception
+            gstrError = exp.Message
             Return New SqlClient.SqlConnection
         End Try
     End Function
@@ -619,11 +629,11 @@ Module modSLGlobal
                             , Optional ByVal pblnQuiet As Boolean = False) As Boolean
         Try
             Dim flserver As System.Net.FtpWebRequest
-            Dim flownload As System.Net.FtpWebResponse
+            Dim flownload As System.Net.FtpWebResponse = Nothing
             Dim receivestream As System.IO.Stream
-            Dim rstream As System.IO.StreamReader
+            Dim rstream As System.IO.StreamReader = Nothing
             Dim sResponse As String
-            Dim fiDownload As System.IO.StreamWriter
+            Dim fiDownload As System.IO.StreamWriter = Nothing
             Dim blnShowUI As Boolean = Not pblnQuiet
 
             pstrLog += "Download Method (2):System.Net.FtpWebRequest" & vbCrLf
@@ -647,6 +657,8 @@ Module modSLGlobal
             flserver.Timeout = CInt(objSettings.strHostCnnTimeout)
 
             pstrLog += WriteFTPWebRequestToLogFile(flserver)
+
+            Try
 
             'declare your object of FTPWebResponse
             flownload = DirectCast(flserver.GetResponse(), System.Net.FtpWebResponse)
@@ -678,6 +690,11 @@ Module modSLGlobal
             flownload.Close()
             pstrLog += "Download success" & vbCrLf
             Return True
+            Finally
+                If fiDownload IsNot Nothing Then fiDownload.Close()
+                If rstream IsNot Nothing Then rstream.Close()
+                If flownload IsNot Nothing Then flownload.Close()
+            End Try
         Catch exp As Exception
             pstrError = exp.Message
             pstrLog += "Download Failed...try again to use a different download method." & vbCrLf
