@@ -4,9 +4,9 @@ set -euo pipefail
 cd "$(dirname "$0")"
 # The stand-ins (FTP host, SQL Server, VELVEVO server) and the program's settings that point at them.
 source stubs/standins.sh
-dotnet build 002_PeldeVia/src/PeldeVia.vbproj -c Release -nologo -v quiet
+dotnet build PeldeVia/src/PeldeVia.vbproj -c Release -nologo -v quiet
 export MONO_IOMAP=all LANG=en_US.UTF-8
-exe=002_PeldeVia/src/bin/Release/net48/PeldeVia.exe
+exe=PeldeVia/src/bin/Release/net48/PeldeVia.exe
 if [ -n "${DISPLAY:-}" ]; then
   exec mono "$exe"
 else

@@ -11,7 +11,7 @@ export PELDEVIA_FTP_PASS=${PELDEVIA_FTP_PASS:-hostpass} PELDEVIA_SQL_PORT=${PELD
 export PELDEVIA_SL=${PELDEVIA_SL:-$home/sl}
 bash "$here/FtpHost/ftphost.sh" "$PELDEVIA_FTP_ROOT" "$PELDEVIA_FTP_ACCOUNT" "$PELDEVIA_FTP_PASS"
 bash "$here/AuthHost/authhost.sh" 127.0.0.2
-bash "$here/SqlServer/sqlserver.sh" "$home/sql" "$PELDEVIA_SQL_PORT" Seltavo "$here/../002_PeldeVia/sql/seltavo.sql"
+bash "$here/SqlServer/sqlserver.sh" "$home/sql" "$PELDEVIA_SQL_PORT" Seltavo "$here/../PeldeVia/sql/seltavo.sql"
 mkdir -p "$PELDEVIA_SL"/{FilesToImport,OrdersToExport,SavedOrders,IN,OUT,Copy,Devices,Backup} "$home/lib"
 # The program names some folders in two spellings (Copy and COPY, Devices and DEVICES), one folder on
 # Windows; here the second spelling is a link to the first.
