@@ -56,7 +56,7 @@ Public Class clsSLCustomerPrice
   Private curContractAmount As Double
 
   '=======================================================================================
-  'tix 3855 taxes per shipto jurisdiction no tax return
+  'taxes per shipto jurisdiction no tax return
   Private mlngTTOIDforStampTax As Long = 2 ' choose filizing stamp tax 
   Private mblnNoTaxStamp As Boolean = True
   Private mcurUnitTaxStamp As Double = modSLGlobal.curcSELTAVONull
@@ -68,12 +68,12 @@ Public Class clsSLCustomerPrice
   Private mstrComment As String
 
   '=======================================================================================
-  'tix 3599 charge taxes on return to customer who receives at us
+  'charge taxes on return to customer who receives at us
   Private mcurFinalUnitPrice As Double
   Private mcurOverrideUnitPrice As Double
   Private mcurOverrideExtendedPrice As Double
   Private mcurExtendedSalesTax As Double = 0.0
-  ' tix 10237 put comment back sales taxes not implemented yet
+  ' put comment back sales taxes not implemented yet
   Private mstrSalesTaxComment As String = ""
   Private mcurFinalExtendedPrice As Double = modSLGlobal.curcSELTAVONull
   Private mcurFinalExtendedNetCost As Double = modSLGlobal.curcSELTAVONull
@@ -160,7 +160,7 @@ Public Class clsSLCustomerPrice
       End If
 
       '=======================================================================================
-      'tix 3876 choose the jurisdiction with stamp tax, if any
+      'choose the jurisdiction with stamp tax, if any
       If mobjTaxJurisdiction Is Nothing Then mobjTaxJurisdiction = New clsSLTaxJurisdiction
       ' Without a tax jurisdiction no stamp is applied, and the price stays at the contract or
       ' list price after a message box.
@@ -389,7 +389,7 @@ Public Class clsSLCustomerPrice
   ''' </summary>
   Private Function InternalCalculateTaxStamp() As Boolean
     '=======================================================================================
-    'tix 3388  taxes per shipto jurisdiction get best/first Taxing Jurisdiction's Stamp Tax
+    'taxes per shipto jurisdiction get best/first Taxing Jurisdiction's Stamp Tax
     '          Available are clsSLTaxJurisdiction.collSLTaxTables(ttoNumber or ttoSequence).
     '          Stamp Tax component is a property of the TaxJur's clsSLTaxTable object
     '          but is determined (and stored) in terms of the client's TaxJurisdiction
@@ -427,7 +427,7 @@ Public Class clsSLCustomerPrice
       Dim intComboItem As Short = Val(Me("ComboItem"))
       Dim intComboPricedAs As Short = Val(Me("ComboPricedAs"))
 
-      'tix 3894 get correct stamp tax for this item/combo type
+      'get correct stamp tax for this item/combo type
       If intComboItem = 1 And intComboPricedAs = 2 Then  'combo item, priced by unit, some combo stamp, return components
         ' Combo items priced as 2 skip the jurisdiction lookup and spread the carried total over
         ' the quantity, e.g. 1.00 over 3 gives 0.33 per unit. A zero quantity avoids the division:
@@ -442,7 +442,6 @@ Public Class clsSLCustomerPrice
         End If
         mcurUnitTaxStampedPrice = FormatNumber(mcurUnitContractPrice + mcurUnitTaxStamp, 2)
       Else
-        'tix 3855
         If mobjTaxJurisdiction.CalculateTaxReturnAuthInfo(mlngTTOIDforStampTax, lngItemNumber, lngClassOID, lngCategoryOID, curContractPrice, lngQuantity, intUnit, _
                                                       curStampTaxAmount, strComment, curUnitStampTax, curCompStampTax, curCompPriceLoad, curCompStampLoad, curCompStampPricelog) Then
           ' A zero quantity avoids dividing by zero, as in the combo case above.
@@ -469,7 +468,7 @@ Public Class clsSLCustomerPrice
     End Try
   End Function
   '
-  'tix 3855 taxes per shipto jurisdiction get best/first other tax
+  'taxes per shipto jurisdiction get best/first other tax
   '
   Private Function InternalCalculateOtherTax() As Boolean
     Try
@@ -526,7 +525,7 @@ Public Class clsSLCustomerPrice
     Try
       ' sales tax is to be done at Shipfrom, else subtotal only.
       mcurExtendedSalesTax = 0.0 ' replaced by ship/bill/jurad,jur,state for now
-      ' tix 10237 put back sales taxes not implemented yet.
+      ' put back sales taxes not implemented yet.
       mstrSalesTaxComment = "Sales Tax Not implemented yet."
       Return True
     Catch ex As Exception

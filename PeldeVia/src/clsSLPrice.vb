@@ -998,7 +998,7 @@ Public Class clsSLPrice
     ''' </summary>
     Function UpdatePrices(Optional ByVal pblnLPCOnly As Boolean = False) As Boolean
         'This routine will update the prices
-        Dim lngCustCash As Long = -1, lngItemCash As Long = -1
+        Dim lngCustCache As Long = -1, lngItemCache As Long = -1
         Dim lngCust As Long = 0
         Dim lngItem As Long = 0
         Dim intSSU As Integer = 0
@@ -1029,7 +1029,7 @@ Public Class clsSLPrice
                 ' Rows are ordered by customer, so each customer is loaded, and its clsSELTAVOPrice
                 ' built, once per run of its rows. Another order would reload customers
                 ' repeatedly.
-                If lngCust <> lngCustCash Then
+                If lngCust <> lngCustCache Then
                     If Not objCust Is Nothing Then
                         objCust = Nothing
                     End If
@@ -1038,7 +1038,7 @@ Public Class clsSLPrice
                     If Not objCust.GetObject(lngCust) Then
                         blnCustLoaded = False
                     End If
-                    lngCustCash = lngCust
+                    lngCustCache = lngCust
 
                     If Not objPrice Is Nothing Then
                         objPrice = Nothing
@@ -1059,12 +1059,12 @@ Public Class clsSLPrice
                 ElseIf objPrice.objPricingGroup.strCode = "LPC" AndAlso objPrice.objTaxJurisdiction.strDescription = "Non-Tax Jurisdiction" Then
                     RaiseEvent UpdateCustomer(objCust.lngNum)
                 Else
-                    If lngItem <> lngItemCash Then
+                    If lngItem <> lngItemCache Then
                         If Not objItem.GetObject(lngItem) Then
-                            lngItemCash = -1
+                            lngItemCache = -1
                             Continue For
                         End If
-                        lngItemCash = objItem.lngNum
+                        lngItemCache = objItem.lngNum
                         RaiseEvent UpdateCustomerItem(objCust.lngNum, objItem.lngNum)
                     End If
                     With objPrice

@@ -459,7 +459,7 @@ Public Class clsSLTaxJurisdiction
         Dim lngGroupingOID As Int64
         Dim curRatePer As Double
         Dim shortRateType As Short
-        Dim shortRate As Double
+        Dim dblRate As Double
         Dim shortRateUnit As Short
         Dim shortPercentageOf As Short
         Dim intTaxRateRow As Integer
@@ -547,7 +547,7 @@ Public Class clsSLTaxJurisdiction
 
             shortRateType = Val(dtTaxRates.Rows(intTaxRateRow).Item("RateType").ToString)
             ' Rate is held as a Double, so a fractional rate such as 6.5 keeps its fraction.
-            shortRate = Val(dtTaxRates.Rows(intTaxRateRow).Item("Rate").ToString)
+            dblRate = Val(dtTaxRates.Rows(intTaxRateRow).Item("Rate").ToString)
             shortRateUnit = Val(dtTaxRates.Rows(intTaxRateRow).Item("RateUnit").ToString)
             shortPercentageOf = Val(dtTaxRates.Rows(intTaxRateRow).Item("PercentageOf").ToString)
 
@@ -555,7 +555,7 @@ Public Class clsSLTaxJurisdiction
             ' 10. Any other RateType returns the rate and its base to the caller instead of an
             ' amount.
             If shortRateType = 0 Then
-                curRatePer = shortRate
+                curRatePer = dblRate
 
                 If shortRateUnit <> pintUnit Then
                     curRatePer = FormatNumber(curRatePer, 2)
@@ -563,7 +563,7 @@ Public Class clsSLTaxJurisdiction
 
                 pcurTax = curRatePer * plngQuantity
             Else
-                psngTaxRate = shortRate
+                psngTaxRate = dblRate
                 pintPercentageOf = shortPercentageOf
             End If
 

@@ -629,7 +629,7 @@ Module modSLGlobal
                             , Optional ByVal pblnQuiet As Boolean = False) As Boolean
         Try
             Dim flserver As System.Net.FtpWebRequest
-            Dim flownload As System.Net.FtpWebResponse = Nothing
+            Dim ftpResponse As System.Net.FtpWebResponse = Nothing
             Dim receivestream As System.IO.Stream
             Dim rstream As System.IO.StreamReader = Nothing
             Dim sResponse As String
@@ -661,10 +661,10 @@ Module modSLGlobal
             Try
 
             'declare your object of FTPWebResponse
-            flownload = DirectCast(flserver.GetResponse(), System.Net.FtpWebResponse)
+            ftpResponse = DirectCast(flserver.GetResponse(), System.Net.FtpWebResponse)
             'declare your stream to read from server
 
-            receivestream = flownload.GetResponseStream()
+            receivestream = ftpResponse.GetResponseStream()
             rstream = New System.IO.StreamReader(receivestream)
 
             ' The file is handled as text: decoded by StreamReader, trimmed, and written back with
@@ -684,16 +684,16 @@ Module modSLGlobal
             End If
 
             If blnShowUI Then
-                MsgBox("Download Complete, status " & flownload.StatusDescription)
+                MsgBox("Download Complete, status " & ftpResponse.StatusDescription)
             End If
             rstream.Close()
-            flownload.Close()
+            ftpResponse.Close()
             pstrLog += "Download success" & vbCrLf
             Return True
             Finally
                 If fiDownload IsNot Nothing Then fiDownload.Close()
                 If rstream IsNot Nothing Then rstream.Close()
-                If flownload IsNot Nothing Then flownload.Close()
+                If ftpResponse IsNot Nothing Then ftpResponse.Close()
             End Try
         Catch exp As Exception
             pstrError = exp.Message
