@@ -431,6 +431,8 @@ Public Class clsSLInvBatch
             If strValue.Trim.Length > pintLen Then
                 mstrProblemContents &= "Too Long (" & pintLen.ToString & "): " & pstrValue & vbCrLf
                 strValue = strValue.Trim.Substring(0, pintLen)
+            ElseIf strValue.Length > pintLen Then
+                strValue = strValue.Trim
             End If
 
             If strValue.Length < pintLen Then

@@ -342,6 +342,7 @@ Public Class clsSLInvSnapshot
             If Not Directory.Exists(mstrDirectory) Then
                 System.IO.Directory.CreateDirectory(mstrDirectory)
             End If
+            If Not Directory.Exists(objSettings.strLocalImportPath) Then Directory.CreateDirectory(objSettings.strLocalImportPath)
 
             strFile = ""
 
@@ -398,6 +399,7 @@ Public Class clsSLInvSnapshot
             End If
 
             strContents = ""
+            mstrProblemContents = ""
 
             For intRow = 0 To (dg.Rows.Count - 1)
 
@@ -420,8 +422,8 @@ Public Class clsSLInvSnapshot
             Next
 
             ' Everything is built in memory first, so a failure on any row appends nothing.
-            ' mstrProblemContents is never reset in this class, so each call appends all problem
-            ' text gathered so far on this instance.
+            ' mstrProblemContents is reset at the start of each call, so each call appends only
+            ' its own problem text.
             System.IO.File.AppendAllText(mstrFile, strContents)
             System.IO.File.AppendAllText(mstrProblemFile, mstrProblemContents)
 
@@ -452,6 +454,8 @@ Public Class clsSLInvSnapshot
             If strTemp.Trim.Length > pintLen Then
                 mstrProblemContents = mstrProblemContents & "Too Long (" & pintLen.ToString & "): " & pstrValue & vbCrLf
                 strTemp = strTemp.Trim.Substring(0, pintLen)
+            ElseIf strTemp.Length > pintLen Then
+                strTemp = strTemp.Trim
             End If
 
             If strTemp.Length < pintLen Then

@@ -998,6 +998,7 @@ Public Class clsSLItems
 
       Dim strLine As String = ""
       Dim strField As String = ""
+      mstrProblemContents = ""
 
       strLine = ""
       strField = ""

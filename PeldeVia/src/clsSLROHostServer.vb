@@ -1543,7 +1543,7 @@ Public Class clsSLROHostServer
                         lrowFile("Modified") = dra.LastWriteTime.ToShortDateString
                         lrowFile("Time") = dra.LastWriteTime.ToLongTimeString
                         mdtLocalFiles.Rows.Add(lrowFile)
-                        mstrLocalFilesMessage = mstrLocalFilesMessage & "...Local File: " & dra.Name & " on " & dra.LastAccessTime.ToShortDateString & vbNewLine
+                        mstrLocalFilesMessage = mstrLocalFilesMessage & "...Local File: " & dra.Name & " on " & dra.LastWriteTime.ToShortDateString & vbNewLine
                     End If
                 End If
             Next

@@ -347,9 +347,9 @@ Public Class clsSLRemoteOrder
             sqlCnn.Close()
             sqlCnn.Dispose()
             sqlCnn = Nothing
-            ' Returns True whenever cleanup succeeds, even if no order matched or the query
-            ' failed. A query failure is reported only through strError.
-            Return True
+            ' Returns True when cleanup succeeds and the query did not fail, even if no order
+            ' matched. A query failure returns False, with its message in strError.
+            Return mstrError = ""
         Catch objException As Exception
             mstrError = "Problem finding customer. " & objException.Message
             Call gclsSLSettings.WriteToLogFile(2, mstrError)

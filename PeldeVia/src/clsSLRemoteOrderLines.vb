@@ -75,8 +75,8 @@ Public Class clsSLRemoteOrderLines
     End Property
     ''' <summary>
     ''' Replaces the held lines with every line stored for the order. The ID arrives as a string and
-    ''' is sent as an nvarchar parameter. Returns True even when the query failed; only a cleanup
-    ''' failure returns False, so check strError.
+    ''' is sent as an nvarchar parameter. Returns False when the query or the cleanup failed, with
+    ''' the message in strError.
     ''' </summary>
     Public Function LoadByOrderID(ByVal pintOrderID As String) As Boolean
         ' --------------------------------------------------------------------------------
@@ -148,7 +148,7 @@ Public Class clsSLRemoteOrderLines
             objCnn.Close()
             objCnn.Dispose()
             objCnn = Nothing
-            Return True
+            Return mstrError = ""
 
         Catch ex As Exception
 

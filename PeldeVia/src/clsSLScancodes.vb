@@ -287,6 +287,7 @@ Public Class clsSLScancodes
                 Directory.CreateDirectory(strFile)
             End If
             Dim strContent As String = ""
+            mstrProblemContents = ""
             For i = 0 To dg.Rows.Count - 1
                 ' A first or second cell whose Value is Nothing counts as empty here. On any
                 ' failure nothing is appended, because the text is only written after the loop.
@@ -301,8 +302,8 @@ Public Class clsSLScancodes
                 End If
             Next
             File.AppendAllText(mstrFile, strContent)
-            ' mstrProblemContents is not cleared in this class, so this appends every problem
-            ' recorded by this instance so far.
+            ' mstrProblemContents is cleared at the start of each call, so this appends only the
+            ' problems of this call.
             File.AppendAllText(mstrProblemFile, mstrProblemContents)
             Return True
         Catch ex As Exception
