@@ -93,6 +93,7 @@ Public Class clsSLBrand
         ' strError.
         mstrError = ""
         intCount = 0
+        mblnBrandLoaded = False
         Dim blnFillOK As Boolean = True
 
         '2 with cnn, fill obj props from current values
@@ -189,6 +190,8 @@ Public Class clsSLBrand
         ' Cleared after opening, so an open failure never reaches strError.
         mstrError = ""
         intCount = 0
+        mblnBrandLoaded = False
+        Dim blnFillOK As Boolean = True
 
         '2 with cnn, fill obj props from current values
         Try
@@ -200,7 +203,12 @@ Public Class clsSLBrand
             dr = objComm.ExecuteReader
             While dr.Read()
                 'fill the properties from each record
-                FillBrandRecord(dr)
+                If Not FillBrandRecord(dr) Then
+                    blnFillOK = False
+                    mblnBrandLoaded = False
+                    gclsSLSettings.WriteToLogFile(2, mstrError)
+                    Exit While
+                End If
                 intCount = intCount + 1
                 mblnBrandLoaded = True
             End While
@@ -228,9 +236,9 @@ Public Class clsSLBrand
             objConn.Close()
             objConn.Dispose()
             objConn = Nothing
-            ' As in LoadBrandByOID, the result reflects cleanup only. Check strError for lookup
-            ' failures.
-            LoadBrandByName = True
+            ' As in LoadBrandByOID, True means cleanup finished and every matched row was copied.
+            ' Check strError for lookup failures.
+            LoadBrandByName = blnFillOK
         Catch ex As Exception
             mstrError = "Problem finding Brand. " & ex.Message
             gclsSLSettings.WriteToLogFile(2, mstrError)
