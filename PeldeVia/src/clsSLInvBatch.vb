@@ -903,6 +903,10 @@ Public Class clsSLInvBatch
         End Try
 
         'Begin the SQL Transaction
+        If sqlConnect.State <> ConnectionState.Open Then
+            sqlConnect.Dispose()
+            Return False
+        End If
         sqlTran = sqlConnect.BeginTransaction
         mstrError = ""
 

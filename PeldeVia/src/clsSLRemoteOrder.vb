@@ -138,6 +138,10 @@ Public Class clsSLRemoteOrder
         End Try
 
         ' add the order header
+        If sqlCnn.State <> ConnectionState.Open Then
+            sqlCnn.Dispose()
+            Return 0
+        End If
         sqlTrans = sqlCnn.BeginTransaction
         ' Cleared so strError reflects only this call.
         mstrError = ""

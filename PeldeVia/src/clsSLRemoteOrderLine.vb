@@ -147,8 +147,8 @@ Public Class clsSLRemoteOrderLine
         Dim lngRows As Integer = 0
         Dim blnSuccess As Boolean = True
 
-        ' Open failures are only logged here. BeginTransaction below then throws on the unopened
-        ' connection, and that exception reaches the caller.
+        ' Open failures are only logged here. The function then returns False before the
+        ' transaction.
         Try
             objCnn.ConnectionString = gstrAdminCnn
             objCnn.Open()
@@ -167,6 +167,10 @@ Public Class clsSLRemoteOrderLine
             gclsSLSettings.WriteToLogFile(cintCRITICAL, "Connection exception: " & Today() & ": " & ex.Message)
         End Try
 
+        If objCnn.State <> ConnectionState.Open Then
+            objCnn.Dispose()
+            Return False
+        End If
         objTrans = objCnn.BeginTransaction
         'Build sql command
         mstrError = ""

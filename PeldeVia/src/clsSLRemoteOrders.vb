@@ -94,8 +94,7 @@ Public Class clsSLRemoteOrders
             'get the data
             If LoadRemoteOrders() Then
             Else
-                ' Reached only when LoadRemoteOrders returns False, which happens when closing its
-                ' connection threw.
+                ' Reached when LoadRemoteOrders returns False, after a failed query, load or close.
                 gclsSLSettings.WriteToLogFile(1, "***Remote orders: " & Me.dtRemoteOrders.Rows.Count)
             End If
 
@@ -113,8 +112,7 @@ Public Class clsSLRemoteOrders
     End Function
     ''' <summary>
     ''' Fills mdtRemoteOrders with pending remote orders. Failures when opening, querying or loading
-    ''' are logged and leave strError set, but the function still returns True. False means only
-    ''' that closing the connection threw.
+    ''' are logged, leave strError set and return False, as does a failure to close the connection.
     ''' </summary>
     Private Function LoadRemoteOrders() As Boolean
         Dim sqlStrd As String = ""
@@ -178,7 +176,7 @@ Public Class clsSLRemoteOrders
             mFb.Close()
             mFb.Dispose()
             mFb = Nothing
-            Return True
+            Return Me.strError = ""
         Catch exError As Exception
             Me.strError = exError.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & Me.strError)
@@ -286,7 +284,7 @@ Public Class clsSLRemoteOrders
             mFb.Close()
             mFb.Dispose()
             mFb = Nothing
-            Return True
+            Return Me.strError = ""
         Catch exError As Exception
             Me.strError = exError.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & Me.strError)
@@ -322,7 +320,7 @@ Public Class clsSLRemoteOrders
     End Function
     ''' <summary>
     ''' Fills mdtRemoteOrdersH with converted remote orders, newest first. Failures are logged and
-    ''' still return True, as in LoadRemoteOrders.
+    ''' return False, as in LoadRemoteOrders.
     ''' </summary>
     Private Function LoadHistoryRemoteOrders() As Boolean
         Dim sqlStrd As String = ""
@@ -382,7 +380,7 @@ Public Class clsSLRemoteOrders
             mFb.Close()
             mFb.Dispose()
             mFb = Nothing
-            Return True
+            Return Me.strError = ""
         Catch exError As Exception
             Me.strError = exError.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & Me.strError)
@@ -421,7 +419,7 @@ Public Class clsSLRemoteOrders
     End Function
     ''' <summary>
     ''' Fills mdtRemoteOrderLines with the lines of one remote order in LineNum order. Failures are
-    ''' logged and still return True.
+    ''' logged and return False.
     ''' </summary>
     Private Function LoadRemoteOrderLines(ByVal pstrROoid As String) As Boolean
         Dim sqlStrd As String = ""
@@ -483,7 +481,7 @@ Public Class clsSLRemoteOrders
             mFb.Close()
             mFb.Dispose()
             mFb = Nothing
-            Return True
+            Return Me.strError = ""
         Catch exError As Exception
             Me.strError = exError.Message
             gclsSLSettings.WriteToLogFile(2, "Problem closing SQL connection: " & Today & ": " & Me.strError)
@@ -687,8 +685,11 @@ Public Class clsSLRemoteOrders
             gclsSLSettings.WriteToLogFile(1, "Connection exception: " & Today & ": " & Exc.Message)
         End Try
 
-        ' BeginTransaction is outside any Try, so a connection that failed to open throws here to
-        ' the caller.
+        ' A connection that failed to open returns False before the transaction.
+        If mFb.State <> ConnectionState.Open Then
+            mFb.Dispose()
+            Return False
+        End If
         sqlTrans = mFb.BeginTransaction()
         Me.strError = ""
 
@@ -809,6 +810,10 @@ Finished:
             gclsSLSettings.WriteToLogFile(1, "Connection exception: " & Today & ": " & Exc.Message)
         End Try
 
+        If mFb.State <> ConnectionState.Open Then
+            mFb.Dispose()
+            Return False
+        End If
         sqlTrans = mFb.BeginTransaction()
         Me.strError = ""
 
@@ -895,6 +900,10 @@ Finished:
             gclsSLSettings.WriteToLogFile(1, "Connection exception: " & Today & ": " & Exc.Message)
         End Try
 
+        If mFb.State <> ConnectionState.Open Then
+            mFb.Dispose()
+            Return False
+        End If
         sqlTrans = mFb.BeginTransaction()
         Me.strError = ""
 
@@ -979,6 +988,10 @@ Finished:
             gclsSLSettings.WriteToLogFile(1, "Connection exception: " & Today & ": " & Exc.Message)
         End Try
 
+        If mFb.State <> ConnectionState.Open Then
+            mFb.Dispose()
+            Return False
+        End If
         sqlTrans = mFb.BeginTransaction()
         Me.strError = ""
 
@@ -1313,8 +1326,11 @@ Finished:
             gclsSLSettings.WriteToLogFile(1, "Connection exception: " & Today & ": " & Exc.Message)
         End Try
 
-        ' BeginTransaction is outside any Try. A connection that failed to open above surfaces
-        ' here as an exception to the caller, not as a False return.
+        ' A connection that failed to open above returns False here.
+        If mFb.State <> ConnectionState.Open Then
+            mFb.Dispose()
+            Return False
+        End If
         sqlTrans = mFb.BeginTransaction()
         Me.strError = ""
 
@@ -1714,8 +1730,11 @@ Finished:
             gclsSLSettings.WriteToLogFile(1, "Connection exception: " & Today & ": " & Exc.Message)
         End Try
 
-        ' As in the audit batch, a connection that did not open throws here and does not return
-        ' False.
+        ' As in the audit batch, a connection that did not open returns False here.
+        If mFb.State <> ConnectionState.Open Then
+            mFb.Dispose()
+            Return False
+        End If
         sqlTrans = mFb.BeginTransaction()
         Me.strError = ""
 
