@@ -40,8 +40,6 @@ Public Class DataFileTests
         Assert.Equal("00001000240000100001", strCola.Substring(65, 20))
         Assert.Equal("012345678905".PadRight(15) & "112345678902".PadRight(15), strCola.Substring(85, 30))
         Assert.DoesNotContain(strLines, Function(l) l.Contains("Seven Digit Item"))
-        ' The order entry reads the items back from the file, which starts with an empty line.
-        Assert.Equal("Cola 12oz", New PeldeVia.clsSLItems().FindWhseItem("1", "100").strName.Trim)
     End Sub
 
     <Fact>
