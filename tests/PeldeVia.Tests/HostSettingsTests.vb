@@ -183,6 +183,14 @@ Public Class HostSettingsTests
         Run("btnPublishOS_Click")
         Assert.Equal("Files published successfully.", mfrm.lblActiveMessage.Text)
         Assert.True(File.Exists(strHostFile))
+        ' The Misc rep's folder on the host is S999.
+        Dim strMiscFile As String = HostServerTests.HostFolder("DACOFF", "S999", "C001004.OSH")
+        If File.Exists(strMiscFile) Then File.Delete(strMiscFile)
+        mfrm.cboSR.Text = "Misc"
+        mfrm.txtOSFile.Text = "C001004.OSH"
+        mfrm.chkPublishAll.Checked = False
+        Run("btnPublishOS_Click")
+        Assert.True(File.Exists(strMiscFile))
     End Sub
 
 End Class
