@@ -197,7 +197,6 @@ Public Class clsSLClasses
             If mdtDBClasses Is Nothing OrElse mdtDBClasses.Rows.Count = 0 Then
                 If Not LoadDBClasses() Then Return False
             End If
-            intCount = mdtDBClasses.Rows.Count
 
             For intCount = 0 To mdtDBClasses.Rows.Count - 1
                 'customer number not used 1-48

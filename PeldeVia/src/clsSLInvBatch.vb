@@ -380,7 +380,7 @@ Public Class clsSLInvBatch
             If Not Directory.Exists(strLocalPath) Then Directory.CreateDirectory(strLocalPath)
 
             Dim strContents As String = ""
-            Dim intProblemStart As Integer = mstrProblemContents.Length
+            mstrProblemContents = ""
 
             For i As Integer = 0 To dg.Rows.Count - 1
                 strContents &= dg.Rows(i).Cells(0).Value.ToString
@@ -407,7 +407,7 @@ Public Class clsSLInvBatch
             Next
 
             System.IO.File.AppendAllText(mstrFile, strContents)
-            System.IO.File.AppendAllText(mstrProblemFile, mstrProblemContents.Substring(intProblemStart))
+            System.IO.File.AppendAllText(mstrProblemFile, mstrProblemContents)
 
 
             Return True

@@ -662,8 +662,8 @@ Public Class clsSLItems
         System.IO.Directory.CreateDirectory(strLocalImportPath)
       End If
 
-      ' The file is deleted and recreated on every build. isFileExpired relies on this, because it
-      ' treats the creation time as the time of the last rebuild.
+      ' The file is deleted and recreated on every build, so its last write time is the time of
+      ' the last rebuild, which isFileExpired reads.
       If System.IO.File.Exists(strPathFile) Then
         System.IO.File.Delete(strPathFile)
       End If
@@ -672,7 +672,6 @@ Public Class clsSLItems
         ' The file always starts with one empty line before any item record.
         sw.WriteLine("")
       End Using
-      System.IO.File.SetCreationTime(strPathFile, DateTime.Now)
 
       strTopic = ""
       strRecord = ""
@@ -1179,10 +1178,10 @@ Public Class clsSLItems
       Dim mdt2 As Date
       Dim mts As TimeSpan
       mdt1 = DateTime.Now
-      mdt2 = File.GetCreationTime(strPathFile)
+      mdt2 = File.GetLastWriteTime(strPathFile)
 
-      ' The span is measured from midnight of the creation day. Created yesterday at 23:50 and
-      ' checked today at 00:05 gives 1 day, so the file has expired. Created today at 08:00 and
+      ' The span is measured from midnight of the last write day. Written yesterday at 23:50 and
+      ' checked today at 00:05 gives 1 day, so the file has expired. Written today at 08:00 and
       ' checked at 17:00 gives 0 days, so it has not.
       mts = mdt1.Subtract(mdt2.Date)
 

@@ -1034,10 +1034,7 @@ Public Class clsSLPrice
                         objCust = Nothing
                     End If
                     objCust = New clsSELTAVOCustomer
-                    blnCustLoaded = True
-                    If Not objCust.GetObject(lngCust) Then
-                        blnCustLoaded = False
-                    End If
+                    blnCustLoaded = objCust.GetObject(lngCust)
                     lngCustCache = lngCust
 
                     If Not objPrice Is Nothing Then
@@ -1429,34 +1426,33 @@ skip100:
             ' Append mode keeps earlier exports. UTF-8 writes a byte order mark only at the start
             ' of a new or empty file.
             Using outfile As StreamWriter = New StreamWriter(strPathFile, True, System.Text.Encoding.UTF8, BufferBlockSize)
-            Dim strColumn As String = ""
-            Dim strData As String = ""
-            ' A cell whose Value is Nothing raises and ends the export with False; lines flushed
-            ' before it stay in the file.
-            For i As Integer = 0 To dg.Rows.Count() - 1
-                strColumn = dg.Rows(i).Cells(0).Value.ToString
-                If strColumn.Trim.Length > 6 Then strColumn = strColumn.Substring(0, 6)
-                strData &= strColumn.PadLeft(6, "0")
-                strColumn = dg.Rows(i).Cells(1).Value.ToString
-                If strColumn.Trim.Length > 6 Then strColumn = strColumn.Substring(0, 6)
-                strData &= strColumn.PadRight(6, " ")
-                strColumn = dg.Rows(i).Cells(2).Value.ToString
-                If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
-                strData &= strColumn.PadLeft(10, "0")
-                strColumn = dg.Rows(i).Cells(3).Value.ToString
-                If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
-                strData &= strColumn.PadLeft(10, "0")
-                strColumn = dg.Rows(i).Cells(4).Value.ToString
-                If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
-                strData &= strColumn.PadLeft(10, "0")
-                strColumn = dg.Rows(i).Cells(5).Value.ToString
-                If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
-                strData &= strColumn.PadLeft(10, "0")
-                outfile.WriteLine(strData)
-                outfile.Flush()
-                strData = ""
-            Next
-            outfile.Close()
+                Dim strColumn As String = ""
+                Dim strData As String = ""
+                ' A cell whose Value is Nothing raises and ends the export with False; lines flushed
+                ' before it stay in the file.
+                For i As Integer = 0 To dg.Rows.Count() - 1
+                    strColumn = dg.Rows(i).Cells(0).Value.ToString
+                    If strColumn.Trim.Length > 6 Then strColumn = strColumn.Substring(0, 6)
+                    strData &= strColumn.PadLeft(6, "0")
+                    strColumn = dg.Rows(i).Cells(1).Value.ToString
+                    If strColumn.Trim.Length > 6 Then strColumn = strColumn.Substring(0, 6)
+                    strData &= strColumn.PadRight(6, " ")
+                    strColumn = dg.Rows(i).Cells(2).Value.ToString
+                    If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
+                    strData &= strColumn.PadLeft(10, "0")
+                    strColumn = dg.Rows(i).Cells(3).Value.ToString
+                    If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
+                    strData &= strColumn.PadLeft(10, "0")
+                    strColumn = dg.Rows(i).Cells(4).Value.ToString
+                    If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
+                    strData &= strColumn.PadLeft(10, "0")
+                    strColumn = dg.Rows(i).Cells(5).Value.ToString
+                    If strColumn.Trim.Length > 10 Then strColumn = strColumn.Substring(0, 10)
+                    strData &= strColumn.PadLeft(10, "0")
+                    outfile.WriteLine(strData)
+                    outfile.Flush()
+                    strData = ""
+                Next
             End Using
             Return True
         Catch ex As Exception

@@ -176,10 +176,7 @@ Public Class clsSLSelItems
             Dim objReturn As New clsSLSelItem
             Dim dtrRow As DataRow
             dtrRow = dtItems.NewRow
-            ' The line number is one past the highest line in use. With lines 1, 3 and 4 the new
-            ' line is 5.
-            Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
-            dtrRow.Item(enumDTColumns.inteColLine) = If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
+            dtrRow.Item(enumDTColumns.inteColLine) = intNextLine()
             dtrRow.Item(enumDTColumns.inteColItem) = pobj.strItemNum
             dtrRow.Item(enumDTColumns.inteColUnit) = pobj.strUnit
             ' An empty quantity defaults to 1, and the value is also written back to the caller's
@@ -211,8 +208,7 @@ Public Class clsSLSelItems
             Dim objReturn As New clsSLSelItem
             Dim dtrRow As DataRow
             dtrRow = mdtItems.NewRow
-            Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
-            dtrRow.Item(enumDTColumns.inteColLine) = If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
+            dtrRow.Item(enumDTColumns.inteColLine) = intNextLine()
             dtrRow.Item(enumDTColumns.inteColItem) = CStr(pobj.intNum).PadLeft(Val(mstrDTColumnLength.GetValue(enumDTColumns.inteColItem)), "0")
             dtrRow.Item(enumDTColumns.inteColUnit) = pstrUnit
             dtrRow.Item(enumDTColumns.inteColQty) = pstrQty ' strQty
@@ -234,8 +230,7 @@ Public Class clsSLSelItems
             Dim objReturn As New clsSLSelItem
             Dim dtrRow As DataRow
             dtrRow = mdtItems.NewRow
-            Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
-            dtrRow.Item(enumDTColumns.inteColLine) = If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
+            dtrRow.Item(enumDTColumns.inteColLine) = intNextLine()
             dtrRow.Item(enumDTColumns.inteColItem) = pstrItemNo
             dtrRow.Item(enumDTColumns.inteColUnit) = pstrUnit
             dtrRow.Item(enumDTColumns.inteColQty) = pstrQty ' strQty
@@ -427,6 +422,14 @@ Public Class clsSLSelItems
     End Function
 
 #Region " Private "
+    ''' <summary>
+    ''' One past the highest line number in use, or 1 for an empty table. With lines 1, 3 and 4 the
+    ''' next line is 5.
+    ''' </summary>
+    Private Function intNextLine() As Integer
+        Dim objMaxLine As Object = mdtItems.Compute("Max(Line)", "")
+        Return If(IsDBNull(objMaxLine), 0, CInt(objMaxLine)) + 1
+    End Function
     Private Function InternalLoadItems() As Boolean
         Try
             Dim iCol As Integer

@@ -170,8 +170,7 @@ Public Class diaSLInventory
 
     Private Sub btnCreateBatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreateBatch.Click
         Try
-            If mobjInvBatch.CreateInvBatch() = True Then
-            Else
+            If Not mobjInvBatch.CreateInvBatch() Then
                 mstrError = "Inventory batch was not created."
                 MsgBox(mstrError)
             End If
