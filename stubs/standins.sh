@@ -31,6 +31,7 @@ path = sys.argv[1]
 os.makedirs(os.path.dirname(path), exist_ok=True)
 root = ET.parse(path).getroot() if os.path.exists(path) else ET.Element('values')
 settings = {'DBServerName': '127.0.0.1,$PELDEVIA_SQL_PORT', 'DatabaseName': 'Seltavo', 'TrustedCnn': 'False',
+            'DBAdminPass': '<password>', 'DBLoginPass': '<password>',
             'DACHost': '127.0.0.1', 'HostAccount': '$PELDEVIA_FTP_ACCOUNT', 'HostPass': '$PELDEVIA_FTP_PASS',
             'AuthSite': '127.0.0.2', 'LocalImportPath': '$PELDEVIA_SL/FilesToImport',
             'LocalExportPath': '$PELDEVIA_SL/OrdersToExport', 'LocalSavePath': '$PELDEVIA_SL/SavedOrders'}

@@ -246,7 +246,7 @@ Module modSLGlobal
         Get
             Dim strcnn As String = _
                 "Data Source=" & gclsSLSettings.strDBServerName & _
-                ";Database=Master;User ID=sa; password=<password>;"
+                ";Database=Master;User ID=sa; password=" & strLoginPassword("DBAdminPass") & ";"
             Return strcnn
         End Get
     End Property
@@ -262,10 +262,20 @@ Module modSLGlobal
             Dim strcnn As String = _
                 "Data Source=" & gclsSLSettings.strDBServerName & _
                 ";Database=" & gclsSLSettings.strDatabaseName & _
-                ";User ID=sa; password=<password>;"
+                ";User ID=sa; password=" & strLoginPassword("DBAdminPass") & ";"
             Return strcnn
         End Get
     End Property
+
+    ''' <summary>
+    ''' The password of a built-in SQL login, read from the settings (DBAdminPass for sa, DBLoginPass
+    ''' for seltavo) rather than kept in the program.
+    ''' </summary>
+    Private Function strLoginPassword(ByVal pstrName As String) As String
+        Dim strValue As String = ""
+        LoadRegistryValue(pstrName, strValue, "", gstrError)
+        Return strValue
+    End Function
 
     Public ReadOnly Property gstrCnnTrusted() As String
         Get
@@ -294,7 +304,7 @@ Module modSLGlobal
             Dim strcnn As String = _
                 "Data Source=" & gclsSLSettings.strDBServerName & _
                 ";Database=" & gclsSLSettings.strDatabaseName & _
-                ";User ID=seltavo; password=<password>;"
+                ";User ID=seltavo; password=" & strLoginPassword("DBLoginPass") & ";"
             Return strcnn
         End Get
     End Property
