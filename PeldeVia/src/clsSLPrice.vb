@@ -195,7 +195,7 @@ Public Class clsSLPrice
                         Continue For
                     End If
                     gclsSLSettings.WriteToLogFile("Customer: " & objCust.lngNum & " - " & Now.Date)
-                    ' Only the customer that builds the template reads these rows, but the query
+                    ' Only a customer that is priced on its own reads these rows, but the query
                     ' still runs once per customer. A failure here is only logged, and pricing
                     ' goes ahead.
                     If Not LoadDBPriceLPCV2(objCust.lngNum) Then
@@ -203,7 +203,8 @@ Public Class clsSLPrice
                     End If
                     ' UpdatePricesV2 returns False for a customer the price type filters out, so
                     ' blnFirstCust stays True until a customer is actually priced. That customer's
-                    ' lines become the template for all later ones.
+                    ' lines become the template for later ones with its pricing group and tax
+                    ' jurisdiction.
                     If Not UpdatePricesV2(objCust, blnFirstCust) Then
                         gclsSLSettings.WriteToLogFile("...update price failed: " & objCust.lngNum)
                     Else
@@ -314,6 +315,7 @@ Public Class clsSLPrice
     Dim mstrCustItems As String = ""
     Dim mstrFirstCustItems As String = ""
     Dim mlngFirstCustNum As Long = 0
+    Dim mstrFirstCustPricing As String = ""
 
     ''' <summary>
     ''' Builds one customer's lines and appends them to the price file. It returns False when the
@@ -334,8 +336,8 @@ Public Class clsSLPrice
 
         Dim blnPriceChange As Boolean
         Try
-            ' Reset for every customer and counted only on the template pass, so it reflects the
-            ' last customer handled and is 0 unless that customer built the template.
+            ' Reset for every customer and counted only when it is priced on its own, so it
+            ' reflects the last customer handled and is 0 unless that customer was priced.
             mintPriceChanges = 0
             RaiseEvent UpdateCustomer(pobjCust.lngNum)
 
@@ -381,10 +383,11 @@ Public Class clsSLPrice
             objPrice.objTaxJurisdiction = pobjCust.objTaxJurisdiction
 
             lngCust = pobjCust.lngNum
-            ' Customers after the first are not priced at all. They get the template lines with
-            ' 000000 swapped for their own padded number, so their prices are the first customer's
-            ' prices, whatever their own pricing group or tax jurisdiction.
-            If Not pblnFirstCust Then
+            ' Customers after the first that share its pricing group and tax jurisdiction are not
+            ' priced again. They get the template lines with 000000 swapped for their own padded
+            ' number. Any other customer is priced on its own.
+            Dim strPricing As String = pobjCust.objPricingGroup.strCode & "|" & pobjCust.objTaxJurisdiction.strDescription
+            If Not pblnFirstCust AndAlso strPricing = mstrFirstCustPricing Then
                 ' we can speed this up by doing the replace and not looping through the same items for different customer numbers
                 mstrCustItems = mstrFirstCustItems.Replace("000000", lngCust.ToString.PadLeft(6, "0"))
             Else
@@ -505,6 +508,7 @@ Public Class clsSLPrice
             End Using
             If pblnFirstCust Then
                 mintPriceChangesV2 = mintPriceChanges
+                mstrFirstCustPricing = strPricing
                 ' saves the first cust with the tag of 000000
                 Try
                     ' The first customer's block becomes a template. Every occurrence of its

@@ -42,6 +42,8 @@ Public Class PriceTests
         ' An S name prices the rep's active customers; items with seven-digit numbers are left out.
         Assert.Equal({"001001", "001002", "001004"}, strLines.Select(Function(l) l.Substring(0, 6)).Distinct.OrderBy(Function(c) c).ToArray)
         Assert.DoesNotContain(strLines, Function(l) l.Contains(",1234567,"))
+        ' Customer 1002 has no pricing group: it gets its own list prices, not the first customer's.
+        Assert.StartsWith("001002,000100,1,1.25,30,", strLines.Single(Function(l) l.StartsWith("001002,000100,")))
     End Sub
 
     <Fact>
