@@ -1081,6 +1081,9 @@ Finished:
                             strLine &= "Create New Order..." & strLineText & vbNewLine
                             If Not objRO Is Nothing Then objRO = Nothing
                             objRO = New clsSLRemoteOrder
+                            ' Cleared first, so the items after a header that cannot be read or
+                            ' created are not added to the previous order.
+                            intROid = 0
                             ' H layout by zero-based offset: SRNum 1-6, zeros 7-8, CustNum 9-14,
                             ' ShipTo 15-16, message 17-39, created 40-45, route 46-51, PO 52-73,
                             ' source 74. A header needs at least 75 characters.
@@ -1599,10 +1602,11 @@ Finished:
             strRet &= " ,[SubLineNum]"
             strRet &= " ,[Status]"
             strRet &= " ,[ItemOID]"
-            ' A unit of "0" or blank takes the quantity column from the item's standard selling
-            ' unit, 1 to 4. Units "1" to "4" name the column directly, so unit "2" fills Unit2Qty.
+            ' A unit of "0", blank or empty takes the quantity column from the item's standard
+            ' selling unit, 1 to 4. Units "1" to "4" name the column directly, so unit "2" fills
+            ' Unit2Qty.
             Select Case pobjLine.strUnit
-                Case "0", " "
+                Case "0", " ", ""
                     Select Case pobjLine.objItem.intStdSellUnit
                         Case 1
                             strRet &= " ,[Unit1Qty]"

@@ -37,9 +37,9 @@ Public Class RemoteOrderTests
     <Fact>
     Public Sub OrderFileBecomesRemoteOrderWithItsLines()
         Dim strPO As String = NewPO()
-        Dim intRO As Integer = CreateFromFile(Header("1001", "R1", strPO), Line("100", 5, "2"), "I1234567      001+1", Line("1234567", 1, "1"), Line("200", 3, " "), "X ignored")
+        Dim intRO As Integer = CreateFromFile(Header("1001", "R1", strPO), Line("100", 5, "2"), "I1234567      001+1", Line("1234567", 1, "1"), Line("200", 3, " "), "X ignored", "H000007", Line("100", 9, "1"))
         Dim dtLines As DataTable = DatabaseTests.Query("select * from seltavo.RemoteOrderLine where RemoteOrderOID = @p0 order by LineNum", intRO)
-        ' The short line and the seven-digit item are skipped.
+        ' The short line and the seven-digit item are skipped; so is the item after a short header.
         Assert.Equal({"100", "200"}, dtLines.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("UPC")).Trim).ToArray)
         Assert.Equal({"005", "003"}, dtLines.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Qty"))).ToArray)
         Assert.Equal("001001", CStr(DatabaseTests.Scalar("select CustNum from seltavo.RemoteOrder where ObjID = @p0", intRO)))
