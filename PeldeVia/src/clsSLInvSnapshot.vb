@@ -121,6 +121,7 @@ Public Class clsSLInvSnapshot
                 ' stamp, then 'XXX'. The inner select must return at most one row per item and
                 ' stamp, or SQL Server raises an error and LoadDB returns False.
                 strSQL = strSQL & " , isnull(I.SlotLocation, isnull((Select slotlocation from seltavo.itemInventorylocation where itemoid =I.objid and taxstampoid=" & intClsOID.ToString & " ),'XXX')) as SlotLoc "
+                strSQL = strSQL & " , 0 as Unit1Qty, 0 as Unit2Qty, 0 as Unit3Qty, 0 as Unit4Qty "
                 strSQL = strSQL & " from seltavo.item I "
                 ' Only class-2 objects that are not deleted are listed.
                 strSQL = strSQL & " join seltavo.object O on (O.clsid =2 and O.objid =I.objid) "
@@ -150,8 +151,8 @@ Public Class clsSLInvSnapshot
                     mdtDB = Nothing
                 End If
                 mdtDB = New DataTable
-                ' Load takes the column names from the query aliases. CreateFile and UpdateSSU
-                ' expect Unit1Qty to Unit4Qty, which this query does not select.
+                ' Load takes the column names from the query aliases, among them the Unit1Qty to
+                ' Unit4Qty that UpdateSSU fills and CreateFile writes.
                 mdtDB.Load(rd)
                 rd.Close()
 

@@ -87,6 +87,10 @@ Public Class ImportDataTests
         Dim dtSnap As DataTable = CType(mfrm.dgSnap.DataSource, DataTable)
         ' 48 cans on hand, sold by the can.
         Assert.Equal(48D, CDec(dtSnap.Select("ItemNum = 100")(0)("SSQOH")))
+        ' Its unit quantities, set in the standard sell unit, make the snapshot file.
+        Dim objSnap As New PeldeVia.clsSLInvSnapshot
+        Assert.True(objSnap.LoadDB() AndAlso objSnap.UpdateSSU() AndAlso objSnap.CreateFile(), objSnap.strError)
+        Assert.Contains("100,1,10", File.ReadAllLines(objSnap.strPathFile))
     End Sub
 
 End Class
