@@ -286,10 +286,10 @@ Public Class clsSLCustomerPrice
   End Function
 
   ''' <summary>
-  ''' The factor runs to-unit over from-unit, the reverse of ConvertUnitQty, and both units must be
-  ''' 1 to 4. Returns False and sets mstrError on any failure.
+  ''' Converts the amount in place. The factor runs to-unit over from-unit, the reverse of
+  ''' ConvertUnitQty, and both units must be 1 to 4. Returns False and sets mstrError on any failure.
   ''' </summary>
-  Public Function ConvertUnit(ByVal pcurAmount As Double, ByVal pintFromUnit As Integer, ByVal pintToUnit As Integer) As Boolean
+  Public Function ConvertUnit(ByRef pcurAmount As Double, ByVal pintFromUnit As Integer, ByVal pintToUnit As Integer) As Boolean
     Dim sngFactor As Single
     Dim intLoop As Integer
 

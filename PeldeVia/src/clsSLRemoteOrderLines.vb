@@ -44,7 +44,17 @@ Public Class clsSLRemoteOrderLines
         ' Add a line to the table
         ' --------------------------------------------------------------------------------
         Try
+            ' The columns are those of seltavo.remoteorderline, as LoadByOrderID loads them.
             Dim dr As DataRow = mdtLines.NewRow()
+            dr("RemoteOrderOID") = pobj.intRemoteOrderOID
+            dr("LineNum") = pobj.intLineNum
+            dr("UPC") = pobj.strUPC
+            dr("Qty") = pobj.strQty
+            dr("Sign") = pobj.strSign
+            dr("Unit") = pobj.strUnit
+            dr("Zeros") = pobj.strZeros
+            dr("Price") = pobj.strPrice
+            dr("CR") = pobj.strCR
             mdtLines.Rows.Add(dr)
 
             Return True

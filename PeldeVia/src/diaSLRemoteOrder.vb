@@ -547,6 +547,7 @@ Public Class diaSLRemoteOrder
             Dim i As Integer
 
             strHolder &= "Barcodes to Process: " & mclsBarCodes.barCodes.Count & vbNewLine
+            If mobjSelItems Is Nothing Then mobjSelItems = New clsSLSelItems
 
             For i = 1 To mclsBarCodes.barCodes.Count
                 strBarCode = mclsBarCodes.barCodes(i).barcode
@@ -564,10 +565,10 @@ Public Class diaSLRemoteOrder
                     intItemUnit = DetermineScannedUnit(i)
                     intItemQty = DetermineScannedQty(i)
                     clsLine = New clsSLRemoteOrderLine
-                    ' A code that does not load as an item is dropped silently. The loop still
-                    ' returns True.
+                    ' The line goes to the selected lines that the grid shows. A code that does not
+                    ' load as an item is dropped silently. The loop still returns True.
                     If clsLine.LoadItemByNumber(strItemNo) Then
-                        mobjRO.objLines.AddLine(clsLine)
+                        mobjSelItems.Add(clsLine.objItem, intItemUnit, intItemQty)
                     End If
                 End If
             Next
